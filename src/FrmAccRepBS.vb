@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports System.Windows.Forms.DateTimePickerFormat
 Imports Microsoft.Reporting.WinForms
 ''' <summary>
 ''' Builds the balance sheet into dtDisp from the trial balance table returned by GetTB. The grid

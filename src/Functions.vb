@@ -14,7 +14,9 @@ Module Functions
     Public G_AppPath As String
     Public G_IsSQL As Boolean
     Public G_ConnString As String
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Int32)
+    Sub Sleep(ByVal dwMilliseconds As Int32)
+        Threading.Thread.Sleep(dwMilliseconds)
+    End Sub
     Public G_Provider As String = "Microsoft.Jet.OLEDB.4.0;"
     Public G_TaxSystem As String = "OFF"
     Public G_isTaxExtra As Boolean = True
@@ -1462,7 +1464,7 @@ ErrExit:
                             WebLicEndDate = Decrypt_pass(WebLicEndDate)
                             If WebLicEndDate.Contains(prodKey) Then WebLicEndDate = Mid(WebLicEndDate, prodKey.Length + 1)
                             ActiveCompany.LicExpDate = CDate(WebLicEndDate)
-                            WebRegisterRem = DateDiff(DateInterval.Day, GetServerDateTime(), WebLicEndDate)
+                            WebRegisterRem = DateDiff(DateInterval.Day, GetServerDateTime(), CDate(WebLicEndDate))
                             ActiveCompany.BalRunDaysWeb = WebRegisterRem
                             GetLicenced_Days = WebRegisterRem
                         End If

@@ -732,7 +732,7 @@ errorout:
     Private Sub printdoc(Optional isPreview As Boolean = False)
         Printer_Name = GetRegistryKey("RecPayPrinter", "")
         isCoNamePrint = GetRegistryKey("PrintHRecPay", "YES").ToUpper.Equals("YES")
-        Dim pd As New Printing.PrintDialog
+        Dim pd As New PrintDialog
         CurrRow = 0
         Dim devicefound As Boolean = False
         Try

@@ -270,13 +270,13 @@ Partial Public Class frmsales
 
 
                     If ActionFlag = "NEW" Then
-                        UpDateStock(dttemp)
+                        UpDateStock(dttemp, False)
                     Else
 
                         ' Reverse the stock of the old lines first, then apply the new lines. For
                         ' example, 5 units edited to 3 ends as a net change of 3, not 8.
                         UpDateStock(DTchange, True)
-                        UpDateStock(dttemp)
+                        UpDateStock(dttemp, False)
                     End If
 
                 Catch ex As Exception

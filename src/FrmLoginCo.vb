@@ -1,0 +1,3 @@
+Public Class FrmLoginCo
+    Inherits Form
+End Class

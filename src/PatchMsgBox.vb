@@ -1,0 +1,4 @@
+Module PatchMsgBoxModule
+    Public Sub PatchMsgBox(ByVal Captions() As String)
+    End Sub
+End Module

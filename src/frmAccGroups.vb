@@ -1,0 +1,3 @@
+Public Class frmAccGroups
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmBillLogin
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRemoveData
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRepStockLedger
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+Public Class frmReportvieweBill
+    Inherits Form
+    Friend ReportViewer1 As New Microsoft.Reporting.WinForms.ReportViewer
+End Class

@@ -1,0 +1,3 @@
+Public Class frmServSlip
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmStockAdj
+    Inherits Form
+End Class

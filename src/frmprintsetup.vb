@@ -1,0 +1,3 @@
+Public Class frmprintsetup
+    Inherits Form
+End Class
