@@ -656,11 +656,11 @@ err_Renamed:
     Private Sub btnmoveprev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmovePrev.Click
         ' When GetNavigNo returns zero, NavigateTo loads nothing and the current entry stays on
         ' screen.
-        Me.NavigateTo("Select  entry_no from AEPS where entry_no < " & Val(txtEntryNo.Text))
+        Me.NavigateTo("Select  entry_no from AEPS where entry_no < " & Val(txtEntryNo.Text) & " order by entry_no desc")
     End Sub
 
     Private Sub btnmovenext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmoveNext.Click
-        Me.NavigateTo("Select  entry_no from AEPS where entry_no > " & Val(txtEntryNo.Text))
+        Me.NavigateTo("Select  entry_no from AEPS where entry_no > " & Val(txtEntryNo.Text) & " order by entry_no")
     End Sub
 
     ''' <summary>

@@ -62,7 +62,7 @@ Partial Public Class frmBilling
         activerow("Cost_bank") = Val(CostBanktxt.Text)
         If cmbRecBankAc.SelectedIndex >= 0 Then
             activerow("Cost_bankAccNo") = cmbRecBankAc.SelectedValue
-            activerow("Charge_bankAccNo") = cmbRecBankAc.SelectedIndex
+            activerow("Charge_bankAccNo") = cmbRecBankAc.SelectedValue
         Else
             activerow("Cost_bankAccNo") = 0
             activerow("Charge_bankAccNo") = 0

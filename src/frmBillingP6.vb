@@ -181,11 +181,11 @@ L0:
     End Sub
 
     Private Sub btnmoveprev_Click(sender As Object, e As EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select  entry_no from Bills where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select  entry_no from Bills where entry_no < " & Val(txtEntryNo.Text) & " order by entry_no desc")
     End Sub
 
     Private Sub btnmovenext_Click(sender As Object, e As EventArgs) Handles btnmoveNext.Click
-        NavigateTo("Select  entry_no from Bills where entry_no > " & Val(txtEntryNo.Text))
+        NavigateTo("Select  entry_no from Bills where entry_no > " & Val(txtEntryNo.Text) & " order by entry_no")
     End Sub
     Private Sub NavigateTo(SQuery As String)
         Dim NoStr As Long = GetNavigNoOL(SQuery, cnnAcc)

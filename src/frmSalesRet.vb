@@ -82,7 +82,6 @@ Public Class frmSalesRet
         isformloading = False
         setGrid()
         SetControls()
-        AddHandler doctoprint.PrintPage, AddressOf document_PrintPage
     End Sub
 
     Private Sub LoadAccounts()

@@ -115,6 +115,8 @@ Public Class frmitemGroups
                     Exit Sub
                 End If
                 drow("group_code") = lCode1
+            Else
+                drow("group_code") = codetxt.Text
             End If
         Else
             ' Excluding the row's own code lets a group keep its current name.

@@ -182,6 +182,9 @@ Public Class frmstockItems
                 End If
 
 
+            Else
+                drow("prod_code") = codetxt.Text
+                drow("quantity") = 0
             End If
 
         Else
