@@ -3,6 +3,6 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src/BriteVo.vbproj -c Release -nologo -v q
-export MONO_IOMAP=all LANG=en_US.UTF-8 LC_ALL=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
+export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 cd src/bin/Release
 exec mono BriteVo.exe "$@"

@@ -4,7 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/BriteVo.Tests.vbproj -c Release -nologo -v q
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
-export MONO_IOMAP=all LANG=en_US.UTF-8 LC_ALL=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
+export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 export MONO_REGISTRY_PATH="$(mktemp -d)"
 xvfb-run -a -s "-screen 0 1280x1024x24" \
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
