@@ -8,9 +8,10 @@ export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 export MONO_REGISTRY_PATH="$(mktemp -d)"
 xvfb-run -a -s "-screen 0 1280x1024x24" \
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-  tests/bin/Release/BriteVo.Tests.dll -parallel none -noappdomain -xml tests/bin/results.xml "$@"
+  tests/bin/Release/BriteVo.Tests.dll -parallel none -noappdomain -xml tests/bin/results.xml "$@" || rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 a = ET.parse("tests/bin/results.xml").getroot().find("assembly")
 print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")
 PY
+exit "${rc:-0}"
