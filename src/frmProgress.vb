@@ -1,6 +1,6 @@
+''' <summary>
+''' Progress of a running backup: ProgressBar1 counts the tables, ProgressBar2 the rows of the
+''' table being copied. AutoBackup shows, fills and closes it.
+''' </summary>
 Public Class frmProgress
-    Inherits Form
-    Friend lblhead As New Label
-    Friend ProgressBar1 As New ProgressBar
-    Friend ProgressBar2 As New ProgressBar
 End Class
