@@ -431,7 +431,8 @@ Public Class frmAccounts
 	End Sub
 
 	Private Sub btnAddGrp_Click(sender As Object, e As EventArgs) Handles btnAddGrp.Click
-		frmAccGroups.Show()
+		frmAccGroups.ShowDialog()
+		LoadGroups()
 	End Sub
 
 	Private Sub phonetxt_Validating(sender As Object, e As CancelEventArgs) Handles phonetxt.Validating
