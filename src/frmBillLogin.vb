@@ -5,6 +5,7 @@
 Public Class frmBillLogin
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
+        OpenBillDB()
         If UserCheck(UsernameTextBox.Text, "E", True) AndAlso PasswordTextBox.Text.ToLower = UserDetails.Password.ToLower Then
             ActiveUserBill = UserDetails
             frmBillMDI.BillUser = ActiveUserBill.userID

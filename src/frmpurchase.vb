@@ -262,7 +262,7 @@ Public Class frmpurchase
         Dim unitprice As Single = 0
         Dim pTable As New DataTable
         Dim sqlstr As String
-        Dim accno As Long = 27
+        Dim accno As Long = 25
         Dim pratio As Single = 1
         ' Val reads the formatted text boxes. CalcTotal and CalcNet write them without thousands
         ' separators so Val can read them.
