@@ -346,7 +346,8 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
         Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As DbDataReader
-            Return New OleDbDataReader(Build().ExecuteReader(behavior))
+            Dim c = Build()
+            Return New OleDbDataReader(c.ExecuteReader(behavior), c)
         End Function
         Public Shadows Function ExecuteReader() As OleDbDataReader
             Return CType(ExecuteDbDataReader(CommandBehavior.Default), OleDbDataReader)
@@ -360,11 +361,13 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataReader
         Inherits DbDataReader
         Private ReadOnly r As SqliteDataReader
+        Private ReadOnly cmd As SqliteCommand
         Private Shared ReadOnly JetTypes As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase) From {
             {"SHORT", GetType(Short)}, {"SINGLE", GetType(Single)}, {"BYTE", GetType(Byte)}, {"LONGBINARY", GetType(Byte())}}
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
+        Friend Sub New(ByVal reader As SqliteDataReader, ByVal command As SqliteCommand)
             r = reader
+            cmd = command
         End Sub
         Private Function JetType(ByVal i As Integer) As Type
             Dim t As Type = Nothing
@@ -492,6 +495,7 @@ Namespace Global.System.Data.OleDb
         End Function
         Public Overrides Sub Close()
             r.Close()
+            cmd.Dispose()
         End Sub
         Public Overrides Function GetEnumerator() As IEnumerator
             Return New DbEnumerator(Me)

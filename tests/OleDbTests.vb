@@ -83,17 +83,22 @@ Public Class OleDbTests
     End Sub
 
     <Fact>
-    Public Sub SerialGetUpdNumbersThroughADODB()
+    Public Sub SerialAndTokenNumbersThroughADODB()
         MsgBoxes.Start()
         Dim cnn = NewDb()
         RunSQLcmdOL(cnn, "create table SERIAL (SL_NAME text(20), SL_No long, sl_Reset_value long, Entry_No long, Vchr_len integer, Description text(50), PREFIX text(10), SUFFIX text(10), dummyval integer)")
+        RunSQLcmdOL(cnn, "insert into SERIAL (SL_NAME,SL_No,Entry_No,Vchr_len,PREFIX) values ('REC_NO',1,1,4,'R')")
+        RunSQLcmdOL(cnn, "create table Token_Serial (Token_Type short, Token_date datetime, Token_No long)")
         G_ProviderType = "ACCESS"
         Dim t1 As Long, t2 As Long
-        Assert.Equal("0001", SerialGetUpd("SERIAL", "REC_NO", True, 1, t1))
-        Assert.Equal("0002", SerialGetUpd("SERIAL", "rec_no", True, 1, t2))
+        Assert.Equal("R0001", SerialGetUpd("SERIAL", "REC_NO", True, 1, t1))
+        Assert.Equal("R0002", SerialGetUpd("SERIAL", "rec_no", True, 1, t2))
         Assert.Equal(2, t2)
         SerialReset("SERIAL", "REC_NO", t2)
-        Assert.Equal("0002", SerialGetUpd("SERIAL", "REC_NO", False))
-        Assert.Equal("new Field ", MsgBoxes.Said.Single())
+        Assert.Equal("R0002", SerialGetUpd("SERIAL", "REC_NO", False))
+        Assert.Equal(1, GetNextToken(#12/15/2026#, 1))
+        Assert.Equal(2, GetNextToken(#12/15/2026#, 1))
+        Assert.Equal(1, GetNextToken(#12/16/2026#, 1))
+        Assert.Empty(MsgBoxes.Said)
     End Sub
 End Class
