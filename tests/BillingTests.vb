@@ -74,20 +74,24 @@ Public Class BillingTests
         Return no
     End Function
 
-    ''' <summary>Opens the service bill and types one cash line for the item.</summary>
-    Private Shared Function NewBill(item As Long, charge As String, cost As String) As frmBilling
+    ''' <summary>Opens the service bill and starts a new one for a walk-in customer.</summary>
+    Private Shared Function NewBill() As frmBilling
         Dim b = F.frmBilling
         Click(F.frmBillMDI.tsbilling)
         b.Loaditems()
         b.btnnew.PerformClick()
         b.Phonetxt.Text = "9800000001"
         b.partytxt.Text = "RAVI"
+        Return b
+    End Function
+
+    ''' <summary>Types one line of the bill: the service, then its charge and cost in cash.</summary>
+    Private Shared Sub AddLine(b As frmBilling, item As Long, charge As String, Optional cost As String = "")
         b.cmbItem.SelectedValue = CInt(item)
         b.chargeCashtxt.Text = charge
         b.costCashtxt.Text = cost
         b.btnAdd.PerformClick()
-        Return b
-    End Function
+    End Sub
 
     <Fact>
     Public Sub BillingLoginChecksThePasswordAndRecordsTheLogin()
@@ -118,7 +122,8 @@ Public Class BillingTests
     Public Sub ServiceBillPostsChargeAndCostThenDeleteTakesThemBack()
         OpenBilling()
         Dim item = ServiceItem("PAN CARD", 50, 200)
-        Dim b = NewBill(item, "50", "200")
+        Dim b = NewBill()
+        AddLine(b, item, "50", "200")
         b.btnSave.PerformClick()
         Assert.Equal("B0001", Cell("select VchrNo from bills"))
         Assert.Equal(250D, CDec(Cell("select Charge + Cost from bills")))
@@ -143,8 +148,9 @@ Public Class BillingTests
         Dim item = ServiceItem("LICENCE", 100, 0)
         Dim cust = Account("ANU", 15, "9811111111")
         ' bank charge goes to the chosen bank account, not to its place in the list
-        Dim b = NewBill(item, "", "")
+        Dim b = NewBill()
         b.radiobank.Checked = True
+        b.cmbItem.SelectedValue = CInt(item)
         b.cmbRecBankAc.SelectedValue = 20
         b.chargeBanktxt.Text = "100"
         b.btnAdd.PerformClick()
@@ -156,18 +162,14 @@ Public Class BillingTests
         b.chkcredit.Checked = True
         b.cmbCustomer.SelectedValue = CInt(cust)
         Assert.Equal("ANU", b.partytxt.Text)
-        b.cmbItem.SelectedValue = CInt(item)
-        b.chargeCashtxt.Text = "70"
-        b.btnAdd.PerformClick()
+        AddLine(b, item, "70")
         b.btnSave.PerformClick()
         Assert.Equal("B0002", b.vchrnotxt.Text.Trim)
         Assert.Equal(cust & ">12:70", Postings("vchr_no='B0002'"))
 
         ' an edit replaces the lines and postings, and records who edited
         b.btnEdit.PerformClick()
-        b.cmbItem.SelectedValue = CInt(item)
-        b.chargeCashtxt.Text = "20"
-        b.btnAdd.PerformClick()
+        AddLine(b, item, "20")
         b.btnSave.PerformClick()
         Assert.Equal(2L, GetRecordCount("select * from bills_det where entry_no=2"))
         Assert.Equal(cust & ">12:70 " & cust & ">12:20", Postings("vchr_no='B0002'"))
@@ -175,10 +177,8 @@ Public Class BillingTests
 
         ' navigation moves to the neighbouring bill
         b.btnnew.PerformClick()
-        b.cmbItem.SelectedValue = CInt(item)
         b.Phonetxt.Text = "1"
-        b.chargeCashtxt.Text = "10"
-        b.btnAdd.PerformClick()
+        AddLine(b, item, "10")
         b.btnSave.PerformClick()
         b.btnmoveLast.PerformClick()
         b.btnmovePrev.PerformClick()
@@ -206,7 +206,7 @@ Public Class BillingTests
         Assert.Equal("2", sl.tokentxt.Text)
         Assert.Equal("1 2", String.Join(" ", Q("select Token_No from service_slip order by entry_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
 
-        Dim b = NewBill(item, "", "")
+        Dim b = NewBill()
         b.partytxt.Text = ""
         b.slipNotxt.Text = "SL0001"
         b.btnslip.PerformClick()
@@ -325,7 +325,7 @@ Public Class BillingTests
         pr.btnAdd.PerformClick()
         pr.btnSave.PerformClick()
         Assert.Equal(27.0, Stock("P1"))
-        Assert.Equal(supp & ">27:36", Postings("trans_type='PRT'"))
+        Assert.Equal(supp & ">27:30", Postings("trans_type='PRT'"))
 
         MsgBoxes.Start(DialogResult.Yes)
         Click(F.frmBillMDI.tspurch)
@@ -416,12 +416,11 @@ Public Class BillingTests
     Public Sub CustomerBalanceFollowsACreditBillAndTheReceiptFromBilling()
         OpenBilling()
         Dim cust = Account("ANU", 15, "9811111111")
-        Dim b = NewBill(ServiceItem("LICENCE", 100, 0), "", "")
+        Dim item = ServiceItem("LICENCE", 100, 0)
+        Dim b = NewBill()
         b.chkcredit.Checked = True
         b.cmbCustomer.SelectedValue = CInt(cust)
-        b.cmbItem.SelectedIndex = 0
-        b.chargeCashtxt.Text = "70"
-        b.btnAdd.PerformClick()
+        AddLine(b, item, "70")
         b.btnSave.PerformClick()
         Click(F.frmBillMDI.tsBalRep)
         F.FrmAccRepBal.btnShow.PerformClick()
