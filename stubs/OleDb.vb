@@ -357,13 +357,15 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
-    ''' <summary>Reads SQLite rows; the Jet type names SQLite's own table lacks get their .NET types here.</summary>
+    ''' <summary>Reads SQLite rows, giving each column the .NET type Jet gives its type name (LONG, INTEGER and AUTOINCREMENT Int32, SHORT Int16, SINGLE Single, BYTE Byte).</summary>
     Public Class OleDbDataReader
         Inherits DbDataReader
         Private ReadOnly r As SqliteDataReader
         Private ReadOnly cmd As SqliteCommand
         Private Shared ReadOnly JetTypes As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase) From {
-            {"SHORT", GetType(Short)}, {"SINGLE", GetType(Single)}, {"BYTE", GetType(Byte)}, {"LONGBINARY", GetType(Byte())}}
+            {"SHORT", GetType(Short)}, {"SMALLINT", GetType(Short)}, {"SINGLE", GetType(Single)}, {"REAL", GetType(Single)},
+            {"BYTE", GetType(Byte)}, {"LONGBINARY", GetType(Byte())}, {"LONG", GetType(Integer)}, {"INTEGER", GetType(Integer)},
+            {"INT", GetType(Integer)}, {"COUNTER", GetType(Integer)}, {"AUTOINCREMENT", GetType(Integer)}}
 
         Friend Sub New(ByVal reader As SqliteDataReader, ByVal command As SqliteCommand)
             r = reader
@@ -379,7 +381,7 @@ Namespace Global.System.Data.OleDb
         End Function
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
             Dim v = r.GetValue(ordinal), t = JetType(ordinal)
-            If t Is Nothing OrElse IsDBNull(v) OrElse t Is GetType(Byte()) Then Return v
+            If t Is Nothing OrElse Convert.IsDBNull(v) OrElse t Is GetType(Byte()) Then Return v
             Return Convert.ChangeType(v, t, CultureInfo.InvariantCulture)
         End Function
         Public Overrides Function GetValues(ByVal values() As Object) As Integer
