@@ -34,6 +34,7 @@ Public Module MsgBoxes
             Said.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
             Dim buttons = CType(f.GetType().GetField("buttons", flags).GetValue(f), Button())
             f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), buttons.First(Function(b) b IsNot Nothing).DialogResult)
+            f.Close()
         Next
     End Sub
 End Module

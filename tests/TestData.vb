@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Data.OleDb
 
 ''' <summary>
 ''' Gives each test a fresh copy of the data files shipped with the program and opens them as the
@@ -8,7 +7,7 @@ Imports System.Data.OleDb
 Public Module TestData
     ''' <summary>The shipped files are made by the program's build, in its own output folder.</summary>
     Private Function ShippedFolder() As String
-        Dim bin = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
+        Dim bin = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location)
         Return Path.GetFullPath(Path.Combine(bin, "..", "..", "..", "src", "bin", Path.GetFileName(bin)))
     End Function
 
@@ -28,7 +27,7 @@ Public Module TestData
 
     ''' <summary>Opens cnnConnect on functions.dll as Frmmain.Load does.</summary>
     Public Sub OpenConnectDb()
-        cnnConnect = New OleDbConnection("Provider = MICROSOFT.JET.OLEDB.4.0;; jet oledb:database password='<DB_PASSWORD>'; data source = " & G_AppFolder & "\functions.dll")
+        cnnConnect.ConnectionString = ("Provider = MICROSOFT.JET.OLEDB.4.0;; jet oledb:database password='<DB_PASSWORD>'; data source = " & G_AppFolder & "\functions.dll")
         cnnConnect.Open()
     End Sub
 
