@@ -1679,7 +1679,7 @@ L0:
         End If
 
         Dim BackupName As String
-        Dim applicationPath As String = G_AppPath.Replace("\", "-")
+        Dim applicationPath As String = G_AppPath.Replace("\", "-").Replace("/", "-")
         applicationPath = applicationPath.Replace(":", "-")
         Dim DayFolder As String = Format(TodaysDt, "ddd-") & applicationPath
 
@@ -1877,7 +1877,7 @@ L0:
         End Try
     End Function
     Public Function CreateMDBDao(ByVal filename As Object) As Boolean
-        Dim dbeng As DAO.Workspace
+        Dim dbeng As DAO.Workspace = New DAO.DBEngine().Workspaces(0)
         Try
             dbeng.CreateDatabase(filename, ";LANGID=0x0409;CP=1252;COUNTRY=0")
             If My.Computer.FileSystem.FileExists(filename) Then

@@ -144,12 +144,13 @@ Namespace Global.ADODB
         End Sub
         Public Sub Update()
             Dim row = Current
-            Dim cols = Table.Columns.Cast(Of DataColumn).Where(Function(c) row.RowState = DataRowState.Added OrElse Not Equals(row(c, DataRowVersion.Original), row(c))).ToList()
-            If cols.Count = 0 Then Return
+            ' A new row takes the columns set (the others keep their defaults); a stored row the columns changed.
+            Dim cols = Table.Columns.Cast(Of DataColumn).Where(Function(c) If(row.RowState = DataRowState.Added, Not Convert.IsDBNull(row(c)), Not Equals(row(c, DataRowVersion.Original), row(c)))).ToList()
+            If cols.Count = 0 AndAlso row.RowState <> DataRowState.Added Then Return
             Dim tableName = Regex.Match(source, "\bfrom\s+(\[[^\]]+\]|\w+)", RegexOptions.IgnoreCase).Groups(1).Value
             Dim sql As String
             If rowIds(pos) Is Nothing Then
-                sql = "insert into " & tableName & " (" & String.Join(",", cols.Select(Function(c) "[" & c.ColumnName & "]")) & ") values (" & String.Join(",", cols.Select(Function(c) "?")) & ")"
+                sql = If(cols.Count = 0, "insert into " & tableName & " default values", "insert into " & tableName & " (" & String.Join(",", cols.Select(Function(c) "[" & c.ColumnName & "]")) & ") values (" & String.Join(",", cols.Select(Function(c) "?")) & ")")
             Else
                 sql = "update " & tableName & " set " & String.Join(",", cols.Select(Function(c) "[" & c.ColumnName & "]=?")) & " where rowid=?"
             End If
