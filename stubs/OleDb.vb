@@ -328,9 +328,10 @@ Namespace Global.System.Data.OleDb
         Private Function Build() As SqliteCommand
             If conn Is Nothing OrElse conn.State <> ConnectionState.Open Then Throw New InvalidOperationException("ExecuteReader requires an open and available Connection.")
             Dim c = conn.Inner.CreateCommand()
-            c.CommandText = JetSql.Translate(CommandText)
+            Dim placeholders As Integer
+            c.CommandText = JetSql.Translate(CommandText, placeholders)
             If trans IsNot Nothing Then c.Transaction = trans.Inner
-            For i = 0 To params.Count - 1
+            For i = 0 To Math.Min(params.Count, placeholders) - 1
                 c.Parameters.Add(New SqliteParameter("@p" & i, JetSql.ToDb(params(i).Value)))
             Next
             Return c
@@ -618,17 +619,19 @@ Namespace Global.System.Data.OleDb
         Private Shared ReadOnly AlterAlter As New Regex("^\s*alter\s+table\s+\S+\s+alter\s+", RegexOptions.IgnoreCase)
         Private Shared ReadOnly Between As New Regex("\bbetween\s+(-?\d+(?:\.\d+)?)\s+and\s+(-?\d+(?:\.\d+)?)", RegexOptions.IgnoreCase)
 
-        Public Shared Function Translate(ByVal sql As String) As String
+        Public Shared Function Translate(ByVal sql As String, Optional ByRef n As Integer = 0) As String
             sql = If(sql, "").Trim().TrimEnd(";"c).Trim()
             ' Literal strings are kept as they are; only the parts between them are changed.
             Dim parts = Literal.Split(sql)
-            Dim n = 0
+            n = 0
             For i = 0 To parts.Length - 1 Step 2
                 Dim s = DateLit.Replace(parts(i), Function(m) "'" & JetDate(m.Groups(1).Value).ToString(DateForm, CultureInfo.InvariantCulture) & "'")
+                Dim k = n
                 s = Regex.Replace(s, "\?", Function(m)
-                                               n += 1
-                                               Return "@p" & (n - 1)
+                                               k += 1
+                                               Return "@p" & (k - 1)
                                            End Function)
+                n = k
                 s = Between.Replace(s, Function(m) If(Val(m.Groups(1).Value) > Val(m.Groups(2).Value), "between " & m.Groups(2).Value & " and " & m.Groups(1).Value, m.Value))
                 parts(i) = s
             Next
