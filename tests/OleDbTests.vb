@@ -38,6 +38,8 @@ Public Class OleDbTests
                 Assert.Equal(GetType(Date), dt.Columns("log_date").DataType)
                 Assert.Equal(GetType(Boolean), dt.Columns("active").DataType)
                 Assert.Equal(#12/14/2026 10:30:00 AM#, dt.Rows(0)("log_date"))
+                Dim fn = GetDatatable("select str(month(log_date)) as m, iif(active,'Y','') as y from user_logins where user_id='a'", cnn).Rows(0)
+                Assert.Equal(" 12Y", fn("m") & fn("y"))
                 Dim top = GetDatatable("select top 1 user_id from user_logins order by log_date desc", cnn)
                 Assert.Equal(1, top.Rows.Count)
                 Assert.Equal("b", top.Rows(0)(0))
