@@ -99,23 +99,23 @@ Partial Public Class frmBilling
         dgEntry.Columns("item_name").Width = 200
         dgEntry.Columns("Qty").Width = 50
         dgEntry.Columns("sl_no").Width = 50
-        dgEntry.Columns("notes").Width = 150
+        dgEntry.Columns("Notes").Width = 150
 
         dgEntry.Columns("sl_no").HeaderText = "SL#"
 
         dgEntry.Columns("Qty").DefaultCellStyle.Format = Amountformat
-        dgEntry.Columns("Charge_cash").DefaultCellStyle.Format = Amountformat
-        dgEntry.Columns("Charge_bank").DefaultCellStyle.Format = Amountformat
-        dgEntry.Columns("Cost_cash").DefaultCellStyle.Format = Amountformat
-        dgEntry.Columns("Cost_bank").DefaultCellStyle.Format = Amountformat
+        dgEntry.Columns("Charge_Cash").DefaultCellStyle.Format = Amountformat
+        dgEntry.Columns("Charge_Bank").DefaultCellStyle.Format = Amountformat
+        dgEntry.Columns("Cost_Cash").DefaultCellStyle.Format = Amountformat
+        dgEntry.Columns("Cost_Bank").DefaultCellStyle.Format = Amountformat
 
         dgEntry.Columns("Qty").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         dgEntry.Columns("Charge_Cash").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         dgEntry.Columns("Cost_Cash").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        dgEntry.Columns("Charge_bank").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        dgEntry.Columns("Cost_bank").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        dgEntry.Columns("Charge_Bank").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        dgEntry.Columns("Cost_Bank").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-        dgEntry.Columns("qty").Visible = False
+        dgEntry.Columns("Qty").Visible = False
 
         Dim btnEditColumn As New DataGridViewImageColumn
         btnEditColumn.HeaderText = "Edit"
@@ -159,13 +159,13 @@ Partial Public Class frmBilling
         dgList.Columns("Charge").Width = 70
         dgList.Columns("Charge").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Charge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        dgList.Columns("cost").Width = 70
-        dgList.Columns("cost").DefaultCellStyle.Format = Amountformat
-        dgList.Columns("cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgList.Columns("Cost").Width = 70
+        dgList.Columns("Cost").DefaultCellStyle.Format = Amountformat
+        dgList.Columns("Cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Me.Cursor = Cursors.Default
     End Sub
 

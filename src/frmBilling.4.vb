@@ -220,7 +220,7 @@ Partial Public Class frmBilling
         Try
             If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If ActionFlag <> "" Then Exit Sub
-            Dim TnoStr As String = dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString
+            Dim TnoStr As String = dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString
             If Isemptyol(TnoStr) Then Exit Sub
             CheckNload(TnoStr)
         Catch ex As Exception

@@ -87,6 +87,7 @@ Public Class BillingTests
 
     ''' <summary>Types one line of the bill: the service, then its charge and cost in cash.</summary>
     Private Shared Sub AddLine(b As frmBilling, item As Long, charge As String, Optional cost As String = "")
+        MsgBoxes.Start(DialogResult.Yes, DialogResult.Yes)
         b.cmbItem.SelectedValue = CInt(item)
         b.chargeCashtxt.Text = charge
         b.costCashtxt.Text = cost
