@@ -52,7 +52,7 @@ Public Class frmServSlip
         dgList.Columns("Entry_date").HeaderText = "Date"
         dgList.Columns("Token_No").HeaderText = "Token"
         dgList.Columns("Status_mess").HeaderText = "Status"
-        dgList.Columns("Entry_no").Visible = False
+        dgList.Columns("Entry_No").Visible = False
         dgList.ReadOnly = True
     End Sub
 
@@ -213,7 +213,7 @@ Public Class frmServSlip
     Private Sub dgList_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgList.CellClick
         If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
         If ActionFlag <> "" Then Exit Sub
-        CheckNload(dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString)
+        CheckNload(dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString)
     End Sub
 
     Public Function CheckNload(ENoStr As String) As Boolean
