@@ -144,16 +144,16 @@ Public Class frmAEPS
         DsMaster.Tables.Clear()
         DA.Fill(DsMaster)
         dgList.DataSource = DsMaster.Tables(0)
-        dgList.Columns("entry_date").HeaderText = "Date"
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
-        dgList.Columns("Voucher_No").Width = 55
+        dgList.Columns("Entry_Date").HeaderText = "Date"
+        dgList.Columns("voucher_no").HeaderText = "Vchr No"
+        dgList.Columns("voucher_no").Width = 55
         dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        dgList.Columns("Charge").DefaultCellStyle.Format = Amountformat
-        dgList.Columns("Charge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        dgList.Columns("pkey").Visible = False
+        dgList.Columns("charge").DefaultCellStyle.Format = Amountformat
+        dgList.Columns("charge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgList.Columns("Pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_No").Visible = False
 
         Me.Cursor = Cursors.Default
 

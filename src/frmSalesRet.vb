@@ -109,11 +109,11 @@ Public Class frmSalesRet
             dgEntry.Columns("Quantity").DefaultCellStyle.Format = "#0.00"
             dgEntry.Columns("Quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-            dgEntry.Columns("unit").Width = dgEntry.Width * 0.07
+            dgEntry.Columns("Unit").Width = dgEntry.Width * 0.07
 
-            dgEntry.Columns("rate").Width = dgEntry.Width * 0.1
-            dgEntry.Columns("rate").DefaultCellStyle.Format = Rateformat
-            dgEntry.Columns("rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            dgEntry.Columns("Rate").Width = dgEntry.Width * 0.1
+            dgEntry.Columns("Rate").DefaultCellStyle.Format = Rateformat
+            dgEntry.Columns("Rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
 
             dgEntry.Columns("Amount").Width = dgEntry.Width * 0.11
@@ -193,12 +193,12 @@ Public Class frmSalesRet
 
         dgList.DataSource = DsMaster.Tables(0)
 
-        dgList.Columns("entry_date").HeaderText = "Vch Date"
+        dgList.Columns("Entry_Date").HeaderText = "Vch Date"
         dgList.Columns("customer").Width = dgList.Width * 0.6
 
-        dgList.Columns("Amount").Width = dgList.Width * 0.3
-        dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
-        dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgList.Columns("amount").Width = dgList.Width * 0.3
+        dgList.Columns("amount").DefaultCellStyle.Format = Amountformat
+        dgList.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
@@ -681,7 +681,7 @@ Public Class frmSalesRet
             End If
 
             Dim mEno As String, vData As String
-            vData = dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString
+            vData = dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString
             If Isempty(vData) Then Exit Sub
             mEno = vData
 

@@ -72,7 +72,7 @@ Public Class frmServItems
         DA.Fill(DsMaster)
 
         dgEntry.DataSource = DsMaster.Tables(0)
-        dgEntry.Columns("Item_Name").Width = 250
+        dgEntry.Columns("item_name").Width = 250
 
         dgEntry.Columns("charge").DefaultCellStyle.Format = "##,##0"
         dgEntry.Columns("cost").DefaultCellStyle.Format = "##,##0"
@@ -81,8 +81,8 @@ Public Class frmServItems
         dgEntry.Columns("cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         dgEntry.ReadOnly = True
-        dgEntry.Columns("charge_accno").Visible = False
-        dgEntry.Columns("cost_accno").Visible = False
+        dgEntry.Columns("Charge_AccNo").Visible = False
+        dgEntry.Columns("Cost_AccNo").Visible = False
 
         Dim btnEdit As New DataGridViewButtonColumn()
         ' Inserted at 4 and 5, after Item_id to Cost; the hidden account columns come after them.
@@ -188,7 +188,7 @@ Public Class frmServItems
             Try
                 ' The id is read first because LoadRecords below rebinds the grid and moves the
                 ' current row.
-                Dim currid As String = dgEntry.CurrentRow.Cells("item_id").Value.ToString
+                Dim currid As String = dgEntry.CurrentRow.Cells("Item_id").Value.ToString
                 If Isemptyol(currid) Then Exit Sub
                 If dgEntry.Columns(e.ColumnIndex).Name = "btnDelRec" Then
                     ' Deletion works on freshly loaded rows, found again by id.

@@ -45,10 +45,10 @@ Public Class frmStockAdj
         If isformloading Then Exit Sub
         Dim mstr As String = Replace(searchtxt.Text, "'", "''")
         dgList.Columns.Clear()
-        dgList.DataSource = GetDatatable("Select Voucher_No,Entry_date,notes,Entry_no from Inventory_Master where trans_type like '" & TransType & "'" &
-                                         IIf(Isempty(mstr), "", " and (Voucher_No like '%" & mstr & "%' or notes like '%" & mstr & "%')") & " order by Entry_no desc", cnnAcc)
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
-        dgList.Columns("Entry_date").HeaderText = "Date"
+        dgList.DataSource = GetDatatable("Select Voucher_no,Entry_Date,notes,Entry_no from Inventory_Master where trans_type like '" & TransType & "'" &
+                                         IIf(Isempty(mstr), "", " and (Voucher_no like '%" & mstr & "%' or notes like '%" & mstr & "%')") & " order by Entry_no desc", cnnAcc)
+        dgList.Columns("Voucher_no").HeaderText = "Vchr No"
+        dgList.Columns("Entry_Date").HeaderText = "Date"
         dgList.Columns("Entry_no").Visible = False
     End Sub
 

@@ -106,10 +106,10 @@ Public Class frmpurchret
             dgEntry.Columns("Quantity").Width = dgEntry.Width * 0.07
             dgEntry.Columns("Quantity").DefaultCellStyle.Format = "#0.00"
             dgEntry.Columns("Quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            dgEntry.Columns("unit").Width = dgEntry.Width * 0.07
-            dgEntry.Columns("rate").Width = dgEntry.Width * 0.1
-            dgEntry.Columns("rate").DefaultCellStyle.Format = Rateformat
-            dgEntry.Columns("rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            dgEntry.Columns("Unit").Width = dgEntry.Width * 0.07
+            dgEntry.Columns("Rate").Width = dgEntry.Width * 0.1
+            dgEntry.Columns("Rate").DefaultCellStyle.Format = Rateformat
+            dgEntry.Columns("Rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             dgEntry.Columns("Amount").Width = dgEntry.Width * 0.11
             dgEntry.Columns("Amount").DefaultCellStyle.Format = Amountformat
             dgEntry.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -170,11 +170,11 @@ Public Class frmpurchret
 
         dgList.DataSource = DsMaster.Tables(0)
         dgList.Columns("supp_name").HeaderText = "Supplier"
-        dgList.Columns("entry_date").HeaderText = "Vch Date"
+        dgList.Columns("Entry_Date").HeaderText = "Vch Date"
         dgList.Columns("supp_name").Width = dgList.Width * 0.6
-        dgList.Columns("Amount").Width = dgList.Width * 0.3
-        dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
-        dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgList.Columns("amount").Width = dgList.Width * 0.3
+        dgList.Columns("amount").DefaultCellStyle.Format = Amountformat
+        dgList.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
     End Sub
@@ -654,7 +654,7 @@ Public Class frmpurchret
         Try
             If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If ActionFlag <> "" Then Exit Sub
-            Dim pentryNo As String = dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString
+            Dim pentryNo As String = dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString
             If Isempty(pentryNo) Then Exit Sub
             CheckNload(pentryNo)
         Catch ex As Exception

@@ -126,10 +126,10 @@ Partial Public Class frmsales
                     dgEntry.Columns("Quantity").DefaultCellStyle.Format = "#0.00"
                     dgEntry.Columns("Quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-                    dgEntry.Columns("unit").Width = dgEntry.Width * 0.07
-                    dgEntry.Columns("rate").Width = dgEntry.Width * 0.1
-                    dgEntry.Columns("rate").DefaultCellStyle.Format = Rateformat
-                    dgEntry.Columns("rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    dgEntry.Columns("Unit").Width = dgEntry.Width * 0.07
+                    dgEntry.Columns("Rate").Width = dgEntry.Width * 0.1
+                    dgEntry.Columns("Rate").DefaultCellStyle.Format = Rateformat
+                    dgEntry.Columns("Rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
                     dgEntry.Columns("Amount").Width = dgEntry.Width * 0.11
                     dgEntry.Columns("Amount").DefaultCellStyle.Format = Amountformat
@@ -201,11 +201,11 @@ Partial Public Class frmsales
         DsMaster.Tables.Clear()
         DA.Fill(DsMaster)
         dgList.DataSource = DsMaster.Tables(0)
-        dgList.Columns("entry_date").HeaderText = "Vch Date"
+        dgList.Columns("Entry_Date").HeaderText = "Vch Date"
         dgList.Columns("customer").Width = dgList.Width * 0.6
-        dgList.Columns("Amount").Width = dgList.Width * 0.3
-        dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
-        dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgList.Columns("amount").Width = dgList.Width * 0.3
+        dgList.Columns("amount").DefaultCellStyle.Format = Amountformat
+        dgList.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         ' pkey stays in the data source but is not shown to the user.
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
