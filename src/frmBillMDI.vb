@@ -134,8 +134,8 @@ Public Class frmBillMDI
             frmBillLogin.Show()
             Exit Sub
         End If
-        frmsales.Show()
         frmsales.MdiParent = Me
+        frmsales.Show()
         frmsales.BringToFront()
     End Sub
 
@@ -144,8 +144,8 @@ Public Class frmBillMDI
             frmBillLogin.Show()
             Exit Sub
         End If
-        frmSalesRet.Show()
         frmSalesRet.MdiParent = Me
+        frmSalesRet.Show()
         frmSalesRet.BringToFront()
     End Sub
 
