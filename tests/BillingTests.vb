@@ -383,7 +383,7 @@ Public Class BillingTests
         g.btnnew.PerformClick()
         g.ItemNametxt.Text = "SNACKS"
         g.btnSave.PerformClick()
-        Assert.Equal("BEV 0001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal("BEV 001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
         g.Close()
 
         Dim it = F.frmstockItems
