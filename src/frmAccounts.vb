@@ -281,6 +281,7 @@ Public Class frmAccounts
 					phonetxt.Text = StrDBNotEmpty(drow("phone"))
 					phone2txt.Text = StrDBNotEmpty(drow("phone2"))
 					RegNotxt.Text = StrDBNotEmpty(drow("reg_No"))
+					chkInactive.Checked = drow("Inactive") = True
 					ActionFlag = "EDIT"
 					Panelentry.Enabled = True
 					btnSave.Enabled = True

@@ -93,7 +93,7 @@ Public Class frmDashBoard
                 icheck = dtsourc.Select("grp_name='" & dr("grp_name") & "' and MName=" & dr("MName"))
                 If icheck.Length > 0 Then
                     With icheck(0)
-                        .Item("Total") += dr("Total")
+                        .Item("Total") -= dr("Total")
                     End With
 
                 End If
@@ -113,17 +113,19 @@ Public Class frmDashBoard
                 icheck = dtsourc.Select("grp_name='" & dr("grp_name") & "' and MName=" & dr("MName"))
                 If icheck.Length > 0 Then
                     With icheck(0)
-                        .Item("Total") += dr("Total")
+                        .Item("Total") -= dr("Total")
                     End With
 
                 End If
             Next
-            ' Removes the two designer series; the cross-table binding creates one series per
-            ' grp_name value.
+            ' Removes the two designer series; one series per grp_name value is added below.
             chartyear.Series.Clear()
-            Dim dv As DataView = New DataView(dtsourc)
-
-            chartyear.DataBindCrossTable(dv, "grp_name", "chName", "Total", "")
+            For Each g As String In {"INCOME", "EXPENSE"}
+                Dim sr As Series = chartyear.Series.Add(g)
+                For Each r As DataRow In dtsourc.Select("grp_name='" & g & "'", "MName")
+                    sr.Points.Add(New DataPoint(CDbl(r("MName")), CDbl(r("Total"))) With {.AxisLabel = r("chName")})
+                Next
+            Next
             If chartyear.Series.Count > 0 Then
                 chartyear.Series(0).Color = Color.Green
                 chartyear.Series(0).BackGradientStyle = DataVisualization.Charting.GradientStyle.TopBottom

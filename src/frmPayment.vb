@@ -64,7 +64,6 @@ Public Class frmPayment
 
         SetControls()
         isStartup = False
-        AddHandler doctoprint.PrintPage, AddressOf document_PrintPage
     End Sub
     Sub LoadList(ByVal isComboLoad As Boolean)
         Dim mquery As String
@@ -674,7 +673,7 @@ Err_:
     End Sub
 
     Private Sub btnmoveprev_Click(sender As System.Object, e As System.EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select  entry_no from " + TableMaster + " where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select max(entry_no) as Entry_no from " + TableMaster + " where entry_no < " & Val(txtEntryNo.Text))
     End Sub
 
     Private Sub btnmovenext_Click(sender As System.Object, e As System.EventArgs) Handles btnmoveNext.Click

@@ -83,7 +83,6 @@ Public Class frmReceipt
         isformloading = False
         SetControls()
         isStartup = False
-        AddHandler doctoprint.PrintPage, AddressOf document_PrintPage
     End Sub
     Sub LoadList()
         Cursor = Cursors.WaitCursor
@@ -683,6 +682,7 @@ errorout:
                 cmbpaytype.SelectedIndex = 1
                 cmbpaytype.Enabled = False
             Else
+                cmbpaytype.Enabled = True
                 cmbpaytype.SelectedIndex = 0
             End If
             picWA.Enabled = False
@@ -695,7 +695,7 @@ errorout:
         NavigateTo("Select max(entry_no) as Entry_no from Receipts")
     End Sub
     Private Sub btnmoveprev_Click(sender As Object, e As EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select  entry_no from Receipts where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select max(entry_no) as Entry_no from Receipts where entry_no < " & Val(txtEntryNo.Text))
     End Sub
     Private Sub btnmovenext_Click(sender As Object, e As EventArgs) Handles btnmoveNext.Click
         NavigateTo("Select  entry_no from Receipts where entry_no > " & Val(txtEntryNo.Text))
@@ -1002,7 +1002,7 @@ ProcPre:
         cmbAccount.SelectedIndex = -1
     End Sub
     Private Sub cmbpaytype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbpaytype.SelectedIndexChanged
-        DGInv.Visible = False
+        DGInv.Visible = cmbpaytype.SelectedIndex = 1
         lbldisc.Visible = cmbpaytype.SelectedIndex = 1
         disctxt.Visible = cmbpaytype.SelectedIndex = 1
         lblinvtot.Visible = cmbpaytype.SelectedIndex = 1
