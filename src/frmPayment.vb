@@ -387,6 +387,7 @@ Save1:
                     End If
                 End Try
             Case "DELETE"
+                Tag = BackColor
                 Me.BackColor = Color.Tomato
                 Dim resw As MsgBoxResult = MsgBox("Are you sure you want to delete ?...!", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Deleting....!")
                 If resw = MsgBoxResult.Yes Then

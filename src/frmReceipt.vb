@@ -410,6 +410,7 @@ Public Class frmReceipt
                 End Try
 
             Case "DELETE"
+                Tag = BackColor
                 BackColor = Color.Tomato
                 If MsgBox("Are you sure you want to delete ?...!", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "Deleting....!") = MsgBoxResult.Yes Then
                     transact = cnnAcc.BeginTransaction()
