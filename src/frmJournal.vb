@@ -85,7 +85,7 @@ Public Class frmJournal
         dgList.DataSource = DsMaster.Tables(0)
         dgList.ReadOnly = True
         dgList.Columns("Entry_Date").HeaderText = "Date"
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
+        dgList.Columns("Voucher_no").HeaderText = "Vchr No"
         dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("Entry_no").Visible = False
