@@ -312,7 +312,7 @@ Public Class AccountsTests
             .btnExecute.PerformClick()
         End With
         Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")))
-        Dim cnn As New OleDb.OleDbConnection
+        Dim cnn = Activator.CreateInstance(cnnAcc.GetType())
         Assert.True(OpenConfigDB(cnn))
         Dim periods = GetDatatableByConn("select YearCode,Active from Financial_Periods order by YearCode", cnn)
         cnn.Close()
