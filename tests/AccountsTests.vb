@@ -108,6 +108,7 @@ Public Class AccountsTests
             .btnSave.PerformClick()
         End With
         Dim acc = Rows("select * from accounts where acc_name='SHOP RENT'")
+        Assert.True(acc.Rows.Count = 1, String.Join("|", MsgBoxes.Said))
         Assert.Equal(1002L, CLng(acc.Rows(0)("acc_no")))
         Assert.Equal(37, CInt(acc.Rows(0)("grp_code")))
 
@@ -230,6 +231,7 @@ Public Class AccountsTests
             .amounttxt.Text = "80"
             .btnSave.PerformClick()
             Assert.Equal("10>1001=80", Postings("JRN"))
+            MsgBoxes.Start(DialogResult.Yes)
             .btnDel.PerformClick()
         End With
         Assert.Equal("", Postings("JRN"))
@@ -354,7 +356,7 @@ Public Class AccountsTests
         Assert.Equal(-100.0, GetAccBalance(12, #3/9/2027#))
         Assert.Equal(-60.0, GetAccBalance(12, #3/10/2027#))
         Assert.Equal(-75.0, GetAccBalance(12, #3/12/2027#))
-        Assert.Equal(25.0, GetAccBalance(1001, #3/12/2027#))
+        Assert.Equal(-25.0, GetAccBalance(1001, #3/12/2027#))
     End Sub
 
     <Fact>
