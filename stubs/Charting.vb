@@ -71,6 +71,10 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property Series As New SeriesCollection
         Public ReadOnly Property BorderSkin As New BorderSkin
 
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.ResizeRedraw, True)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
