@@ -45,13 +45,13 @@ Public Class FrmChequeClear
         ' receipts and payments.
         dttemp.DefaultView.Sort = "Cheque_Date"
         dgRep.DataSource = dttemp
-        dgRep.Columns("Entry_No").Visible = False
-        dgRep.Columns("Entry_date").Width = 90
-        dgRep.Columns("Entry_date").DefaultCellStyle.Format = DateFormat
-        dgRep.Columns("Entry_date").HeaderText = "Vchr Date"
-        dgRep.Columns("Cheque_date").HeaderText = "Chq Date"
-        dgRep.Columns("Voucher_No").Width = 70
-        dgRep.Columns("Acc_name").Width = 200
+        dgRep.Columns("Entry_no").Visible = False
+        dgRep.Columns("Entry_Date").Width = 90
+        dgRep.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
+        dgRep.Columns("Entry_Date").HeaderText = "Vchr Date"
+        dgRep.Columns("cheque_Date").HeaderText = "Chq Date"
+        dgRep.Columns("Voucher_no").Width = 70
+        dgRep.Columns("Acc_Name").Width = 200
         dgRep.Columns("Debit").Width = 80
         dgRep.Columns("Debit").HeaderText = "Receipt"
         dgRep.Columns("Debit").DefaultCellStyle.Format = Amountformat
@@ -83,7 +83,7 @@ Public Class FrmChequeClear
         If dgRep.Columns(e.ColumnIndex).Name.Equals("btnEdit") Then
             ' Header clicks give a row index of -1.
             If e.RowIndex < 0 Then Exit Sub
-            frmCheqStatus.EntryNo = dgRep.Item("Entry_No", e.RowIndex).Value
+            frmCheqStatus.EntryNo = dgRep.Item("Entry_no", e.RowIndex).Value
             frmCheqStatus.transtype = dgRep.Item("TramsType", e.RowIndex).Value
             frmCheqStatus.ShowDialog()
             ' Reloads so the new status shows. Under a status filter the cheque may drop off the

@@ -90,7 +90,7 @@ Public Class frmAccounts
 		dgEntry.Columns("op_balance").DefaultCellStyle.Format = Amountformat
 
 		dgEntry.Columns("pkey").Visible = False
-		dgEntry.Columns("Isvisible").Visible = False
+		dgEntry.Columns("isVisible").Visible = False
 		dgEntry.ReadOnly = True
 
 		Dim btdel As DataGridViewButtonColumn

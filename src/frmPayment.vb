@@ -82,14 +82,14 @@ Public Class frmPayment
         DsMaster.Tables.Clear()
         DA.Fill(DsMaster)
         dgList.DataSource = DsMaster.Tables(0)
-        dgList.Columns("entry_date").HeaderText = "Pay Date"
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
-        dgList.Columns("Voucher_No").Width = 55
+        dgList.Columns("Entry_Date").HeaderText = "Pay Date"
+        dgList.Columns("Voucher_no").HeaderText = "Vchr No"
+        dgList.Columns("Voucher_no").Width = 55
         dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -590,8 +590,8 @@ Save1:
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Dim dtsub As New DataTable
@@ -1034,8 +1034,8 @@ CheckLengthI:
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Me.Cursor = Cursors.Default

@@ -104,14 +104,14 @@ Public Class frmReceipt
         DsMaster.Tables.Clear()
         DA.Fill(DsMaster)
         dgList.DataSource = DsMaster.Tables(0)
-        dgList.Columns("entry_date").HeaderText = "Rec Date"
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
-        dgList.Columns("Voucher_No").Width = 55
+        dgList.Columns("Entry_Date").HeaderText = "Rec Date"
+        dgList.Columns("Voucher_no").HeaderText = "Vchr No"
+        dgList.Columns("Voucher_no").Width = 55
         dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Cursor = Cursors.Default
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
@@ -616,8 +616,8 @@ Public Class frmReceipt
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Dim drArr() As DataRow
@@ -1065,8 +1065,8 @@ ProcPre:
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Cursor = Cursors.Default

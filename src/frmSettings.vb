@@ -165,17 +165,17 @@ Public Class frmSettings
         DA.Fill(DsSerial)
         DGEntry.DataSource = DsSerial.Tables(0)
 
-        DGEntry.Columns("Set_name").ReadOnly = True
-        DGEntry.Columns("set_Options").ReadOnly = True
-        DGEntry.Columns("set_category").ReadOnly = True
+        DGEntry.Columns("set_name").ReadOnly = True
+        DGEntry.Columns("set_options").ReadOnly = True
+        DGEntry.Columns("set_Category").ReadOnly = True
         DGEntry.Columns("Description").ReadOnly = True
 
-        DGEntry.Columns("Set_name").HeaderText = "Setting Name"
-        DGEntry.Columns("Set_Value").HeaderText = "Value"
+        DGEntry.Columns("set_name").HeaderText = "Setting Name"
+        DGEntry.Columns("set_value").HeaderText = "Value"
         DGEntry.Columns("set_Category").HeaderText = "Category"
-        DGEntry.Columns("set_Options").HeaderText = "Options"
+        DGEntry.Columns("set_options").HeaderText = "Options"
 
-        DGEntry.Columns("set_Options").Width = 250
+        DGEntry.Columns("set_options").Width = 250
         DGEntry.Columns("Description").Width = 250
 
         ' pkey stays in the query for the command builder's UPDATE but is hidden from the user.

@@ -95,20 +95,20 @@ Public Class frmUserPermission
         data = Nothing
         DGEntry.DataSource = DsSerial.Tables(0)
         ' Sorted in the grid because the added rows come after the rows the query ordered.
-        DGEntry.Sort(DGEntry.Columns("screenname"), ComponentModel.ListSortDirection.Ascending)
-        DGEntry.Columns("Screenname").ReadOnly = True
-        DGEntry.Columns("Screenname").HeaderText = "Screen Name"
-        DGEntry.Columns("Screenname").Width = 200
-        DGEntry.Columns("Screenno").ReadOnly = True
-        DGEntry.Columns("Screenno").Width = 80
-        DGEntry.Columns("Screenno").HeaderText = "Screen ID"
-        DGEntry.Columns("Screenno").Visible = False
-        DGEntry.Columns("User_ID").Visible = False
+        DGEntry.Sort(DGEntry.Columns("ScreenName"), ComponentModel.ListSortDirection.Ascending)
+        DGEntry.Columns("ScreenName").ReadOnly = True
+        DGEntry.Columns("ScreenName").HeaderText = "Screen Name"
+        DGEntry.Columns("ScreenName").Width = 200
+        DGEntry.Columns("screenno").ReadOnly = True
+        DGEntry.Columns("screenno").Width = 80
+        DGEntry.Columns("screenno").HeaderText = "Screen ID"
+        DGEntry.Columns("screenno").Visible = False
+        DGEntry.Columns("User_Id").Visible = False
         DGEntry.Columns("pkey").Visible = False
         DGEntry.Columns("IsNew").HeaderText = "New"
-        DGEntry.Columns("isEdit").HeaderText = "Modify"
-        DGEntry.Columns("isDelete").HeaderText = "Delete"
-        DGEntry.Columns("isView").HeaderText = "View"
+        DGEntry.Columns("IsEdit").HeaderText = "Modify"
+        DGEntry.Columns("IsDelete").HeaderText = "Delete"
+        DGEntry.Columns("IsView").HeaderText = "View"
         DGEntry.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
     End Sub
 

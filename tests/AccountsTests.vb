@@ -18,7 +18,7 @@ Public Class AccountsTests
             fm.Close()
         Next
         TodaysDt = Now
-        Assert.True(TestData.OpenAccountsDb())
+        Assert.True(TestData.OpenAccountsDb(), String.Join("|", MsgBoxes.Said))
         MsgBoxes.Start()
         F.frmusersetup.setUserType = 1
         F.frmusersetup.Show()
