@@ -83,7 +83,6 @@ Public Class frmReceipt
         isformloading = False
         SetControls()
         isStartup = False
-        AddHandler doctoprint.PrintPage, AddressOf document_PrintPage
     End Sub
     Sub LoadList()
         Cursor = Cursors.WaitCursor
@@ -105,14 +104,14 @@ Public Class frmReceipt
         DsMaster.Tables.Clear()
         DA.Fill(DsMaster)
         dgList.DataSource = DsMaster.Tables(0)
-        dgList.Columns("entry_date").HeaderText = "Rec Date"
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
-        dgList.Columns("Voucher_No").Width = 55
+        dgList.Columns("Entry_Date").HeaderText = "Rec Date"
+        dgList.Columns("Voucher_no").HeaderText = "Vchr No"
+        dgList.Columns("Voucher_no").Width = 55
         dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Cursor = Cursors.Default
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
@@ -411,6 +410,7 @@ Public Class frmReceipt
                 End Try
 
             Case "DELETE"
+                Tag = BackColor
                 BackColor = Color.Tomato
                 If MsgBox("Are you sure you want to delete ?...!", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "Deleting....!") = MsgBoxResult.Yes Then
                     transact = cnnAcc.BeginTransaction()
@@ -616,8 +616,8 @@ Public Class frmReceipt
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Dim drArr() As DataRow
@@ -683,6 +683,7 @@ errorout:
                 cmbpaytype.SelectedIndex = 1
                 cmbpaytype.Enabled = False
             Else
+                cmbpaytype.Enabled = True
                 cmbpaytype.SelectedIndex = 0
             End If
             picWA.Enabled = False
@@ -695,7 +696,7 @@ errorout:
         NavigateTo("Select max(entry_no) as Entry_no from Receipts")
     End Sub
     Private Sub btnmoveprev_Click(sender As Object, e As EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select  entry_no from Receipts where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select max(entry_no) as Entry_no from Receipts where entry_no < " & Val(txtEntryNo.Text))
     End Sub
     Private Sub btnmovenext_Click(sender As Object, e As EventArgs) Handles btnmoveNext.Click
         NavigateTo("Select  entry_no from Receipts where entry_no > " & Val(txtEntryNo.Text))
@@ -1002,7 +1003,7 @@ ProcPre:
         cmbAccount.SelectedIndex = -1
     End Sub
     Private Sub cmbpaytype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbpaytype.SelectedIndexChanged
-        DGInv.Visible = False
+        DGInv.Visible = cmbpaytype.SelectedIndex = 1
         lbldisc.Visible = cmbpaytype.SelectedIndex = 1
         disctxt.Visible = cmbpaytype.SelectedIndex = 1
         lblinvtot.Visible = cmbpaytype.SelectedIndex = 1
@@ -1064,8 +1065,8 @@ ProcPre:
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Cursor = Cursors.Default
