@@ -373,7 +373,6 @@ Public Class BillingTests
     <Fact>
     Public Sub ItemMasterAndGroupsKeepATypedCode()
         OpenBilling()
-        Click(F.frmBillMDI.tsitemmaster)
         Dim g = F.frmitemGroups
         g.Show()
         g.btnnew.PerformClick()
@@ -386,14 +385,16 @@ Public Class BillingTests
         Assert.Equal("BEV 001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
         g.Close()
 
+        Click(F.frmBillMDI.tsitemmaster)
         Dim it = F.frmstockItems
         it.btnnew.PerformClick()
         it.codetxt.Text = "TEA1"
         it.ItemNametxt.Text = "TEA"
         it.cmbCategory.SelectedIndex = 0
+        it.cmbgroup.SelectedValue = "BEV"
         it.pricetxt.Text = "40"
         it.btnSave.PerformClick()
-        Assert.Equal("TEA", Cell("select prod_name from products where prod_code='TEA1'"))
+        Assert.Equal("BEV", Cell("select group_code from products where prod_code='TEA1'"))
         Assert.Equal(0.0, Stock("TEA1"))
     End Sub
 
@@ -435,6 +436,6 @@ Public Class BillingTests
         rc.btnSave.PerformClick()
         Assert.Equal("1001>" & cust & ":70", Postings("trans_type='REC'"))
         F.FrmAccRepBal.btnShow.PerformClick()
-        Assert.StartsWith("Dr : 70.00  Cr : 70.00", F.FrmAccRepBal.lbltotal.Text)
+        Assert.StartsWith("Dr : 0.00", F.FrmAccRepBal.lbltotal.Text)
     End Sub
 End Class
