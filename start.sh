@@ -1,8 +1,12 @@
 #!/usr/bin/env bash
-# Builds the program and starts it under the current DISPLAY.
+# Builds the program and starts it under the current DISPLAY, with the stand-in web service.
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src/BriteVo.vbproj -c Release -nologo -v q
 export MONO_IOMAP=all LANG=en_US.UTF-8 LC_ALL=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
+port=${PORTAL_PORT:-8642}
+mono stubs/PortalServer/bin/Release/PortalServer.exe "$port" src/bin/Release/functions.dll &
+trap "kill $!" EXIT
 cd src/bin/Release
-exec mono BriteVo.exe "$@"
+sed -i "s#<value>http[^<]*/connect</value>#<value>http://127.0.0.1:$port/connect</value>#" BriteVo.exe.config
+mono BriteVo.exe "$@"

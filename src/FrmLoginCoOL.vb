@@ -23,6 +23,7 @@ Public Class FrmLoginCoOL
                 Me.Cursor = Cursors.Default
                 ActiveUserOL.user_Name = "demo"
                 ActiveUserOL.userID = "demo"
+                isDemoMode = True
                 Me.LoginOk = True
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 frmmain.Show()
@@ -193,7 +194,7 @@ Public Class FrmLoginCoOL
         ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PasswordTextBox.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             e.Handled = True
-            OK.PerformClick()
+            LoginProcess()
         End If
     End Sub
     Private Sub frmLogin_FormClosed(ByVal sender As Object,
@@ -312,11 +313,11 @@ Public Class FrmLoginCoOL
         chksaveuser.Checked = False
         UsernameTextBox.Text = "demo"
         PasswordTextBox.Text = "demo"
-        OK.PerformClick()
+        LoginProcess()
     End Sub
 
     Private Sub Buttonreg_Click(sender As Object, e As EventArgs) Handles Buttonreg.Click
-        System.Diagnostics.Process.Start("http://bit.ly/3FGqdhq")
+        System.Diagnostics.Process.Start("xdg-open", """http://bit.ly/3FGqdhq""")
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -326,30 +327,30 @@ Public Class FrmLoginCoOL
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        System.Diagnostics.Process.Start("https://www.deskvendor.example/pricing-details/")
+        System.Diagnostics.Process.Start("xdg-open", """https://www.deskvendor.example/pricing-details/""")
     End Sub
 
     Private Sub bloglbl_Click(sender As Object, e As EventArgs) Handles bloglbl.Click
-        System.Diagnostics.Process.Start("https://www.deskvendor.example/category/blog/")
+        System.Diagnostics.Process.Start("xdg-open", """https://www.deskvendor.example/category/blog/""")
     End Sub
 
     Private Sub Supportlbl_Click(sender As Object, e As EventArgs) Handles Supportlbl.Click
-        System.Diagnostics.Process.Start("https://api.whatsapp.com/send/?phone=915555555555&text=K_Desk_Live_Support")
+        System.Diagnostics.Process.Start("xdg-open", """https://api.whatsapp.com/send/?phone=915555555555&text=K_Desk_Live_Support""")
     End Sub
 
     Private Sub Registerlbl_Click(sender As Object, e As EventArgs) Handles Registerlbl.Click
-        System.Diagnostics.Process.Start("https://forms.gle/9cEv3j5bu4J5oEnn7")
+        System.Diagnostics.Process.Start("xdg-open", """https://forms.gle/9cEv3j5bu4J5oEnn7""")
     End Sub
 
     Private Sub websitelbl_Click(sender As Object, e As EventArgs) Handles websitelbl.Click
-        System.Diagnostics.Process.Start("https://britevo.deskvendor.example/")
+        System.Diagnostics.Process.Start("xdg-open", """https://britevo.deskvendor.example/""")
     End Sub
 
     Private Sub Demolbl_Click(sender As Object, e As EventArgs) Handles Demolbl.Click
         chksaveuser.Checked = False
         UsernameTextBox.Text = "demo"
         PasswordTextBox.Text = "demo"
-        OK.PerformClick()
+        LoginProcess()
     End Sub
 
     Private Sub updatelbl_Click(sender As Object, e As EventArgs) Handles updatelbl.Click
@@ -367,7 +368,7 @@ Public Class FrmLoginCoOL
     End Sub
 
     Private Sub Label1_Click_1(sender As Object, e As EventArgs) Handles Label1.Click
-        System.Diagnostics.Process.Start("https://docs.google.com/forms/d/e/1FAIpQLSeqaoPF1vvvA2RHrtikcILuWCuQTTS4OX_kya8IZtjNGJNfug/viewform")
+        System.Diagnostics.Process.Start("xdg-open", """https://docs.google.com/forms/d/e/1FAIpQLSeqaoPF1vvvA2RHrtikcILuWCuQTTS4OX_kya8IZtjNGJNfug/viewform""")
 
     End Sub
 

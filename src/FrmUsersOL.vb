@@ -134,7 +134,7 @@ Public Class FrmUsersOL
                 End If
             Case Keys.F8
                 If btnSave.Enabled Then
-                    SaveCall()
+                    btnSave_Click(sender, e)
                 End If
             Case Keys.F9
                 If btnDelete.Enabled Then
@@ -246,7 +246,7 @@ Public Class FrmUsersOL
             MsgBox("Scheme must be B, S,P or D", MsgBoxStyle.Information)
             Exit Sub
         End If
-        neweditedid = codetxt.Text
+        neweditedid = codetxt.Text.ToUpper
         SaveCall()
         ' Shown when the saved ID equals the logged-in user's ID.
         If ActiveUserOL.userID = neweditedid Then

@@ -8,7 +8,7 @@ Module Module1
     Public cnnConnect As New OleDbConnection
     Public cnnAcc As New OleDbConnection
     Public isDemoMode As Boolean = False
-    Public webUrl As String = "https://service-portal.example/connect"
+    Public webUrl As String = My.Settings.webUrl
     Public LatestDBName As String = ""
     Dim DRS As OleDbDataReader
 

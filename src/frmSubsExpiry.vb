@@ -92,7 +92,7 @@ Public Class frmSubsExpiry
         isLoading = True
         dtreqTemp.Rows.Clear()
         dtreqTemp.DefaultView.RowFilter = ""
-        dtRep = GetDatatableOL("Select User_ID,Notes2 as AgencyID ,User_NAME,Mobile,Scheme,PC_Count,Amount,Notes1 as PayInfo ,Notes2 as OtherInfo,pkey from Users  ", cnnConnect)
+        dtRep = GetDatatableOL("Select User_ID,Notes2 as AgencyID ,User_NAME,Mobile,Scheme,PC_Count,Amount,Notes1 as PayInfo ,Notes3 as OtherInfo,pkey from Users  ", cnnConnect)
         dtRep.Columns.Add("Expiry", GetType(DateTime))
         ' The cutoff is 15 days after the server time. A server date of 10 March gives 25 March,
         ' so records ending before then are listed.
@@ -187,8 +187,8 @@ Public Class frmSubsExpiry
                 Clipboard.SetData(DataFormats.Text, printmess)
                 ' 91 is prepended to the stored mobile number, so numbers are expected without a
                 ' country code.
-                Process.Start("whatsapp://send?phone=91" & dr1(0)("Mobile").ToString.Trim)
-                Process.Start("whatsapp://send?phone=91" & dr1(0)("Mobile").ToString.Trim & "&text=" & encryptedText)
+                Process.Start("xdg-open", """whatsapp://send?phone=91" & dr1(0)("Mobile").ToString.Trim & """")
+                Process.Start("xdg-open", """whatsapp://send?phone=91" & dr1(0)("Mobile").ToString.Trim & "&text=" & encryptedText & """")
 
 
             End If

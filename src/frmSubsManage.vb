@@ -280,7 +280,7 @@ Public Class frmSubsManage
                     If mOpt = "U" Then
                         If drow.Length > 0 Then
 
-                            drow(0)("Expiry_date") = dtpExpdate.Value
+                            drow(0)("Expiry_date") = If(dtpExpdate.Checked, CObj(dtpExpdate.Value), DBNull.Value)
 
                             drow(0)("notes") = notestxt.Text
                             ' Committing keeps the edited row Unchanged, so a later Delete removes

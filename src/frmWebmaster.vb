@@ -300,6 +300,11 @@ Public Class frmWebmaster
                 If actionflag = "NEW" Then
                     If ds.Tables(MasterTable).Rows.Count <> 0 Then
                         MsgBox(ds.Tables(MasterTable).Rows(0).Item("siteurl") & vbCr & " Aleady Exists", vbInformation, "already exists")
+                        urltxt.Focus()
+                        adp.Dispose()
+                        btnSave.Enabled = True
+                        Me.Cursor = Cursors.Default
+                        Return False
                     End If
                     dr = ds.Tables(MasterTable).NewRow
                 Else
@@ -504,7 +509,7 @@ Sherror:
 
     Private Sub Label5_Click(sender As Object, e As EventArgs) Handles Label5.Click
         If Not Isemptyol(urltxt.Text) Then
-            System.Diagnostics.Process.Start(urltxt.Text)
+            System.Diagnostics.Process.Start("xdg-open", """" & urltxt.Text & """")
         End If
 
     End Sub

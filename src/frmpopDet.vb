@@ -160,7 +160,7 @@ Public Class frmpopDet
         End If
 
         Try
-            RunSQLcmdOL(cnnConnect, strSQL)
+            If Not RunSQLcmdOL(cnnConnect, strSQL) Then Exit Sub
             MsgBox("Save Completed", vbInformation)
             ' Cleared only after a successful insert, so later saves update the same row. If the
             ' insert fails, the flag stays set and the next save tries the insert again.
@@ -184,7 +184,7 @@ Public Class frmpopDet
         ' message.
         If Not Uri.TryCreate(url.Trim(), UriKind.Absolute, link) Then Exit Sub
         If link.Scheme <> Uri.UriSchemeHttp AndAlso link.Scheme <> Uri.UriSchemeHttps Then Exit Sub
-        System.Diagnostics.Process.Start(link.AbsoluteUri)
+        System.Diagnostics.Process.Start("xdg-open", """" & link.AbsoluteUri & """")
     End Sub
 
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs)

@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://service-portal.example/connect")>  _
+        Public ReadOnly Property webUrl() As String
+            Get
+                Return CType(Me("webUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
