@@ -3,7 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src/BriteVo.vbproj -c Release -nologo -v q
-export MONO_IOMAP=all LANG=en_US.UTF-8 LC_ALL=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
+export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 port=${PORTAL_PORT:-8642}
 mono stubs/PortalServer/bin/Release/PortalServer.exe "$port" src/bin/Release/functions.dll &
 trap "kill $!" EXIT
