@@ -219,8 +219,8 @@ Public Class frmSubsManage
         reqid_selected = 0
 
         Try
-            reqid_selected = dgreq(dgreq.Columns("rec_id").Index, e.RowIndex).Value
-            lblreqhead.Text = CStr(reqid_selected) & " -> " & dgreq(dgreq.Columns("userid").Index, e.RowIndex).Value & " -> " & dgreq(dgreq.Columns("AppID").Index, e.RowIndex).Value
+            reqid_selected = dgreq(dgreq.Columns("Rec_id").Index, e.RowIndex).Value
+            lblreqhead.Text = CStr(reqid_selected) & " -> " & dgreq(dgreq.Columns("UserID").Index, e.RowIndex).Value & " -> " & dgreq(dgreq.Columns("AppID").Index, e.RowIndex).Value
             notestxt.Text = dgreq(dgreq.Columns("Notes").Index, e.RowIndex).Value
             grpReqUpdate.Enabled = True
 
@@ -231,6 +231,7 @@ Public Class frmSubsManage
             If drows.Length > 0 Then
                 If Not IsDBNull(drows(0).Item("Expiry_Date")) Then
                     dtpExpdate.Value = CDate(drows(0).Item("Expiry_Date"))
+                    dtpExpdate.Checked = True
                 End If
             End If
 

@@ -19,7 +19,7 @@ Public Class PortalTests
             free.Start()
             Dim port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
             free.Stop()
-            Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "stubs", "PortalServer", "bin", "Release", "PortalServer.exe")
+            Dim exe = Path.Combine(Path.GetDirectoryName(GetType(PortalTests).Assembly.Location), "..", "..", "..", "stubs", "PortalServer", "bin", "Release", "PortalServer.exe")
             server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}/functions.dll"" ""{3}""", exe, port, G_AppFolder, DataFolder)) With {.UseShellExecute = False})
             webUrl = "http://127.0.0.1:" & port & "/connect"
             For i = 1 To 100
@@ -75,9 +75,10 @@ Public Class PortalTests
         ActiveUserOL = UserDetails
     End Sub
 
-    ''' <summary>A category and two websites in group 1, as the admin screens add them.</summary>
+    ''' <summary>Two categories with a website each in group 1, as the admin screens add them.</summary>
     Private Shared Sub AddSites()
         RunSQLcmdOL(cnnConnect, "insert into Category (Description,sortorder) values ('GOVT',1)")
+        RunSQLcmdOL(cnnConnect, "insert into Category (Description,sortorder) values ('TRAVEL',2)")
         RunSQLcmdOL(cnnConnect, "insert into Websites (Description,Cat_id,siteurl,sortorder) values ('INCOME TAX',1,'https://tax.example/file?a=1&b=2',1)")
         RunSQLcmdOL(cnnConnect, "insert into Websites (Description,Cat_id,siteurl,sortorder) values ('PASSPORT',2,'https://passport.example/',2)")
         RunSQLcmdOL(cnnConnect, "insert into group_items (group_id,web_id) values (1,1)")
@@ -90,6 +91,7 @@ Public Class PortalTests
         Using web As New Service()
             File.Move(G_AppFolder & "/functions.dll", web.DataFolder & "/functions.dll")
             MsgBoxes.Start()
+            GetRegistryKeyOL("lastupddate", "") ' Frmmain.Load reads it before it opens the dialog
             Dim upd As New frmupdData
             upd.Show()
             upd.Button1.PerformClick()
@@ -237,6 +239,7 @@ Public Class PortalTests
         Using web As New Service()
             File.WriteAllText(web.DataFolder & "/notices.xml", "<notices><row><id>1</id><message>GST returns due on the 20th</message><show_upto></show_upto><user_id></user_id></row>" &
                               "<row><id>2</id><message>For someone else</message><show_upto></show_upto><user_id>OTHER</user_id></row></notices>")
+            MsgBoxes.Start()
             Dim main = MainWindow()
             Run(main, "BackgroundWorker1_DoWork", main.BackgroundWorker1, New ComponentModel.DoWorkEventArgs(Nothing))
             Run(main, "BackgroundWorker1_RunWorkerCompleted", main.BackgroundWorker1, New ComponentModel.RunWorkerCompletedEventArgs(Nothing, Nothing, False))
@@ -271,6 +274,7 @@ Public Class PortalTests
             board.btnSave.PerformClick()
             Assert.Equal("ITR-1", web.Table("lastdates").Rows(0)("title"))
             Assert.Equal("2027-07-31", web.Table("lastdates").Rows(0)("last_date"))
+            MsgBoxes.Start(DialogResult.Yes)
             Raise(board.dg1, "OnCellClick", New DataGridViewCellEventArgs(board.dg1.Columns("btnDel").Index, 0))
             Assert.Equal(0, web.Table("lastdates").Rows.Count)
             board.Close()
@@ -342,6 +346,7 @@ Public Class PortalTests
         users.btnSave.PerformClick()
         Assert.True(UserCheckOL("raj", "E", True))
         Assert.Equal("Raj K", UserDetails.user_Name)
+        MsgBoxes.Start(DialogResult.Yes)
         users.btnDelete.PerformClick()
         Assert.False(UserCheckOL("raj", "E", True))
         users.Hide()
@@ -365,6 +370,8 @@ Public Class PortalTests
             Assert.Equal("Paid till March", web.Table("subs").Rows(0)("notes"))
             Assert.Equal("2027-03-31", web.Table("subs").Rows(0)("run_to_date"))
             Assert.Equal(New Date(2027, 3, 31), subs.dgreq.Rows(0).Cells("Expiry_Date").Value)
+            Raise(subs.dgreq, "OnRowEnter", New DataGridViewCellEventArgs(0, 0))
+            MsgBoxes.Start(DialogResult.OK)
             subs.Button2.PerformClick()
             Assert.Equal(0, web.Table("subs").Rows.Count)
             subs.Close()
@@ -378,14 +385,17 @@ Public Class PortalTests
         Using web As New Service()
             MsgBoxes.Start()
             MainWindow().updstatWeb()
-            Dim list As New frmSubsExpiry
-            list.Show()
+            Dim users As New FrmUsersOL
+            users.Show()
+            users.Button1.PerformClick()
+            Dim list = Global.BriteVo.My.MyProject.Forms.frmSubsExpiry
             list.btnall.PerformClick()
             Dim row = list.dgreq.Rows(0)
             Assert.Equal("ADMIN", row.Cells("User_ID").Value)
             Assert.Equal("AG-7", row.Cells("AgencyID").Value)
             Assert.Equal("Renews by phone", row.Cells("OtherInfo").Value)
             list.Close()
+            users.Hide()
         End Using
     End Sub
 
