@@ -67,19 +67,19 @@ Public Class Frmmain
     ''' </summary>
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If ActiveUserOL.IsAdmin Then
-            If e.Control And e.Shift And e.KeyValue = Keys.N Then
+            If e.Control And e.Shift And e.KeyCode = Keys.N Then
                 frmWebmaster.ShowDialog()
                 LoadPicUrls()
                 LoadBanners()
                 LoadCatList()
-            ElseIf e.Control And e.Shift And e.KeyValue = Keys.C Then
+            ElseIf e.Control And e.Shift And e.KeyCode = Keys.C Then
                 frmcat.ShowDialog()
                 LoadBanners()
                 LoadCatList()
-            ElseIf e.Control And e.Shift And e.KeyValue = Keys.U Then
+            ElseIf e.Control And e.Shift And e.KeyCode = Keys.U Then
                 FrmUsersOL.Show()
                 FrmUsersOL.BringToFront()
-            ElseIf e.Control And e.Shift And e.KeyValue = Keys.V Then
+            ElseIf e.Control And e.Shift And e.KeyCode = Keys.V Then
                 frmConf.ShowDialog()
                 Me.Text = meText & "  " & Getversion()
             End If

@@ -176,6 +176,23 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub AdminShortcutOpensUsersAndClosingAsksToLogout()
+        AsAdmin()
+        MsgBoxes.Start(DialogResult.No, DialogResult.Yes)
+        Dim main = MainWindow()
+        main.Show()
+        Raise(main, "OnKeyUp", New KeyEventArgs(Keys.U Or Keys.Control Or Keys.Shift))
+        Assert.True(Global.BriteVo.My.MyProject.Forms.FrmUsersOL.Visible)
+        Global.BriteVo.My.MyProject.Forms.FrmUsersOL.Close()
+        main.Close()
+        Assert.True(main.Visible)
+        main.Close()
+        Assert.True(main.IsDisposed)
+        Assert.Equal({"Are you sure to Logout ?", "Are you sure to Logout ?"}, MsgBoxes.Said)
+        Assert.Equal(ConnectionState.Closed, cnnConnect.State)
+    End Sub
+
+    <Fact>
     Public Sub TilesListFilterOpenTheSiteAndCountFavourites()
         AsAdmin()
         AddSites()
