@@ -313,10 +313,10 @@ Public Class PortalTests
             sites.btnSave.PerformClick()
         Next
         Assert.Contains("Aleady Exists", MsgBoxes.LastSaid())
-        Dim rows = GetDatatableOL("select Description,Cat_id from Websites", cnnConnect)
+        Dim rows = GetDatatableOL("select Description,Cat_id from Websites where siteurl='https://tax.example/'", cnnConnect)
         Assert.Equal(1, rows.Rows.Count)
         Assert.Equal("INCOME TAX", rows.Rows(0)(0))
-        Assert.Equal(1L, CLng(rows.Rows(0)(1)))
+        Assert.Equal(CLng(GetDatatableOL("select Cat_ID from Category where Description='GOVT'", cnnConnect).Rows(0)(0)), CLng(rows.Rows(0)(1)))
         sites.Hide()
     End Sub
 
@@ -330,9 +330,9 @@ Public Class PortalTests
         cats.nametxt.Text = "govt"
         cats.ordertxt.Text = "3"
         cats.btnSave.PerformClick()
-        Dim rows = GetDatatableOL("select Description,sortorder from Category", cnnConnect)
-        Assert.Equal("GOVT", rows.Rows(0)(0))
-        Assert.Equal(3L, CLng(rows.Rows(0)(1)))
+        Dim rows = GetDatatableOL("select sortorder from Category where Description='govt'", cnnConnect)
+        Assert.Equal(3L, CLng(rows.Rows(0)(0)))
+        Assert.Equal("GOVT", GetDatatableOL("select Description from Category where sortorder=3", cnnConnect).Rows(0)(0))
         Assert.Empty(MsgBoxes.Said)
         cats.Hide()
     End Sub
