@@ -313,6 +313,9 @@ Public Class PortalTests
             sites.btnSave.PerformClick()
         Next
         Assert.Contains("Aleady Exists", MsgBoxes.LastSaid())
+        sites.BtnAbort.PerformClick()
+        Raise(sites.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+        Assert.Equal("GOVT", sites.CmbCat.Text)
         Dim rows = GetDatatableOL("select Description,Cat_id from Websites where siteurl='https://tax.example/'", cnnConnect)
         Assert.Equal(1, rows.Rows.Count)
         Assert.Equal("INCOME TAX", rows.Rows(0)(0))
