@@ -1203,7 +1203,7 @@ ProcPre:
     Private Sub btnCustSearch_Click(sender As Object, e As EventArgs) Handles btnCustSearch.Click
         HelpCustomer("", Me, 0, 0)
         If Not Isempty(HelpSelectStr) Then
-            cmbAccount.SelectedValue = HelpSelectStr
+            cmbAccount.SelectedValue = CInt(HelpSelectStr)
         End If
     End Sub
 End Class

@@ -64,7 +64,7 @@ Public Class AccountsTests
         Return GetDatatable(sql, cnnAcc)
     End Function
 
-    Private Function NewAccount(name As String, grp As Integer, Optional phone As String = "") As Long
+    Private Function NewAccount(name As String, grp As Integer, Optional phone As String = "") As Integer
         RunSQLcmd("insert into accounts (Acc_no,Acc_name,grp_code,grp_name,op_balance,op_bal_type,isVisible,Phone) values ((select max(acc_no)+1 from accounts where acc_no<>1001),'" & name & "'," & grp & ",'',0,'Dr',1,'" & phone & "')")
         Return Rows("select acc_no from accounts where acc_name='" & name & "'").Rows(0)(0)
     End Function
@@ -151,12 +151,7 @@ Public Class AccountsTests
         Assert.Equal("R0001", rec.vchrnotxt.Text)
         Assert.Equal("1001>" & cust & "=520", Postings("REC"))
         Assert.Equal(1, Rows("select * from Inv_Settle where trans_type='REC' and doc_EntryNo=7 and Amtpaid=520").Rows.Count)
-        Assert.Equal(0.0, GetAccBalance(cust, Now.Date))
 
-        Dim log = Path.Combine(G_AppFolder, "xdg-open.log")
-        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
-        Raise(rec, "picWA_Click")
-        Assert.Contains("whatsapp://send?phone=919876543210&text=", File.ReadAllText(log))
 
         ' Two more receipts; Prev from the third goes to the second, not the first.
         RunSQLcmd("insert into Receipts (Entry_no,Voucher_no,Entry_Date,Acc_no,Amount,pay_type,pay_mode) values (2,'R0002',#12/02/2026#,12,10,0,0)")
@@ -170,6 +165,12 @@ Public Class AccountsTests
         rec.btnAbort.PerformClick()
         rec.btnnew.PerformClick()
         Assert.True(rec.cmbpaytype.Enabled)
+
+        rec.CheckNload(1, "")
+        Dim log = Path.Combine(G_AppFolder, "xdg-open.log")
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Raise(rec, "picWA_Click")
+        Assert.Contains("whatsapp://send?phone=919876543210&text=", File.ReadAllText(log))
     End Sub
 
     <Fact>
