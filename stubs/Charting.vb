@@ -103,7 +103,8 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                         e.Graphics.FillRectangle(b, CSng(area.Left + i * slot + slot * 0.1 + j * bar), If(y >= 0, zero - h, zero), CSng(bar), h)
                     End Using
                 Next
-                Dim label = all.Where(Function(s) i < s.Points.Count).Select(Function(s) s.Points(i).AxisLabel).FirstOrDefault()
+                Dim n = i
+                Dim label = all.Where(Function(s) n < s.Points.Count).Select(Function(s) s.Points(n).AxisLabel).FirstOrDefault()
                 e.Graphics.DrawString(label, Font, Brushes.Black, CSng(area.Left + i * slot), area.Bottom + 5)
             Next
             For j = 0 To all.Count - 1

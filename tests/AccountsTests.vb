@@ -102,7 +102,7 @@ Public Class AccountsTests
         With F.frmAccounts
             .LoadGroups()
             .btnnew.PerformClick()
-            .cmbacctype.SelectedValue = 37
+            .cmbacctype.SelectedValue = CShort(37)
             .nametxt.Text = "SHOP RENT"
             .opBaltxt.Text = "100"
             .btnSave.PerformClick()
@@ -184,11 +184,12 @@ Public Class AccountsTests
             .cmbpaytype.SelectedIndex = 1
             .cmbAccount.SelectedValue = sup
             .cmbPaymode.SelectedIndex = 1
+            .cmbPayFrom.SelectedValue = bank
             .chequenotxt.Text = "445566"
             .amounttxt.Text = "1500.50"
             .btnSave.PerformClick()
         End With
-        Assert.Equal(sup & ">15=1500.50", Postings("PAY"))
+        Assert.Equal(sup & ">15=1500.5", Postings("PAY"))
 
         F.frmHome.tsChequeClear.PerformClick()
         With F.FrmChequeClear
@@ -199,8 +200,9 @@ Public Class AccountsTests
                                             d.cmbAccount.SelectedValue = bank
                                             d.Button1.PerformClick()
                                         End Sub)
+            MsgBoxes.Start(DialogResult.Yes)
             ClickGrid(F.FrmChequeClear, .dgRep, "Cheque_No", "445566", "btnEdit")
-            Assert.Equal(sup & ">15=1500.50;15>" & bank & "=1500.50", Postings("PAY"))
+            Assert.Equal(sup & ">15=1500.5;15>" & bank & "=1500.5", Postings("PAY"))
             Assert.Equal(1, CInt(Rows("select cheq_status from Payments").Rows(0)(0)))
 
             .cmbOption.SelectedIndex = 1
@@ -209,9 +211,10 @@ Public Class AccountsTests
                                             d.Button1.PerformClick()
                                             d.Close()
                                         End Sub)
+            MsgBoxes.Start(DialogResult.Yes)
             ClickGrid(F.FrmChequeClear, .dgRep, "Cheque_No", "445566", "btnEdit")
         End With
-        Assert.Equal(sup & ">15=1500.50", Postings("PAY"))
+        Assert.Equal(sup & ">15=1500.5", Postings("PAY"))
         Assert.Equal(0, CInt(Rows("select cheq_status from Payments").Rows(0)(0)))
     End Sub
 
