@@ -268,6 +268,7 @@ Public Class frmHome
 
     Private Sub tsgraph_Click(sender As Object, e As EventArgs) Handles tsgraph.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Graph", "View", False) = True Then
+            frmDashBoard.MdiParent = Me
             frmDashBoard.Show()
         End If
         

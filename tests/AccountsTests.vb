@@ -251,7 +251,9 @@ Public Class AccountsTests
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (" & d & ",50,31,1001,'JRN')")
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (" & d & ",20,1001,31,'JRN')")
         F.frmHome.tsgraph.PerformClick()
-        F.frmDashBoard.btnRefIE.PerformClick()
+        Do
+            Application.DoEvents()
+        Loop Until F.frmDashBoard.btnRefIE.Text = "Refresh" AndAlso Not F.frmDashBoard.BackgroundWorker1.IsBusy
         Dim chart As Object = F.frmDashBoard.Controls.Find("chartyear", True)(0)
         Assert.Equal(70.0, chart.Series("INCOME").Points(Now.Month - 1).YValues(0))
         Assert.Equal(30.0, chart.Series("EXPENSE").Points(Now.Month - 1).YValues(0))
