@@ -263,9 +263,10 @@ Public Class AccountsTests
     Public Sub ClosingAccountsBacksUpToTheSettingsFolder()
         SignIn()
         Dim folder = Path.Combine(G_AppFolder, "bkp")
-        SetMySetting("BACKUP", "Folder1", folder)
+        GetMySetting("BACKUP", "Folder1", folder, "", True, "S", "Backup folder 1")
         MsgBoxes.Start(DialogResult.Yes)
         F.frmHome.Close()
+        Assert.True(Directory.Exists(folder), String.Join("|", MsgBoxes.Said))
         Assert.Single(Directory.GetFiles(folder, "P01Accounts.mdb-*.bkpmdb"))
         If Now.Hour <= 17 Then Assert.Contains("Backup Data  before Exiting", MsgBoxes.Said)
     End Sub
