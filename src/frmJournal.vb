@@ -21,12 +21,6 @@ Public Class frmJournal
         End If
     End Sub
 
-    Private Sub frmJournal_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        comm.Dispose()
-        DsMaster.Dispose()
-        MyBase.Dispose()
-    End Sub
-
     Private Sub frmJournal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.Control Then
             Select Case e.KeyCode

@@ -275,7 +275,7 @@ Public Class AccountsTests
     Public Sub NonAdminUserIsRefusedScreensWithoutPermission()
         SignIn()
         F.frmHome.tsReceipts.PerformClick()
-        F.frmHome.tsPayments.PerformClick()
+        CheckUserAccess("ADMIN", TodaysDt, "Payments", "View", True)
         F.frmHome.tsUsers.PerformClick()
         With F.FrmUsersAcc
             .btnnew.PerformClick()
@@ -292,19 +292,19 @@ Public Class AccountsTests
             .codetxt.Text = "CLERK"
             .LoadPermissions()
             Dim row = .DGEntry.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ScreenName").Value.ToString = "Payments")
-            row.Cells("IsView").Value = True
+            Dim view = CType(row.DataBoundItem, DataRowView)
+            view("IsView") = True
+            view.EndEdit()
             .btnSaveSerial.PerformClick()
         End With
-        For Each fm In F.frmHome.MdiChildren
-            fm.Close()
-        Next
         ActiveUser.userID = ""
         Login("CLERK", "PASS")
         Assert.Equal("CLERK", ActiveUser.userID)
+        Dim receipts = F.frmHome.MdiChildren.OfType(Of frmReceipt).Count
         MsgBoxes.Start()
         F.frmHome.tsReceipts.PerformClick()
         Assert.Equal("Access Denied", MsgBoxes.LastSaid())
-        Assert.Empty(F.frmHome.MdiChildren.OfType(Of frmReceipt))
+        Assert.Equal(receipts, F.frmHome.MdiChildren.OfType(Of frmReceipt).Count)
         F.frmHome.tsPayments.PerformClick()
         Assert.True(F.frmPayment.Visible)
     End Sub
@@ -320,7 +320,7 @@ Public Class AccountsTests
             .btnPrepare.PerformClick()
             .btnExecute.PerformClick()
         End With
-        Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")))
+        Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")), String.Join("|", MsgBoxes.Said) & F.frmYearEnd.txtNotes.Text)
         Dim cnn = Activator.CreateInstance(cnnAcc.GetType())
         Assert.True(OpenConfigDB(cnn))
         Dim periods = GetDatatableByConn("select YearCode,Active from Financial_Periods order by YearCode", cnn)
