@@ -320,7 +320,7 @@ Public Class AccountsTests
             .btnPrepare.PerformClick()
             .btnExecute.PerformClick()
         End With
-        Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")), String.Join("|", MsgBoxes.Said) & F.frmYearEnd.txtNotes.Text)
+        Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")))
         Dim cnn = Activator.CreateInstance(cnnAcc.GetType())
         Assert.True(OpenConfigDB(cnn))
         Dim periods = GetDatatableByConn("select YearCode,Active from Financial_Periods order by YearCode", cnn)

@@ -8,4 +8,4 @@ CREATE TABLE DATAPROVIDER (pkey INTEGER PRIMARY KEY AUTOINCREMENT, prov_name TEX
 INSERT INTO Financial_Periods (WorkArea, YearCode, BeginDate, EndDate, Active, DataFile, AttDbfile)
   VALUES (1, '01', '2026-04-01 00:00:00', '2027-03-31 00:00:00', 1, 'P01Accounts.mdb', '');
 INSERT INTO DATAPROVIDER (prov_name, connect_info, workArea, server_name, userid, pwd, PortNum, DBPath, extn, active)
-  VALUES ('System.Data.OleDb', 'Provider=MICROSOFT.JET.OLEDB.4.0;', 1, '', '', '', '', '', 'mdb', 1);
+  VALUES ('System.Data.OleDb', 'Provider=MICROSOFT.JET.OLEDB.4.0;', 1, '', '', '', '', '', '.mdb', 1);
