@@ -1187,9 +1187,9 @@ ProcPre:
 
         Clipboard.SetData(DataFormats.Text, sMailString)
 
-        Process.Start("whatsapp://send?phone=" + scontactNumber)
+        Process.Start("xdg-open", """whatsapp://send?phone=" + scontactNumber + """")
 
-        Process.Start("whatsapp://send?phone=" + scontactNumber + "&text=" + sMailString1)
+        Process.Start("xdg-open", """whatsapp://send?phone=" + scontactNumber + "&text=" + sMailString1 + """")
 
         Cursor = Cursors.Default
     End Sub

@@ -170,6 +170,10 @@ Public Class AccountsTests
         Dim log = Path.Combine(G_AppFolder, "xdg-open.log")
         Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
         Raise(rec, "picWA_Click")
+        For i = 1 To 50
+            If File.Exists(log) AndAlso File.ReadAllText(log).Contains("&text=") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
         Assert.Contains("whatsapp://send?phone=919876543210&text=", File.ReadAllText(log))
     End Sub
 
