@@ -48,6 +48,17 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Class SeriesCollection
         Inherits Collection(Of Series)
+        Private ReadOnly owner As Control
+
+        Friend Sub New(chart As Control)
+            owner = chart
+        End Sub
+
+        ''' <summary>The chart is drawn again once a series is added.</summary>
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            MyBase.InsertItem(index, item)
+            owner.Invalidate()
+        End Sub
 
         Default Public Overloads ReadOnly Property Item(name As String) As Series
             Get
@@ -68,7 +79,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
         Public ReadOnly Property ChartAreas As New Collection(Of ChartArea)
         Public ReadOnly Property Legends As New Collection(Of Legend)
-        Public ReadOnly Property Series As New SeriesCollection
+        Public ReadOnly Property Series As New SeriesCollection(Me)
         Public ReadOnly Property BorderSkin As New BorderSkin
 
         Public Sub New()
