@@ -2,6 +2,9 @@ Public Class frmHelp
     ' Set by HelpCustomer (True) and the other Help* callers (False) before the list is shown.
     Public isCust As Boolean
     Private dtHelp As DataTable
+    Private helpCaps() As String
+    Private helpWidths() As Integer
+    Private startCol As Integer
 
     ''' <summary>
     ''' Fills the pick list from SQLstr with the given captions and widths. The picked row's first
@@ -12,14 +15,11 @@ Public Class frmHelp
         HelpSelectStr = ""
         HelpSelectStr2 = ""
         Me.Text = Title
+        helpCaps = Caps
+        helpWidths = Widths
+        startCol = nCol
         dtHelp = GetDatatable(SQLstr, cnnAcc)
         dgHelp.DataSource = dtHelp
-        For i = 0 To Math.Min(Caps.Length, dgHelp.Columns.Count) - 1
-            dgHelp.Columns(i).HeaderText = Caps(i)
-            dgHelp.Columns(i).Width = Widths(i)
-        Next
-        ' nCol is the column the cursor starts in.
-        If dgHelp.Rows.Count > 0 AndAlso nCol < dgHelp.Columns.Count Then dgHelp.CurrentCell = dgHelp.Rows(0).Cells(nCol)
         If mLeft <> 0 Or mTop <> 0 Then
             StartPosition = FormStartPosition.Manual
             Location = New Point(mLeft, mTop)
@@ -27,6 +27,16 @@ Public Class frmHelp
             StartPosition = FormStartPosition.CenterScreen
         End If
         searchtxt.Text = Search
+    End Sub
+
+    ''' <summary>The grid makes its columns when it binds, which may be only once it shows.</summary>
+    Private Sub dgHelp_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles dgHelp.DataBindingComplete
+        For i = 0 To Math.Min(helpCaps.Length, dgHelp.Columns.Count) - 1
+            dgHelp.Columns(i).HeaderText = helpCaps(i)
+            dgHelp.Columns(i).Width = helpWidths(i)
+        Next
+        ' nCol is the column the cursor starts in.
+        If dgHelp.Rows.Count > 0 AndAlso startCol < dgHelp.Columns.Count Then dgHelp.CurrentCell = dgHelp.Rows(0).Cells(startCol)
     End Sub
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged
@@ -71,7 +81,7 @@ Public Class frmHelp
         End Select
     End Sub
 
-    Private Sub frmHelp_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub frmHelp_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         searchtxt.Focus()
     End Sub
 End Class
