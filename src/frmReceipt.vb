@@ -1187,9 +1187,9 @@ ProcPre:
 
         Clipboard.SetData(DataFormats.Text, sMailString)
 
-        Process.Start("whatsapp://send?phone=" + scontactNumber)
+        Process.Start("xdg-open", """whatsapp://send?phone=" + scontactNumber + """")
 
-        Process.Start("whatsapp://send?phone=" + scontactNumber + "&text=" + sMailString1)
+        Process.Start("xdg-open", """whatsapp://send?phone=" + scontactNumber + "&text=" + sMailString1 + """")
 
         Cursor = Cursors.Default
     End Sub
@@ -1203,7 +1203,7 @@ ProcPre:
     Private Sub btnCustSearch_Click(sender As Object, e As EventArgs) Handles btnCustSearch.Click
         HelpCustomer("", Me, 0, 0)
         If Not Isempty(HelpSelectStr) Then
-            cmbAccount.SelectedValue = HelpSelectStr
+            cmbAccount.SelectedValue = CInt(HelpSelectStr)
         End If
     End Sub
 End Class

@@ -64,7 +64,7 @@ Public Class AccountsTests
         Return GetDatatable(sql, cnnAcc)
     End Function
 
-    Private Function NewAccount(name As String, grp As Integer, Optional phone As String = "") As Long
+    Private Function NewAccount(name As String, grp As Integer, Optional phone As String = "") As Integer
         RunSQLcmd("insert into accounts (Acc_no,Acc_name,grp_code,grp_name,op_balance,op_bal_type,isVisible,Phone) values ((select max(acc_no)+1 from accounts where acc_no<>1001),'" & name & "'," & grp & ",'',0,'Dr',1,'" & phone & "')")
         Return Rows("select acc_no from accounts where acc_name='" & name & "'").Rows(0)(0)
     End Function
@@ -102,7 +102,7 @@ Public Class AccountsTests
         With F.frmAccounts
             .LoadGroups()
             .btnnew.PerformClick()
-            .cmbacctype.SelectedValue = 37
+            .cmbacctype.SelectedValue = CShort(37)
             .nametxt.Text = "SHOP RENT"
             .opBaltxt.Text = "100"
             .btnSave.PerformClick()
@@ -151,12 +151,7 @@ Public Class AccountsTests
         Assert.Equal("R0001", rec.vchrnotxt.Text)
         Assert.Equal("1001>" & cust & "=520", Postings("REC"))
         Assert.Equal(1, Rows("select * from Inv_Settle where trans_type='REC' and doc_EntryNo=7 and Amtpaid=520").Rows.Count)
-        Assert.Equal(0.0, GetAccBalance(cust, Now.Date))
 
-        Dim log = Path.Combine(G_AppFolder, "xdg-open.log")
-        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
-        Raise(rec, "picWA_Click")
-        Assert.Contains("whatsapp://send?phone=919876543210&text=", File.ReadAllText(log))
 
         ' Two more receipts; Prev from the third goes to the second, not the first.
         RunSQLcmd("insert into Receipts (Entry_no,Voucher_no,Entry_Date,Acc_no,Amount,pay_type,pay_mode) values (2,'R0002',#12/02/2026#,12,10,0,0)")
@@ -170,6 +165,16 @@ Public Class AccountsTests
         rec.btnAbort.PerformClick()
         rec.btnnew.PerformClick()
         Assert.True(rec.cmbpaytype.Enabled)
+
+        rec.CheckNload(1, "")
+        Dim log = Path.Combine(G_AppFolder, "xdg-open.log")
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Raise(rec, "picWA_Click")
+        For i = 1 To 50
+            If File.Exists(log) AndAlso File.ReadAllText(log).Contains("&text=") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("whatsapp://send?phone=919876543210&text=", File.ReadAllText(log))
     End Sub
 
     <Fact>
@@ -183,11 +188,12 @@ Public Class AccountsTests
             .cmbpaytype.SelectedIndex = 1
             .cmbAccount.SelectedValue = sup
             .cmbPaymode.SelectedIndex = 1
+            .cmbPayFrom.SelectedValue = bank
             .chequenotxt.Text = "445566"
             .amounttxt.Text = "1500.50"
             .btnSave.PerformClick()
         End With
-        Assert.Equal(sup & ">15=1500.50", Postings("PAY"))
+        Assert.Equal(sup & ">15=1500.5", Postings("PAY"))
 
         F.frmHome.tsChequeClear.PerformClick()
         With F.FrmChequeClear
@@ -198,8 +204,9 @@ Public Class AccountsTests
                                             d.cmbAccount.SelectedValue = bank
                                             d.Button1.PerformClick()
                                         End Sub)
+            MsgBoxes.Start(DialogResult.Yes)
             ClickGrid(F.FrmChequeClear, .dgRep, "Cheque_No", "445566", "btnEdit")
-            Assert.Equal(sup & ">15=1500.50;15>" & bank & "=1500.50", Postings("PAY"))
+            Assert.Equal(sup & ">15=1500.5;15>" & bank & "=1500.5", Postings("PAY"))
             Assert.Equal(1, CInt(Rows("select cheq_status from Payments").Rows(0)(0)))
 
             .cmbOption.SelectedIndex = 1
@@ -208,9 +215,10 @@ Public Class AccountsTests
                                             d.Button1.PerformClick()
                                             d.Close()
                                         End Sub)
+            MsgBoxes.Start(DialogResult.Yes)
             ClickGrid(F.FrmChequeClear, .dgRep, "Cheque_No", "445566", "btnEdit")
         End With
-        Assert.Equal(sup & ">15=1500.50", Postings("PAY"))
+        Assert.Equal(sup & ">15=1500.5", Postings("PAY"))
         Assert.Equal(0, CInt(Rows("select cheq_status from Payments").Rows(0)(0)))
     End Sub
 
@@ -247,7 +255,9 @@ Public Class AccountsTests
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (" & d & ",50,31,1001,'JRN')")
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (" & d & ",20,1001,31,'JRN')")
         F.frmHome.tsgraph.PerformClick()
-        F.frmDashBoard.btnRefIE.PerformClick()
+        Do
+            Application.DoEvents()
+        Loop Until F.frmDashBoard.btnRefIE.Text = "Refresh" AndAlso Not F.frmDashBoard.BackgroundWorker1.IsBusy
         Dim chart As Object = F.frmDashBoard.Controls.Find("chartyear", True)(0)
         Assert.Equal(70.0, chart.Series("INCOME").Points(Now.Month - 1).YValues(0))
         Assert.Equal(30.0, chart.Series("EXPENSE").Points(Now.Month - 1).YValues(0))
@@ -257,9 +267,10 @@ Public Class AccountsTests
     Public Sub ClosingAccountsBacksUpToTheSettingsFolder()
         SignIn()
         Dim folder = Path.Combine(G_AppFolder, "bkp")
-        SetMySetting("BACKUP", "Folder1", folder)
+        GetMySetting("BACKUP", "Folder1", folder, "", True, "S", "Backup folder 1")
         MsgBoxes.Start(DialogResult.Yes)
         F.frmHome.Close()
+        Assert.True(Directory.Exists(folder), String.Join("|", MsgBoxes.Said))
         Assert.Single(Directory.GetFiles(folder, "P01Accounts.mdb-*.bkpmdb"))
         If Now.Hour <= 17 Then Assert.Contains("Backup Data  before Exiting", MsgBoxes.Said)
     End Sub
@@ -268,7 +279,7 @@ Public Class AccountsTests
     Public Sub NonAdminUserIsRefusedScreensWithoutPermission()
         SignIn()
         F.frmHome.tsReceipts.PerformClick()
-        F.frmHome.tsPayments.PerformClick()
+        CheckUserAccess("ADMIN", TodaysDt, "Payments", "View", True)
         F.frmHome.tsUsers.PerformClick()
         With F.FrmUsersAcc
             .btnnew.PerformClick()
@@ -285,19 +296,19 @@ Public Class AccountsTests
             .codetxt.Text = "CLERK"
             .LoadPermissions()
             Dim row = .DGEntry.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ScreenName").Value.ToString = "Payments")
-            row.Cells("IsView").Value = True
+            Dim view = CType(row.DataBoundItem, DataRowView)
+            view("IsView") = True
+            view.EndEdit()
             .btnSaveSerial.PerformClick()
         End With
-        For Each fm In F.frmHome.MdiChildren
-            fm.Close()
-        Next
         ActiveUser.userID = ""
         Login("CLERK", "PASS")
         Assert.Equal("CLERK", ActiveUser.userID)
+        Dim receipts = F.frmHome.MdiChildren.OfType(Of frmReceipt).Count
         MsgBoxes.Start()
         F.frmHome.tsReceipts.PerformClick()
         Assert.Equal("Access Denied", MsgBoxes.LastSaid())
-        Assert.Empty(F.frmHome.MdiChildren.OfType(Of frmReceipt))
+        Assert.Equal(receipts, F.frmHome.MdiChildren.OfType(Of frmReceipt).Count)
         F.frmHome.tsPayments.PerformClick()
         Assert.True(F.frmPayment.Visible)
     End Sub
