@@ -335,9 +335,9 @@ Public Class FrmAccRepBal
                     Clipboard.SetData(DataFormats.Text, message)
                     ' The number is added after a fixed 91, so stored numbers must hold only the
                     ' digits that follow it.
-                    Process.Start("whatsapp://send?phone=91" + phone)
+                    Process.Start("xdg-open", """whatsapp://send?phone=91" + phone + """")
                     Sleep(200)
-                    Process.Start("whatsapp://send?phone=91" + phone + "&text=" & msg)
+                    Process.Start("xdg-open", """whatsapp://send?phone=91" + phone + "&text=" & msg & """")
                 End If
             ElseIf DataGridView1.Columns(e.ColumnIndex).Name = "btnRec" Then
                 Dim AccNo As String = Me.DataGridView1.Rows(e.RowIndex).Cells("Acc_No").Value.ToString

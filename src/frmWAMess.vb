@@ -42,9 +42,9 @@ Public Class frmWAMess
             ' The clipboard gets the unencoded text.
             Clipboard.SetData(DataFormats.Text, str)
 
-            Process.Start("whatsapp://send?phone=" + str2)
+            Process.Start("xdg-open", """whatsapp://send?phone=" + str2 + """")
 
-            Process.Start("whatsapp://send?phone=" + str2 + "&text=" + str1)
+            Process.Start("xdg-open", """whatsapp://send?phone=" + str2 + "&text=" + str1 + """")
             Me.Cursor = Cursors.Default
         End If
     End Sub

@@ -438,4 +438,20 @@ Public Class BillingTests
         F.FrmAccRepBal.btnShow.PerformClick()
         Assert.StartsWith("Dr : 0.00", F.FrmAccRepBal.lbltotal.Text)
     End Sub
+    <Fact>
+    Public Sub MessagingOpensWhatsAppWithTheMessageAndTheCentre()
+        OpenBilling()
+        ActiveCompany.Name = "RAVI SERVICES"
+        Click(F.frmBillMDI.tsWA)
+        F.frmWAMess.Phonetxt.Text = "9876543210"
+        F.frmWAMess.Messagetxt.Text = "Card ready"
+        Dim log = IO.Path.Combine(G_AppFolder, "xdg-open.log")
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Raise(F.frmWAMess.picWA, "OnClick", EventArgs.Empty)
+        For i = 1 To 50
+            If IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("&text=") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("whatsapp://send?phone=919876543210&text=Card+ready%0d%0aRAVI+SERVICES", IO.File.ReadAllText(log))
+    End Sub
 End Class
