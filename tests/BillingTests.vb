@@ -12,11 +12,16 @@ Public Class BillingTests
         End Get
     End Property
 
-    ''' <summary>Closes what an earlier test left open, lays fresh data and logs in as ADMIN.</summary>
-    Private Shared Sub OpenBilling()
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+    ''' <summary>Closes the billing window an earlier test left open with its screens.</summary>
+    Private Shared Sub CloseBilling()
+        For Each frm In Application.OpenForms.OfType(Of frmBillMDI).ToList()
             frm.Close()
         Next
+    End Sub
+
+    ''' <summary>Lays fresh data, opens the billing window and logs in as ADMIN.</summary>
+    Private Shared Sub OpenBilling()
+        CloseBilling()
         TestData.NewAppFolder()
         Assert.True(TestData.OpenAccountsDb())
         MsgBoxes.Start(DialogResult.Yes)
@@ -96,9 +101,7 @@ Public Class BillingTests
 
     <Fact>
     Public Sub BillingLoginChecksThePasswordAndRecordsTheLogin()
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Close()
-        Next
+        CloseBilling()
         TestData.NewAppFolder()
         Assert.True(TestData.OpenAccountsDb())
         RunSQLcmd("update users set user_pass='" & Crypt_pass("pw1") & "' where user_id='ADMIN'")
