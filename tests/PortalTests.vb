@@ -217,6 +217,7 @@ Public Class PortalTests
             Run(main, "pictc_Click", main.FLPCAT.Controls(0), EventArgs.Empty)
             Dim tile = main.FlowLayoutPanel1.Controls.Cast(Of Control).Single()
             Assert.Equal(1L, CLng(tile.Tag))
+            GetType(Frmmain).GetField("isRestartpending", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(main, False)
             Run(main, "pict_Click", tile, EventArgs.Empty)
             For i = 1 To 50
                 If File.Exists(log) Then Exit For
