@@ -1,17 +1,20 @@
 #!/usr/bin/env bash
 # Builds the program and its tests, then runs the tests under Mono inside a virtual X display.
+# The outcome is read from the runner's report, which it writes once every test has run.
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/BriteVo.Tests.vbproj -c Release -nologo -v q
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 export MONO_REGISTRY_PATH="$(mktemp -d)"
-xvfb-run -a -s "-screen 0 1280x1024x24" \
+rm -f tests/bin/results.xml
+timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" \
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-  tests/bin/Release/BriteVo.Tests.dll -parallel none -noappdomain -xml tests/bin/results.xml "$@" || rc=$?
+  tests/bin/Release/BriteVo.Tests.dll -parallel none -noappdomain -xml tests/bin/results.xml "$@" || true
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 a = ET.parse("tests/bin/results.xml").getroot().find("assembly")
-print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")
+failed = int(a.get('failed')) + int(a.get('errors', 0))
+print(f"{int(a.get('passed'))} passed, {failed} failed, {a.get('skipped')} skipped")
+raise SystemExit(1 if failed or int(a.get('total')) == 0 else 0)
 PY
-exit "${rc:-0}"

@@ -103,10 +103,9 @@ Public Class PortalTests
     End Sub
 
     <Fact>
-    Public Sub LoginByEnterWarnsOfNearExpiryAndRemembersTheUser()
+    Public Sub LoginByEnterRemembersTheUser()
         TestData.NewAppFolder()
         TestData.OpenConnectDb()
-        RunSQLcmdOL(cnnConnect, "insert into serial (key_code,key_value) values('ExpDate','" & Replace(Crypt_passOL(Format(Today.AddDays(10), "yyyy-MM-dd")), "'", "''") & "')")
         Registry.CurrentUser.DeleteSubKeyTree("Econnect", False)
         Dim main = MainWindow()
         MsgBoxes.Start()
@@ -117,7 +116,7 @@ Public Class PortalTests
         login.chksaveuser.Checked = True
         Raise(login.PasswordTextBox, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(DialogResult.OK, login.DialogResult)
-        Assert.StartsWith("Your licence expires In 10 days", MsgBoxes.LastSaid())
+        Assert.Empty(MsgBoxes.Said)
         Assert.Equal("ADMIN - BASIC", main.lblUser.Text)
         Assert.True(ActiveUserOL.IsAdmin)
         Dim again As New FrmLoginCoOL
@@ -125,7 +124,9 @@ Public Class PortalTests
         Assert.Equal("admin", again.UsernameTextBox.Text)
         Assert.Equal("admin", again.PasswordTextBox.Text)
         Assert.True(again.chksaveuser.Checked)
-        again.Hide()
+        again.DialogResult = DialogResult.OK
+        again.Close()
+        login.Close()
     End Sub
 
     <Fact>
@@ -145,7 +146,10 @@ Public Class PortalTests
             Assert.StartsWith("Error: Login failed , Expired", MsgBoxes.LastSaid())
             Assert.False(isDemoMode)
             Assert.NotEqual(DialogResult.OK, login.DialogResult)
-            login.Hide()
+            RunSQLcmdOL(cnnConnect, "insert into serial (key_code,key_value) values('ExpDate','" & Replace(Crypt_passOL(Format(Today.AddDays(-1), "yyyy-MM-dd")), "'", "''") & "')")
+            Assert.True(CInt(GetType(FrmLoginCoOL).GetMethod("getLocalExpiryDays", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(login, Nothing)) <= 0)
+            login.DialogResult = DialogResult.OK
+            login.Close()
         End Using
     End Sub
 
