@@ -105,6 +105,7 @@ Public Class FrmRepDaybook
         Else
             codetxt.Text = ""
             lblName.Text = ""
+            lblName.Tag = 0
         End If
         btnShow.Text = "Refresh"
         ' When sub_code is empty the name would start with "-", so the dash is dropped.

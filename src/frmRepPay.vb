@@ -103,7 +103,7 @@ Public Class frmRepPay
         DtpFrom.CustomFormat = DateFormat
         Dtpto.CustomFormat = DateFormat
         MdiParent = My.Forms.frmHome
-        ' Defaulting both lists to "<All>" starts with no filter. Setting cmbpaymode also fills
+        ' Defaulting both lists to "<All>" starts with no filter. Setting cmbPaytype also fills
         ' the account list.
         cmbPaytype.SelectedIndex = cmbPaytype.Items.Count - 1
         cmbpaymode.SelectedIndex = cmbpaymode.Items.Count - 1
@@ -188,16 +188,16 @@ Public Class frmRepPay
         Me.Close()
     End Sub
 
-    Private Sub cmbpaytype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbpaymode.SelectedIndexChanged
+    Private Sub cmbpaytype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPaytype.SelectedIndexChanged
         Dim sql As String = "Select Acc_no,Acc_Name,Address,Phone from Accounts "
-        ' Each pay mode loads accounts from one group code, and "<All>" (index 3) uses group 24.
-        If cmbpaymode.SelectedIndex = 0 Then
+        ' Each pay type loads the accounts of its group; Others and "<All>" load every account.
+        If cmbPaytype.SelectedIndex = 0 Then
             sql += " where grp_code=9 "
-        ElseIf cmbpaymode.SelectedIndex = 1 Then
+        ElseIf cmbPaytype.SelectedIndex = 1 Then
             sql += " where grp_code=16 "
-        ElseIf cmbpaymode.SelectedIndex = 2 Then
+        ElseIf cmbPaytype.SelectedIndex = 2 Then
             sql += " where grp_code=1 "
-        ElseIf cmbpaymode.SelectedIndex = 3 Then
+        ElseIf cmbPaytype.SelectedIndex = 3 Then
             sql += " where grp_code=24 "
         End If
         sql += " order by acc_name"

@@ -200,7 +200,7 @@ Public Class frmRepPurch
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Try
             Dim Entryno As String
-            Entryno = "PUR-" & DataGridView1.Rows(e.RowIndex).Cells("Entry_No").Value
+            Entryno = DataGridView1.Rows(e.RowIndex).Cells("Trans_type").Value & "-" & DataGridView1.Rows(e.RowIndex).Cells("Entry_No").Value
 
             If IsDBNull(Entryno) Then Exit Sub
             Functions.OpenDoc(Entryno)

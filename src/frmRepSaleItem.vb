@@ -264,7 +264,7 @@ Public Class frmRepSaleItem
         Try
             Dim result As String = ""
             ' A header double-click gives RowIndex -1, and the resulting error is caught below.
-            result = "SLS" & "-" & DataGridView1.Rows(e.RowIndex).Cells("Entry_No").Value
+            result = DataGridView1.Rows(e.RowIndex).Cells("Trans_Type").Value & "-" & DataGridView1.Rows(e.RowIndex).Cells("Entry_No").Value
             If Not IsDBNull(result) Then functions.OpenDoc(result)
         Catch ex As Exception
 

@@ -168,7 +168,7 @@ Public Class frmRepSales
         Try
             ' Double-clicking the header gives RowIndex -1. The empty Catch ignores that, along
             ' with any failure from OpenDoc.
-            docno = "SLS-" & DataGridView1.Rows(e.RowIndex).Cells("Entry_No").Value
+            docno = DataGridView1.Rows(e.RowIndex).Cells("Trans_type").Value & "-" & DataGridView1.Rows(e.RowIndex).Cells("Entry_No").Value
             If Not IsDBNull(docno) Then
                 Call OpenDoc(docno)
             End If
