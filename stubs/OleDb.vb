@@ -328,9 +328,10 @@ Namespace Global.System.Data.OleDb
         Private Function Build() As SqliteCommand
             If conn Is Nothing OrElse conn.State <> ConnectionState.Open Then Throw New InvalidOperationException("ExecuteReader requires an open and available Connection.")
             Dim c = conn.Inner.CreateCommand()
-            c.CommandText = JetSql.Translate(CommandText)
+            Dim placeholders As Integer
+            c.CommandText = JetSql.Translate(CommandText, placeholders)
             If trans IsNot Nothing Then c.Transaction = trans.Inner
-            For i = 0 To params.Count - 1
+            For i = 0 To Math.Min(params.Count, placeholders) - 1
                 c.Parameters.Add(New SqliteParameter("@p" & i, JetSql.ToDb(params(i).Value)))
             Next
             Return c
@@ -346,7 +347,8 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
         Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As DbDataReader
-            Return New OleDbDataReader(Build().ExecuteReader(behavior))
+            Dim c = Build()
+            Return New OleDbDataReader(c.ExecuteReader(behavior), c)
         End Function
         Public Shadows Function ExecuteReader() As OleDbDataReader
             Return CType(ExecuteDbDataReader(CommandBehavior.Default), OleDbDataReader)
@@ -356,15 +358,19 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
-    ''' <summary>Reads SQLite rows; the Jet type names SQLite's own table lacks get their .NET types here.</summary>
+    ''' <summary>Reads SQLite rows, giving each column the .NET type Jet gives its type name (LONG, INTEGER and AUTOINCREMENT Int32, SHORT Int16, SINGLE Single, BYTE Byte).</summary>
     Public Class OleDbDataReader
         Inherits DbDataReader
         Private ReadOnly r As SqliteDataReader
+        Private ReadOnly cmd As SqliteCommand
         Private Shared ReadOnly JetTypes As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase) From {
-            {"SHORT", GetType(Short)}, {"SINGLE", GetType(Single)}, {"BYTE", GetType(Byte)}, {"LONGBINARY", GetType(Byte())}}
+            {"SHORT", GetType(Short)}, {"SMALLINT", GetType(Short)}, {"SINGLE", GetType(Single)}, {"REAL", GetType(Single)},
+            {"BYTE", GetType(Byte)}, {"LONGBINARY", GetType(Byte())}, {"LONG", GetType(Integer)}, {"INTEGER", GetType(Integer)},
+            {"INT", GetType(Integer)}, {"COUNTER", GetType(Integer)}, {"AUTOINCREMENT", GetType(Integer)}}
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
+        Friend Sub New(ByVal reader As SqliteDataReader, ByVal command As SqliteCommand)
             r = reader
+            cmd = command
         End Sub
         Private Function JetType(ByVal i As Integer) As Type
             Dim t As Type = Nothing
@@ -376,7 +382,7 @@ Namespace Global.System.Data.OleDb
         End Function
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
             Dim v = r.GetValue(ordinal), t = JetType(ordinal)
-            If t Is Nothing OrElse IsDBNull(v) OrElse t Is GetType(Byte()) Then Return v
+            If t Is Nothing OrElse Convert.IsDBNull(v) OrElse t Is GetType(Byte()) Then Return v
             Return Convert.ChangeType(v, t, CultureInfo.InvariantCulture)
         End Function
         Public Overrides Function GetValues(ByVal values() As Object) As Integer
@@ -492,6 +498,7 @@ Namespace Global.System.Data.OleDb
         End Function
         Public Overrides Sub Close()
             r.Close()
+            cmd.Dispose()
         End Sub
         Public Overrides Function GetEnumerator() As IEnumerator
             Return New DbEnumerator(Me)
@@ -612,17 +619,19 @@ Namespace Global.System.Data.OleDb
         Private Shared ReadOnly AlterAlter As New Regex("^\s*alter\s+table\s+\S+\s+alter\s+", RegexOptions.IgnoreCase)
         Private Shared ReadOnly Between As New Regex("\bbetween\s+(-?\d+(?:\.\d+)?)\s+and\s+(-?\d+(?:\.\d+)?)", RegexOptions.IgnoreCase)
 
-        Public Shared Function Translate(ByVal sql As String) As String
+        Public Shared Function Translate(ByVal sql As String, Optional ByRef n As Integer = 0) As String
             sql = If(sql, "").Trim().TrimEnd(";"c).Trim()
             ' Literal strings are kept as they are; only the parts between them are changed.
             Dim parts = Literal.Split(sql)
-            Dim n = 0
+            n = 0
             For i = 0 To parts.Length - 1 Step 2
                 Dim s = DateLit.Replace(parts(i), Function(m) "'" & JetDate(m.Groups(1).Value).ToString(DateForm, CultureInfo.InvariantCulture) & "'")
+                Dim k = n
                 s = Regex.Replace(s, "\?", Function(m)
-                                               n += 1
-                                               Return "@p" & (n - 1)
+                                               k += 1
+                                               Return "@p" & (k - 1)
                                            End Function)
+                n = k
                 s = Between.Replace(s, Function(m) If(Val(m.Groups(1).Value) > Val(m.Groups(2).Value), "between " & m.Groups(2).Value & " and " & m.Groups(1).Value, m.Value))
                 parts(i) = s
             Next
