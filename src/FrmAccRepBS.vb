@@ -422,7 +422,7 @@ Public Class FrmAccRepBS
         DG1.Columns("Grp_Code").Width = 50
 
         DG1.Columns("Grp_Name").Visible = False
-        DG1.Columns("Grp_code").Visible = False
+        DG1.Columns("Grp_Code").Visible = False
         ' DispOrder in dtDisp is never filled and is hidden.
         DG1.Columns("DispOrder").Visible = False
 

@@ -164,11 +164,11 @@ Public Class FrmAccRepBal
         DataGridView1.Columns("Grp_Code").DisplayIndex = 6
         DataGridView1.Columns("Mobile").Width = 100
         DataGridView1.Columns("Mobile").DisplayIndex = 4
-        DataGridView1.Columns("rGrp_Name").Visible = False
-        DataGridView1.Columns("rGrp_Code").Visible = False
+        DataGridView1.Columns("RGrp_Name").Visible = False
+        DataGridView1.Columns("RGrp_Code").Visible = False
         DataGridView1.Columns("Grp_Code").Visible = False
         DataGridView1.Columns("Sub_Code").Visible = False
-        DataGridView1.Columns("Subs_type").Visible = False
+        DataGridView1.Columns("Subs_Type").Visible = False
         DataGridView1.Columns("Grp_Name").Visible = False
 
 

@@ -199,10 +199,10 @@ Public Class FrmAccRepDaySum
         DG1.Columns("Trans_Date").DefaultCellStyle.Format = DateFormat
         DG1.Columns("ToBy").Width = 25
         DG1.Columns("ToBy").HeaderText = ""
-        DG1.Columns("Vchr_NO").Width = 70
-        DG1.Columns("Acc_NO").Width = 50
+        DG1.Columns("Vchr_No").Width = 70
+        DG1.Columns("Acc_No").Width = 50
         ' The table has 10 columns, so index 9 moves the account number to the last position.
-        DG1.Columns("Acc_NO").DisplayIndex = 9
+        DG1.Columns("Acc_No").DisplayIndex = 9
         DG1.Columns("Name").Width = 300
         DG1.Columns("Debit").Width = 75
         DG1.Columns("Debit").DefaultCellStyle.Format = Amountformat
@@ -217,7 +217,7 @@ Public Class FrmAccRepDaySum
         Button1.Enabled = "True"
         ' These columns are hidden in the grid only and still reach the report through
         ' dataSortView.
-        DG1.Columns("Vchr_NO").Visible = False
+        DG1.Columns("Vchr_No").Visible = False
         DG1.Columns("Balance").Visible = False
         ProgressBar1.Value = 100
         Me.Cursor = Cursors.Default

@@ -274,7 +274,7 @@ Public Class FrmAccRepPL
         DataGridView1.Columns("Grp_Name").Width = 150
         DataGridView1.Columns("Grp_Code").Width = 50
         DataGridView1.Columns("Grp_Name").Visible = False
-        DataGridView1.Columns("Grp_code").Visible = False
+        DataGridView1.Columns("Grp_Code").Visible = False
         DataGridView1.Columns("DispOrder").Visible = False
         btnPrint.Enabled = True
         Cursor = Cursors.Default
@@ -731,7 +731,7 @@ Public Class FrmAccRepPL
             dtDisp.Columns.Remove("Amount_" & i.ToString)
         Next
 
-        DataGridView1.Columns("dispord1").Visible = False
+        DataGridView1.Columns("DispOrd1").Visible = False
         DataGridView1.Columns("Acc_No").Visible = False
         DataGridView1.Columns("Total").Width = 120
         DataGridView1.Columns("Total").DefaultCellStyle.Format = Amountformat
@@ -739,7 +739,7 @@ Public Class FrmAccRepPL
         DataGridView1.Columns("Grp_Name").Width = 150
         DataGridView1.Columns("Grp_Code").Width = 50
         DataGridView1.Columns("Grp_Name").Visible = False
-        DataGridView1.Columns("Grp_code").Visible = False
+        DataGridView1.Columns("Grp_Code").Visible = False
         DataGridView1.Columns("DispOrder").Visible = False
         btnPrint.Enabled = True
         Cursor = Cursors.Default

@@ -163,11 +163,11 @@ Public Class FrmAccRepTB
         DataGridView1.Columns("Grp_Name").Width = 150
         DataGridView1.Columns("Grp_Code").Width = 50
         DataGridView1.Columns("Grp_Code").DisplayIndex = 5
-        DataGridView1.Columns("rGrp_Name").Visible = False
-        DataGridView1.Columns("rGrp_Code").Visible = False
+        DataGridView1.Columns("RGrp_Name").Visible = False
+        DataGridView1.Columns("RGrp_Code").Visible = False
         DataGridView1.Columns("Grp_Code").Visible = False
         DataGridView1.Columns("Sub_Code").Visible = False
-        DataGridView1.Columns("Subs_type").Visible = False
+        DataGridView1.Columns("Subs_Type").Visible = False
         ' Print is enabled only after dataSortView has been built, because the preview binds to
         ' it.
         Button1.Enabled = True

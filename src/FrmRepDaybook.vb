@@ -210,10 +210,10 @@ Public Class FrmRepDaybook
         DG1.Columns("ToBy").Width = 25
         DG1.Columns("ToBy").HeaderText = ""
 
-        DG1.Columns("Vchr_NO").Width = 70
-        DG1.Columns("Acc_NO").Width = 50
+        DG1.Columns("Vchr_No").Width = 70
+        DG1.Columns("Acc_No").Width = 50
         ' There are ten columns, so index 9 moves the account number to the far right.
-        DG1.Columns("Acc_NO").DisplayIndex = 9
+        DG1.Columns("Acc_No").DisplayIndex = 9
         DG1.Columns("Name").Width = 300
 
 
