@@ -1,6 +1,8 @@
 Public Class frmReportviewer
 
-    Private Sub frmReportviewer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    ' The parent is set before the window is made: setting it later, in Load, makes the window again.
+    Public Sub New()
+        InitializeComponent()
         Me.MdiParent = frmHome
     End Sub
 
