@@ -89,7 +89,7 @@ Public Class frmPayment
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -111,7 +111,7 @@ Public Class frmReceipt
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Cursor = Cursors.Default
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
