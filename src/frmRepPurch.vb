@@ -78,32 +78,32 @@ Public Class frmRepPurch
         DataGridView1.Columns.Clear()
         DataGridView1.DataSource = DtRep
 
-        DataGridView1.Columns("Entry_No").Visible = False
-        DataGridView1.Columns("Entry_date").Width = 90
-        DataGridView1.Columns("Entry_date").DefaultCellStyle.Format = Functions.DateFormat
-        DataGridView1.Columns("Entry_date").HeaderText = "Date"
+        DataGridView1.Columns("Entry_no").Visible = False
+        DataGridView1.Columns("entry_date").Width = 90
+        DataGridView1.Columns("entry_date").DefaultCellStyle.Format = Functions.DateFormat
+        DataGridView1.Columns("entry_date").HeaderText = "Date"
 
         DataGridView1.Columns("Voucher_No").Width = 70
         DataGridView1.Columns("Supplier").Width = 300
 
-        DataGridView1.Columns("amount").Width = 80
-        DataGridView1.Columns("amount").HeaderText = "Amount"
-        DataGridView1.Columns("amount").DefaultCellStyle.Format = Functions.Amountformat
-        DataGridView1.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("Amount").Width = 80
+        DataGridView1.Columns("Amount").HeaderText = "Amount"
+        DataGridView1.Columns("Amount").DefaultCellStyle.Format = Functions.Amountformat
+        DataGridView1.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        DataGridView1.Columns("discount").Width = 80
-        DataGridView1.Columns("discount").DefaultCellStyle.Format = Functions.Amountformat
-        DataGridView1.Columns("discount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("Discount").Width = 80
+        DataGridView1.Columns("Discount").DefaultCellStyle.Format = Functions.Amountformat
+        DataGridView1.Columns("Discount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         DataGridView1.Columns("Additions").Width = 80
         DataGridView1.Columns("Additions").DefaultCellStyle.Format = Functions.Amountformat
         DataGridView1.Columns("Additions").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        DataGridView1.Columns("tax_amt").Width = 80
-        DataGridView1.Columns("tax_amt").DefaultCellStyle.Format = Functions.Amountformat
-        DataGridView1.Columns("tax_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("Tax_Amt").Width = 80
+        DataGridView1.Columns("Tax_Amt").DefaultCellStyle.Format = Functions.Amountformat
+        DataGridView1.Columns("Tax_Amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         ' Hidden when G_TaxSystem is "OFF" in any letter case.
-        DataGridView1.Columns("tax_amt").Visible = Not (G_TaxSystem.ToUpper.Equals("OFF"))
+        DataGridView1.Columns("Tax_Amt").Visible = Not (G_TaxSystem.ToUpper.Equals("OFF"))
 
 
         DataGridView1.Columns("Total").Width = 100

@@ -132,29 +132,29 @@ Public Class frmRepSaleItem
         DataGridView1.DataSource = DtRep
 
         ' This column stays hidden but must exist, because the double-click handler reads it.
-        DataGridView1.Columns("Entry_No").Visible = False
+        DataGridView1.Columns("Entry_no").Visible = False
 
-        DataGridView1.Columns("Entry_date").Width = 90
-        DataGridView1.Columns("Entry_date").DefaultCellStyle.Format = DateFormat
-        DataGridView1.Columns("Entry_date").HeaderText = "Date"
+        DataGridView1.Columns("entry_date").Width = 90
+        DataGridView1.Columns("entry_date").DefaultCellStyle.Format = DateFormat
+        DataGridView1.Columns("entry_date").HeaderText = "Date"
 
         DataGridView1.Columns("Voucher_No").Width = 70
 
-        DataGridView1.Columns("prod_name").Width = 300
+        DataGridView1.Columns("Prod_Name").Width = 300
 
 
-        DataGridView1.Columns("amount").Width = 80
-        DataGridView1.Columns("amount").HeaderText = "Amount"
-        DataGridView1.Columns("amount").DefaultCellStyle.Format = Amountformat
-        DataGridView1.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("Amount").Width = 80
+        DataGridView1.Columns("Amount").HeaderText = "Amount"
+        DataGridView1.Columns("Amount").DefaultCellStyle.Format = Amountformat
+        DataGridView1.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        DataGridView1.Columns("rate").Width = 80
-        DataGridView1.Columns("rate").DefaultCellStyle.Format = Amountformat
-        DataGridView1.Columns("rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("Rate").Width = 80
+        DataGridView1.Columns("Rate").DefaultCellStyle.Format = Amountformat
+        DataGridView1.Columns("Rate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        DataGridView1.Columns("quantity").Width = 80
-        DataGridView1.Columns("quantity").DefaultCellStyle.Format = "###0.00"
-        DataGridView1.Columns("quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("Quantity").Width = 80
+        DataGridView1.Columns("Quantity").DefaultCellStyle.Format = "###0.00"
+        DataGridView1.Columns("Quantity").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         ' Preview uses DtRep, so it is enabled only once a report has been built.
         btnPreview.Enabled = True
