@@ -42,7 +42,6 @@ Partial Class frmReportvieweBill
         Me.KeyPreview = True
         Me.Name = "frmReportvieweBill"
         Me.Text = "Report Viewer"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.ResumeLayout(False)
 
     End Sub

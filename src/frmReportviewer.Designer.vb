@@ -42,7 +42,6 @@ Partial Class frmReportviewer
         Me.KeyPreview = True
         Me.Name = "frmReportviewer"
         Me.Text = "Report Viewer"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.ResumeLayout(False)
 
     End Sub
