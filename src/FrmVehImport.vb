@@ -479,7 +479,7 @@ l0:
             drowmas("Veh_Model") = Mid(drow("Veh_model"), 1, 40)
             drowmas("Veh_Type_str") = Mid(drow("Veh_type"), 1, 30)
             drowmas("inactive") = False
-            drowmas("Folder_Path") = ""
+            drowmas("Folder_Path") = StrDBNotEmpty(drowmas("Folder_Path"))
             ' Loads all policies of the vehicle, not just the matching one, because the latest
             ' flags of all of them are recalculated below.
             Sqlsub = "Select * from Vehicle_Insurance where   VehId=" & drowmas("Veh_ID")

@@ -71,7 +71,7 @@ Public Class frmToDos
 
     Private Sub Phonetxt_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Phonetxt.Validating
         If ActionFlag = "NEW" Then
-            If Not Isempty(Phonetxt.Text) And Not Isempty(partytxt.Text) Then
+            If Not Isempty(Phonetxt.Text) And Isempty(partytxt.Text) Then
                 ' Single quotes are doubled because the phone is embedded in the SQL text.
                 Dim dtResp As DataTable = GetDatatableOL("select top 1 party_name from ToDo_Reminder where phone='" & Phonetxt.Text.Trim.Replace("'", "''") & "' order by entry_date desc", cnnAcc)
                 If dtResp.Rows.Count > 0 Then
@@ -80,7 +80,7 @@ Public Class frmToDos
                 dtResp.Dispose()
             End If
 
-            If Not Isempty(Phonetxt.Text) And Not Isempty(partytxt.Text) Then
+            If Not Isempty(Phonetxt.Text) And Isempty(partytxt.Text) Then
                 Dim dtResp As DataTable = GetDatatableOL("select top 1 party_name from bills where phone_no='" & Phonetxt.Text.Trim.Replace("'", "''") & "' order by entry_date desc", cnnAcc)
                 If dtResp.Rows.Count > 0 Then
                     partytxt.Text = CStr(dtResp.Rows(0).Item(0))
@@ -237,9 +237,8 @@ Public Class frmToDos
                 drMs!Message = Messagetxt.Text
                 drMs!notes = notestxt.Text
                 drMs!is_Done = chkFinished.Checked
-                ' Only type 0 stores a null expiry. For types 2 and 3 the picker's date is stored
-                ' even when its box is unchecked.
-                drMs!Exp_Date = IIf(cmbDocType.SelectedIndex = 0, DBNull.Value, dtpExpiry.Value.Date)
+                ' Type 0, or an unchecked picker, stores a null expiry.
+                drMs!Exp_Date = IIf(cmbDocType.SelectedIndex = 0 Or Not dtpExpiry.Checked, DBNull.Value, dtpExpiry.Value.Date)
                 ' Doc_Type stores the list index, not the text: 0 Service, 1 Document, 2
                 ' Collection, 3 Payment. Reordering the designer items changes the meaning of rows
                 ' already stored.
@@ -270,8 +269,8 @@ Public Class frmToDos
                     End If
                 End Try
             Case "DELETE"
-                ' The form turns red while the prompt is up. The restore below casts Me.Tag, which
-                ' must hold a Color.
+                ' The form turns red while the prompt is up; Tag keeps its colour for the restore below.
+                Me.Tag = Me.BackColor
                 Me.BackColor = Color.Tomato
                 ' DefaultButton2 makes No the default answer.
                 If MsgBox("Are you sure you want to delete ?...!", MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, "Deleting....!") = MsgBoxResult.Yes Then
@@ -493,7 +492,7 @@ L1:
         NavigateTo("Select max(entry_no) as Entry_no from ToDo_Reminder")
     End Sub
     Private Sub btnmoveprev_Click(sender As System.Object, e As System.EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select  entry_no from ToDo_Reminder where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select  max(entry_no) from ToDo_Reminder where entry_no < " & Val(txtEntryNo.Text))
     End Sub
     Private Sub btnmovenext_Click(sender As System.Object, e As System.EventArgs) Handles btnmoveNext.Click
         NavigateTo("Select  entry_no from ToDo_Reminder where entry_no > " & Val(txtEntryNo.Text))

@@ -78,6 +78,10 @@ Public Class frmVehInsurance
         btnColor.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
         btnColor.UseColumnTextForButtonValue = True
 
+        Dim btnAttach As New DataGridViewButtonColumn With {.HeaderText = "Attach", .Text = "Attach", .Name = "btnAttach", .UseColumnTextForButtonValue = True}
+        dgEntry.Columns.Insert(5, btnAttach)
+        btnAttach.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+
         Dim i As Integer = 0
         ' Grid row i matches table row i only because the grid was just bound to this table,
         ' unsorted, and holds no new-row line.
@@ -166,9 +170,9 @@ Public Class frmVehInsurance
             Exit Sub
         End If
         If ActionFlag = "NEW" Then
-            ' The duplicate test matches policy number and policy_type against the combo index,
-            ' across all vehicles and not just this one.
-            If GetRecordCount("Select * from Vehicle_Insurance where policy_no = '" & policynotxt.Text.Replace("'", "''") & "' and policy_type=" & policytypecmb.SelectedIndex) > 0 Then
+            ' The duplicate test matches policy number and policy type across all vehicles and not
+            ' just this one.
+            If GetRecordCount("Select * from Vehicle_Insurance where policy_no = '" & policynotxt.Text.Replace("'", "''") & "' and policy_type_str='" & policytypecmb.Text.Replace("'", "''") & "'") > 0 Then
                 LoadRecords()
                 MsgBox("Policy No already Exists", MsgBoxStyle.Exclamation)
                 Exit Sub

@@ -231,7 +231,7 @@ Public Class frmVehMaster
         addresstxt.Text = ""
         Modelcmb.Text = ""
         mobiletxt.Text = ""
-
+        foldertxt.Text = ""
         chkInactive.Checked = False
         drow = Nothing
     End Sub
