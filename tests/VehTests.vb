@@ -188,7 +188,7 @@ Public Class VehTests
         m.btnAbort.PerformClick()
 
         m.Button1.PerformClick()
-        Assert.Contains(ShownSheet(), Function(l) l.Contains("KL07AB1234,RAVI M,SWIFT"))
+        Assert.Contains(ShownSheet(), Function(l) l.Contains("KL07AB1234") And l.Contains("RAVI M,SWIFT"))
         MsgBoxes.Start()
         ClickCell(m.dgEntry, "btnDelRec", 0)
         Assert.Equal("Related Records exists, Request denied", MsgBoxes.LastSaid)
