@@ -121,8 +121,8 @@ Public Class frmToDoExpiry
                     msg += vbCrLf & ActiveCompany.Name & vbCrLf & ActiveCompany.Add1 & vbCrLf & ActiveCompany.Add2 & vbCrLf & ActiveCompany.Phone
                     Dim url As String = System.Web.HttpUtility.UrlEncode(msg)
                     Clipboard.SetData(DataFormats.Text, msg)
-                    Process.Start("whatsapp://send?phone=91" & drves(0).Item("Phone").ToString.Trim)
-                    Process.Start("whatsapp://send?phone=91" & drves(0).Item("Phone").ToString.Trim & "&text=" & url)
+                    Process.Start("xdg-open", """whatsapp://send?phone=91" & drves(0).Item("Phone").ToString.Trim & """")
+                    Process.Start("xdg-open", """whatsapp://send?phone=91" & drves(0).Item("Phone").ToString.Trim & "&text=" & url & """")
                 End If
 
             End If

@@ -559,8 +559,8 @@ L1:
         End If
 
         Clipboard.SetData(DataFormats.Text, MessageStr)
-        Process.Start("whatsapp://send?phone=" & MobStr)
-        Process.Start("whatsapp://send?phone=" & MobStr & "&text=" & MsgUrlEncoded)
+        Process.Start("xdg-open", """whatsapp://send?phone=" & MobStr & """")
+        Process.Start("xdg-open", """whatsapp://send?phone=" & MobStr & "&text=" & MsgUrlEncoded & """")
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -375,7 +375,7 @@ Public Class frmVehMaster
     Private Sub btnopenfolder_Click(sender As System.Object, e As System.EventArgs) Handles btnopenfolder.Click
         If Not Isempty(foldertxt.Text) Then
             Try
-                Process.Start(foldertxt.Text)
+                Process.Start("xdg-open", """" & foldertxt.Text & """")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 

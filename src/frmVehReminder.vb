@@ -263,8 +263,8 @@ Public Class frmVehReminder
                     Clipboard.SetData(DataFormats.Text, msg)
                     ' The first launch opens the chat without text. The second opens it with the
                     ' encoded message.
-                    Process.Start("whatsapp://send?phone=" & CustPhone)
-                    Process.Start("whatsapp://send?phone=" & CustPhone & "&text=" & ResultStr)
+                    Process.Start("xdg-open", """whatsapp://send?phone=" & CustPhone & """")
+                    Process.Start("xdg-open", """whatsapp://send?phone=" & CustPhone & "&text=" & ResultStr & """")
 
                     ' After the reminder, the status dialog opens so the follow-up can be
                     ' recorded.

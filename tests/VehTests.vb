@@ -72,7 +72,7 @@ Public Class VehTests
     ''' <summary>What the program handed to xdg-open (browser, WhatsApp, file manager).</summary>
     Private Shared ReadOnly Property OpenedLog As String
         Get
-            Return Path.Combine(Path.GetTempPath(), "xdg-open.log")
+            Return If(Environment.GetEnvironmentVariable("XDG_OPEN_LOG"), Path.Combine(Path.GetTempPath(), "xdg-open.log"))
         End Get
     End Property
 
