@@ -43,10 +43,10 @@ Public Class frmToDoExpiry
         End If
         dtlist = GetDatatableOL(sqlstr, cnnAcc)
         dgList.DataSource = dtlist
-        dgList.Columns("entry_date").HeaderText = "Entry Date"
-        dgList.Columns("pkey").Visible = False
+        dgList.Columns("Entry_Date").HeaderText = "Entry Date"
+        dgList.Columns("pKey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_No").Visible = False
         Dim newdate, newdate2, TODAY As Date
         newdate = DateAdd(DateInterval.Day, 1, GetServerDateTime)
         newdate2 = DateAdd(DateInterval.Day, 2, GetServerDateTime)
@@ -65,13 +65,13 @@ Public Class frmToDoExpiry
                     ' blue, because 12 Mar midnight is below the untruncated 12 Mar 15:00.
                     Select Case ro("exp_date")
                         Case Is < GetServerDateTime.Date
-                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.Red
+                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.Red
                         Case Is = TODAY.Date
-                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.DeepPink
+                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.DeepPink
                         Case Is = newdate.Date
-                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.DarkSalmon
+                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.DarkSalmon
                         Case Is < newdate2
-                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.LightSkyBlue
+                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.LightSkyBlue
                     End Select
                 End If
                 i = i + 1
@@ -81,14 +81,14 @@ Public Class frmToDoExpiry
                 If ro("finished") = False Then
                     Select Case ro("due_date")
                         Case Is < GetServerDateTime.Date
-                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.Red
+                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.Red
                         Case Is = TODAY.Date
-                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.DeepPink
+                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.DeepPink
 
                         Case Is = newdate.Date
-                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.DarkSalmon
+                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.DarkSalmon
                         Case Is < newdate2
-                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.LightSkyBlue
+                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.LightSkyBlue
 
                     End Select
                 End If

@@ -114,12 +114,12 @@ Public Class frmToDos
         End If
         dtlist = (GetDatatableOL(SQuery, cnnAcc))
         dgList.DataSource = dtlist
-        dgList.Columns("entry_date").HeaderText = "Entry Date"
-        dgList.Columns("pkey").Visible = False
+        dgList.Columns("Entry_Date").HeaderText = "Entry Date"
+        dgList.Columns("pKey").Visible = False
         dgList.ReadOnly = True
         ' Entry_no is hidden but must stay in the grid, because dgList_CellClick reads it to load
         ' the clicked record.
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_No").Visible = False
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
@@ -423,6 +423,7 @@ Public Class frmToDos
         Phonetxt.Text = StrDBNotEmpty(drTemp1!Phone)
         notestxt.Text = StrDBNotEmpty(drTemp1!Notes)
         dtpDueDate.Value = CDate(drTemp1!due_date)
+        dtpDueDate.Checked = True
         chkFinished.Checked = drTemp1!is_done
         ' The checkbox shows whether Exp_Date is null. On a null, the next line raises error 13
         ' and the handler skips it.

@@ -43,12 +43,12 @@ Public Class frmVehInsurance
         dgEntry.Columns("start_date").DefaultCellStyle.Format = DateFormat
         dgEntry.Columns("expiry_date").DefaultCellStyle.Format = DateFormat
         dgEntry.Columns("remind_date").DefaultCellStyle.Format = DateFormat
-        dgEntry.Columns("policy_type_str").HeaderText = "Policy Type"
+        dgEntry.Columns("policy_type_Str").HeaderText = "Policy Type"
         dgEntry.ReadOnly = True
 
         dgEntry.Columns("back_colour").Visible = False
         dgEntry.Columns("Remarks").HeaderText = "Agent"
-        dgEntry.Columns("NCB_Rate").HeaderText = "NCB %"
+        dgEntry.Columns("ncb_rate").HeaderText = "NCB %"
         Dim btnEdit As DataGridViewButtonColumn = New DataGridViewButtonColumn
         dgEntry.Columns.Insert(0, btnEdit)
 

@@ -58,7 +58,7 @@ Public Class frmVehMaster
         dgEntry.Columns("Veh_model").Width = dgEntry.Width * 0.1
         dgEntry.Columns("Veh_model").HeaderText = "Model"
         dgEntry.Columns("Inactive").Visible = False
-        dgEntry.Columns("veh_type_str").HeaderText = "Vehicle Type"
+        dgEntry.Columns("Veh_type_str").HeaderText = "Vehicle Type"
 
         dgEntry.ReadOnly = True
 

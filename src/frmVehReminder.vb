@@ -100,9 +100,9 @@ Public Class frmVehReminder
         ' Every column named from here on must exist in both queries, or the lookup throws.
         dgEntry.Columns("VehReg_No").HeaderText = "Reg No"
         dgEntry.Columns("Remarks").HeaderText = "Agent"
-        dgEntry.Columns("NCB_Rate").HeaderText = "NCB %"
-        dgEntry.Columns("Expiry_date").DefaultCellStyle.Format = DateFormat
-        dgEntry.Columns("Total_Amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgEntry.Columns("ncb_rate").HeaderText = "NCB %"
+        dgEntry.Columns("expiry_date").DefaultCellStyle.Format = DateFormat
+        dgEntry.Columns("Total_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgEntry.Columns("OD_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgEntry.Columns("TP_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgEntry.Columns("GST_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -150,11 +150,11 @@ Public Class frmVehReminder
                 ' back_colour is an ARGB integer. Null or 0 leaves the default row colour.
                 If Not IsDBNull(DR("back_colour")) AndAlso DR("back_colour") <> 0 Then dgEntry.Rows(ii).DefaultCellStyle.BackColor = Color.FromArgb(DR("back_colour"))
                 If DR("expiry_date") < GetServerDateTime.Date Then
-                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.Red
+                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.Red
                 ElseIf DR("expiry_date") < dt15 Then
-                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.DeepPink
+                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.DeepPink
                 ElseIf DR("expiry_date") < dt2 Then
-                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.Gold
+                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.Gold
                 End If
                 ' Each code is replaced by its status name. A stored code outside 0..5 throws
                 ' here.

@@ -330,7 +330,7 @@ Namespace Global.System.Data.OleDb
             Dim c = conn.Inner.CreateCommand()
             Dim placeholders As Integer
             c.CommandText = JetSql.Translate(CommandText, placeholders)
-            If trans IsNot Nothing Then c.Transaction = trans.Inner
+            If trans IsNot Nothing AndAlso trans.Inner.Connection IsNot Nothing Then c.Transaction = trans.Inner ' a finished transaction is dropped, as OleDb does
             For i = 0 To Math.Min(params.Count, placeholders) - 1
                 c.Parameters.Add(New SqliteParameter("@p" & i, JetSql.ToDb(params(i).Value)))
             Next

@@ -17,24 +17,22 @@ Public Class VehTests
         End Get
     End Property
 
-    ''' <summary>Past the plan gate as openbillform: a first ADMIN password, frmBillMDI, then the billing login.</summary>
+    ''' <summary>Past the plan gate as openbillform leaves it: frmBillMDI, then the billing login as the shipped ADMIN.</summary>
     Private Shared Sub OpenBilling()
         Failed = Nothing
+        For Each o In Application.OpenForms.Cast(Of Form).ToList()
+            o.Close()
+        Next
         TestData.NewAppFolder()
         TestData.OpenAccountsDb()
         MsgBoxes.Start()
-        F.frmusersetup.setUserType = 1
-        OnDialog(Of frmusersetup)(Sub(u)
-                                      u.txtPW1.Text = "abc" : u.txtPW2.Text = "abc"
-                                      u.btnSave.PerformClick()
-                                  End Sub)
-        F.frmusersetup.ShowDialog()
         F.frmBillMDI.Show()
         F.frmBillLogin.Show()
         F.frmBillLogin.UsernameTextBox.Text = "ADMIN"
-        F.frmBillLogin.PasswordTextBox.Text = "abc"
+        F.frmBillLogin.PasswordTextBox.Text = ""
         F.frmBillLogin.OK.PerformClick()
         Assert.Equal("ADMIN", F.frmBillMDI.BillUser)
+        MsgBoxes.Start()
         File.Delete(OpenedLog)
     End Sub
 
@@ -76,9 +74,14 @@ Public Class VehTests
         End Get
     End Property
 
-    Private Shared Function Opened() As String
-        Return If(File.Exists(OpenedLog), File.ReadAllText(OpenedLog), "")
-    End Function
+    ''' <summary>Waits for the opener (it runs apart) to log what it was given, then checks it.</summary>
+    Private Shared Sub AssertOpened(text As String)
+        For i = 1 To 60
+            If File.Exists(OpenedLog) AndAlso File.ReadAllText(OpenedLog).Contains(text) Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.Contains(text, If(File.Exists(OpenedLog), File.ReadAllText(OpenedLog), ""))
+    End Sub
 
     Private Shared Function Rows(g As DataGridView) As Integer
         Return g.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
@@ -180,7 +183,7 @@ Public Class VehTests
         ClickCell(m.dgEntry, "btnEdit", 0)
         m.Nametxt.Text = "RAVI M" : m.foldertxt.Text = G_AppFolder
         m.btnopenfolder.PerformClick()
-        Assert.Contains(G_AppFolder, Opened())
+        AssertOpened(G_AppFolder)
         m.btnSave.PerformClick()
         Assert.Equal(G_AppFolder, Cell("select Folder_Path from Vehicle_Master where Cust_name='RAVI M'"))
         m.btnnew.PerformClick()
@@ -201,8 +204,8 @@ Public Class VehTests
         Dim said As New List(Of String), edited As String = ""
         Dim doc = Path.Combine(G_AppFolder, "policy.pdf")
         File.WriteAllText(doc, "scan")
-        NewVehicle("KL07AB1234", Sub(p)
-                                     AddPolicy(p, "P-1", "MOTOR FULL COVER", #1/1/2025#, #12/31/2025#)
+        NewVehicle("KL07AB1234", Sub(p) AddPolicy(p, "P-1", "MOTOR FULL COVER", #1/1/2025#, #12/31/2025#))
+        OnDialog(Of frmVehInsurance)(Sub(p)
                                      AddPolicy(p, "P-2", "MOTOR FULL COVER", #6/1/2025#, #5/31/2026#)
                                      said.Add(MsgBoxes.LastSaid)
                                      AddPolicy(p, "P-1", "MOTOR FULL COVER", #1/1/2026#, #12/31/2026#)
@@ -223,7 +226,9 @@ Public Class VehTests
                                      a.Close()
                                      MsgBoxes.Start(DialogResult.Yes)
                                      ClickCell(p.dgEntry, "btnDelRec", 0)
+                                     p.Close()
                                  End Sub)
+        ClickCell(F.frmVehMaster.dgEntry, "btnPolicy", 0)
         Assert.Equal({"Unexpired policy exists/ Check Start Date", "Policy No already Exists"}, said)
         Assert.Equal("renewed,True", edited)
         Assert.Equal("C-1,True,1770|P-1,False,1770", Table("select policy_no, latest, Total_amt from Vehicle_Insurance order by expiry_date desc"))
@@ -274,7 +279,7 @@ Public Class VehTests
                                   End Sub)
         MsgBoxes.Start(DialogResult.Yes)
         ClickCell(r.dgEntry, "btnWA", 0)
-        Assert.Contains("whatsapp://send?phone=919847000005&text=", Opened())
+        AssertOpened("whatsapp://send?phone=919847000005&text=")
         Assert.Equal("1,called", Table("select status, notes from Vehicle_Insurance where policy_no='P-10'"))
         r.cmbstatus.SelectedIndex = 0
         Assert.Equal("", Column(r.dgEntry, "Policy_No"))
@@ -322,8 +327,8 @@ Public Class VehTests
         Dim t = F.frmToDos, today = Now.Date
         NewToDo(t, "9847000007", "ANU", today)
         NewToDo(t, "9847000008", "BINU", today)
-        NewToDo(t, "9847000007", "", today.AddDays(3))
-        Assert.Equal("1,ANU|2,BINU|3,ANU", Table("select Entry_No, party_name from ToDo_Reminder order by Entry_No"))
+        NewToDo(t, "9847000007", "", today.AddDays(3), 2)
+        Assert.Equal("1,ANU,|2,BINU,|3,ANU,", Table("select Entry_No, party_name, Exp_Date from ToDo_Reminder order by Entry_No"))
         t.btnnew.PerformClick()
         OnDialog(Of frmHelp)(Sub(h) h.btnOK.PerformClick())
         t.btnCustSearch.PerformClick()
@@ -340,7 +345,7 @@ Public Class VehTests
         t.btnSave.PerformClick()
         Assert.Equal("paid,True", Table("select notes, is_Done from ToDo_Reminder where Entry_No=2"))
         Raise(t.picWA, "OnClick", EventArgs.Empty)
-        Assert.Contains("whatsapp://send?phone=919847000008&text=Call+9847000008", Opened())
+        AssertOpened("whatsapp://send?phone=919847000008&text=Call+9847000008")
         Dim back = t.BackColor
         MsgBoxes.Start(DialogResult.Yes)
         t.btnDel.PerformClick()
@@ -365,7 +370,7 @@ Public Class VehTests
         ClickCell(x.dgList, "Finished", 0)
         Assert.Equal("BINU", Table("select party_name from ToDo_Reminder where is_Done=true"))
         ClickCell(x.dgList, "btnWA", 1)
-        Assert.Contains("whatsapp://send?phone=919847000007&text=Call+9847000007", Opened())
+        AssertOpened("whatsapp://send?phone=919847000007&text=Call+9847000007")
         ClickCell(x.dgList, "party_name", 1, "OnCellDoubleClick")
         Assert.Contains(F.frmBillMDI.MdiChildren.OfType(Of frmToDos), Function(o) o IsNot t AndAlso Val(o.txtEntryNo.Text) = 1)
     End Sub
