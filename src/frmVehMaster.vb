@@ -58,7 +58,7 @@ Public Class frmVehMaster
         dgEntry.Columns("Veh_model").Width = dgEntry.Width * 0.1
         dgEntry.Columns("Veh_model").HeaderText = "Model"
         dgEntry.Columns("Inactive").Visible = False
-        dgEntry.Columns("veh_type_str").HeaderText = "Vehicle Type"
+        dgEntry.Columns("Veh_type_str").HeaderText = "Vehicle Type"
 
         dgEntry.ReadOnly = True
 
@@ -231,7 +231,7 @@ Public Class frmVehMaster
         addresstxt.Text = ""
         Modelcmb.Text = ""
         mobiletxt.Text = ""
-
+        foldertxt.Text = ""
         chkInactive.Checked = False
         drow = Nothing
     End Sub
@@ -375,7 +375,7 @@ Public Class frmVehMaster
     Private Sub btnopenfolder_Click(sender As System.Object, e As System.EventArgs) Handles btnopenfolder.Click
         If Not Isempty(foldertxt.Text) Then
             Try
-                Process.Start(foldertxt.Text)
+                Process.Start("xdg-open", """" & foldertxt.Text & """")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 

@@ -46,10 +46,10 @@ Public Class frmVehReminder
         cmbdate.SelectedIndex = 0
 
         ' This repairs the latest flag. If a vehicle has a record with a later start_date than the
-        ' one flagged latest, the flag moves to the first such row returned.
+        ' one flagged latest, the flag moves to the newest such row.
         Dim DtvV As DataTable = GetDatatable("select vehid,start_date,pkey from Vehicle_Insurance where latest=true", cnnAcc)
         For Each DR As DataRow In DtvV.Rows
-            Dim dtv As DataTable = GetDatatable("select policy_no,pkey from Vehicle_Insurance where vehid=" & DR("Vehid") & " and start_date > " & DateStr(DR("start_date")), cnnAcc)
+            Dim dtv As DataTable = GetDatatable("select policy_no,pkey from Vehicle_Insurance where vehid=" & DR("Vehid") & " and start_date > " & DateStr(DR("start_date")) & " order by start_date desc", cnnAcc)
             If dtv.Rows.Count > 0 Then
                 RunSQLcmd("update Vehicle_Insurance set latest=false where pkey=" & DR("pkey"))
                 RunSQLcmd("update Vehicle_Insurance set latest=true where pkey=" & dtv.Rows(0)("pkey"))
@@ -100,9 +100,9 @@ Public Class frmVehReminder
         ' Every column named from here on must exist in both queries, or the lookup throws.
         dgEntry.Columns("VehReg_No").HeaderText = "Reg No"
         dgEntry.Columns("Remarks").HeaderText = "Agent"
-        dgEntry.Columns("NCB_Rate").HeaderText = "NCB %"
-        dgEntry.Columns("Expiry_date").DefaultCellStyle.Format = DateFormat
-        dgEntry.Columns("Total_Amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        dgEntry.Columns("ncb_rate").HeaderText = "NCB %"
+        dgEntry.Columns("expiry_date").DefaultCellStyle.Format = DateFormat
+        dgEntry.Columns("Total_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgEntry.Columns("OD_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgEntry.Columns("TP_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgEntry.Columns("GST_amt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -150,11 +150,11 @@ Public Class frmVehReminder
                 ' back_colour is an ARGB integer. Null or 0 leaves the default row colour.
                 If Not IsDBNull(DR("back_colour")) AndAlso DR("back_colour") <> 0 Then dgEntry.Rows(ii).DefaultCellStyle.BackColor = Color.FromArgb(DR("back_colour"))
                 If DR("expiry_date") < GetServerDateTime.Date Then
-                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.Red
+                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.Red
                 ElseIf DR("expiry_date") < dt15 Then
-                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.DeepPink
+                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.DeepPink
                 ElseIf DR("expiry_date") < dt2 Then
-                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.Gold
+                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.Gold
                 End If
                 ' Each code is replaced by its status name. A stored code outside 0..5 throws
                 ' here.
@@ -263,8 +263,8 @@ Public Class frmVehReminder
                     Clipboard.SetData(DataFormats.Text, msg)
                     ' The first launch opens the chat without text. The second opens it with the
                     ' encoded message.
-                    Process.Start("whatsapp://send?phone=" & CustPhone)
-                    Process.Start("whatsapp://send?phone=" & CustPhone & "&text=" & ResultStr)
+                    Process.Start("xdg-open", """whatsapp://send?phone=" & CustPhone & """")
+                    Process.Start("xdg-open", """whatsapp://send?phone=" & CustPhone & "&text=" & ResultStr & """")
 
                     ' After the reminder, the status dialog opens so the follow-up can be
                     ' recorded.
