@@ -458,11 +458,7 @@ Namespace Global.System.Data.OleDb
         End Function
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
             Dim n = r.GetName(ordinal)
-            Dim flat = cmd.CommandText
-            Do While Regex.IsMatch(flat, "\([^()]*\)")
-                flat = Regex.Replace(flat, "\([^()]*\)", "_")
-            Loop
-            Dim sel = Regex.Match(flat, "^\s*select\s+(.*?)\s+from\s", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim sel = Regex.Match(cmd.CommandText, "^\s*select\s+(.*?)\s+from\s", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If Not sel.Success Then Return n
             Dim m = Regex.Match(sel.Groups(1).Value, "(?<![\w.])(?:\w+\.)?(" & Regex.Escape(n) & ")\s*(?:,|$)", RegexOptions.IgnoreCase)
             Return If(m.Success, m.Groups(1).Value, n)
