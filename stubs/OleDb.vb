@@ -457,11 +457,7 @@ Namespace Global.System.Data.OleDb
             Return Convert.ToString(GetValue(ordinal))
         End Function
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
-            Dim n = r.GetName(ordinal)
-            Dim sel = Regex.Match(cmd.CommandText, "^\s*select\s+(.*?)\s+from\s", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-            If Not sel.Success Then Return n
-            Dim m = Regex.Match(sel.Groups(1).Value, "(?<![\w.])(?:\w+\.)?(" & Regex.Escape(n) & ")\s*(?:,|$)", RegexOptions.IgnoreCase)
-            Return If(m.Success, m.Groups(1).Value, n)
+            Return r.GetName(ordinal)
         End Function
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
             Return r.GetOrdinal(name)
