@@ -79,11 +79,11 @@ Public Class frmRepPurch
         DataGridView1.DataSource = DtRep
 
         DataGridView1.Columns("Entry_no").Visible = False
-        DataGridView1.Columns("entry_date").Width = 90
-        DataGridView1.Columns("entry_date").DefaultCellStyle.Format = Functions.DateFormat
-        DataGridView1.Columns("entry_date").HeaderText = "Date"
+        DataGridView1.Columns("Entry_Date").Width = 90
+        DataGridView1.Columns("Entry_Date").DefaultCellStyle.Format = Functions.DateFormat
+        DataGridView1.Columns("Entry_Date").HeaderText = "Date"
 
-        DataGridView1.Columns("Voucher_No").Width = 70
+        DataGridView1.Columns("Voucher_no").Width = 70
         DataGridView1.Columns("Supplier").Width = 300
 
         DataGridView1.Columns("Amount").Width = 80

@@ -65,18 +65,18 @@ Public Class frmRepRecs
         DataGridView1.DataSource = DtRep
 
         DataGridView1.Columns("Entry_no").Visible = False
-        DataGridView1.Columns("entry_date").Width = 90
-        DataGridView1.Columns("entry_date").DefaultCellStyle.Format = DateFormat
-        DataGridView1.Columns("entry_date").HeaderText = "Date"
-        DataGridView1.Columns("Voucher_No").Width = 70
-        DataGridView1.Columns("Acc_name").Width = 300
+        DataGridView1.Columns("Entry_Date").Width = 90
+        DataGridView1.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
+        DataGridView1.Columns("Entry_Date").HeaderText = "Date"
+        DataGridView1.Columns("Voucher_no").Width = 70
+        DataGridView1.Columns("Acc_Name").Width = 300
         DataGridView1.Columns("Amount").Width = 80
         DataGridView1.Columns("Amount").HeaderText = "Amount"
         DataGridView1.Columns("Amount").DefaultCellStyle.Format = Amountformat
         DataGridView1.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        DataGridView1.Columns("Discount").Width = 80
-        DataGridView1.Columns("Discount").DefaultCellStyle.Format = Amountformat
-        DataGridView1.Columns("Discount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        DataGridView1.Columns("discount").Width = 80
+        DataGridView1.Columns("discount").DefaultCellStyle.Format = Amountformat
+        DataGridView1.Columns("discount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         btnPreview.Enabled = True
 
         Cursor = Cursors.Default

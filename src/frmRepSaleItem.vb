@@ -134,11 +134,11 @@ Public Class frmRepSaleItem
         ' This column stays hidden but must exist, because the double-click handler reads it.
         DataGridView1.Columns("Entry_no").Visible = False
 
-        DataGridView1.Columns("entry_date").Width = 90
-        DataGridView1.Columns("entry_date").DefaultCellStyle.Format = DateFormat
-        DataGridView1.Columns("entry_date").HeaderText = "Date"
+        DataGridView1.Columns("Entry_Date").Width = 90
+        DataGridView1.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
+        DataGridView1.Columns("Entry_Date").HeaderText = "Date"
 
-        DataGridView1.Columns("Voucher_No").Width = 70
+        DataGridView1.Columns("Voucher_no").Width = 70
 
         DataGridView1.Columns("Prod_Name").Width = 300
 

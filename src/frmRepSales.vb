@@ -62,10 +62,10 @@ Public Class frmRepSales
         DataGridView1.Columns.Clear()
         DataGridView1.DataSource = DtRep
         DataGridView1.Columns("Entry_no").Visible = False
-        DataGridView1.Columns("entry_date").Width = 90
-        DataGridView1.Columns("entry_date").DefaultCellStyle.Format = DateFormat
-        DataGridView1.Columns("entry_date").HeaderText = "Date"
-        DataGridView1.Columns("Voucher_No").Width = 70
+        DataGridView1.Columns("Entry_Date").Width = 90
+        DataGridView1.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
+        DataGridView1.Columns("Entry_Date").HeaderText = "Date"
+        DataGridView1.Columns("Voucher_no").Width = 70
         DataGridView1.Columns("Customer").Width = 300
 
         DataGridView1.Columns("Amount").Width = 80

@@ -101,12 +101,12 @@ Public Class frmRepStock
 		DataGridView1.Columns.Clear()
 		DataGridView1.DataSource = DtRep
 		DataGridView1.Columns("prod_name").Width = 300
-		DataGridView1.Columns("Unit").Width = 50
+		DataGridView1.Columns("unit").Width = 50
 		' Cost, Price and Value exist only when chkcost is checked. Looking them up otherwise
 		' finds no column.
 		If chkcost.Checked = True Then
-			DataGridView1.Columns("Cost").DefaultCellStyle.Format = Rateformat
-			DataGridView1.Columns("Cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+			DataGridView1.Columns("cost").DefaultCellStyle.Format = Rateformat
+			DataGridView1.Columns("cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 			DataGridView1.Columns("price").DefaultCellStyle.Format = Rateformat
 			DataGridView1.Columns("price").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 			DataGridView1.Columns("Value").Width = 80
