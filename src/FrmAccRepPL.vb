@@ -719,6 +719,10 @@ Public Class FrmAccRepPL
         ' Sorting happens after all months are merged, because accounts are added in the order
         ' they first turn up.
         dtDisp = SortDataTable(dtDisp, "DispOrd1")
+        ' Unused months go before binding: Mono's grid keeps columns removed from a bound table.
+        For i As Integer = MonthDiff + 1 To 12
+            dtDisp.Columns.Remove("Amount_" & i.ToString)
+        Next
         DataGridView1.DataSource = dtDisp
         DataGridView1.Columns("Acc_Name").Width = 250
         For i As Integer = 1 To MonthDiff
@@ -726,9 +730,6 @@ Public Class FrmAccRepPL
             DataGridView1.Columns("Amount_" & i.ToString).DefaultCellStyle.Format = Amountformat
             DataGridView1.Columns("Amount_" & i.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DataGridView1.Columns("Amount_" & i.ToString).HeaderText = MonthList(i - 1)
-        Next
-        For i As Integer = MonthDiff + 1 To 12
-            dtDisp.Columns.Remove("Amount_" & i.ToString)
         Next
 
         DataGridView1.Columns("DispOrd1").Visible = False
