@@ -355,7 +355,7 @@ Public Class FrmAccRepBal
                 rdon.btnnew.PerformClick()
                 ' The account is set after the new-entry click, so btnnew runs first and the
                 ' account is applied on top of whatever it sets.
-                rdon.cmbAccount.SelectedValue = AccNo
+                rdon.cmbAccount.SelectedValue = CInt(AccNo)
 
             ElseIf DataGridView1.Columns(e.ColumnIndex).Name = "btnReminder" Then
                 ' This is the default instance, so repeated clicks reuse one form.
