@@ -1,0 +1,320 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' The reports over one day of vouchers posted through the program's own entry screens, each
+''' opened from its menu, shown with its Show button, then previewed and sent to Excel.
+''' </summary>
+Public Class ReportsTests
+    Private Shared ReadOnly Property F As Global.BriteVo.My.MyProject.MyForms
+        Get
+            Return Global.BriteVo.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Function Cell(sql As String) As Object
+        Return GetDatatable(sql, cnnAcc).Rows(0)(0)
+    End Function
+
+    Private Shared Sub Enter(c As Control)
+        c.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
+    Private Shared Function Account(name As String, grp As Integer, phone As String) As Integer
+        Dim no = 2000 + CInt(Cell("select count(*) from accounts"))
+        RunSQLcmd("insert into accounts (acc_no, acc_name, grp_code, grp_name, phone, isVisible, op_balance, op_bal_type) select " & no & ",'" & name & "',grp_code,grp_name,'" & phone & "',1,0,'Dr' from acc_group where grp_code=" & grp)
+        Return no
+    End Function
+
+    ''' <summary>
+    ''' Opens billing and accounts behind the plan gate, signed in as ADMIN, and posts a day:
+    ''' SOAP (20 in stock at cost 10), 2 sold at 25 on credit to ANU, 30 received from ANU in cash, 40 paid in cash for service cost.
+    ''' </summary>
+    Private Shared Sub PostDay()
+        TestData.NewAppFolder()
+        Assert.True(TestData.OpenAccountsDb())
+        MsgBoxes.Start(DialogResult.Yes)
+        TodaysDt = Now
+        F.frmusersetup.setUserType = 1
+        F.frmusersetup.Show()
+        F.frmusersetup.txtPW1.Text = "ADMIN1"
+        F.frmusersetup.txtPW2.Text = "ADMIN1"
+        F.frmusersetup.btnSave.PerformClick()
+        F.frmHome.Show()
+        F.FrmLoginCo.Show()
+        F.FrmLoginCo.UsernameTextBox.Text = "ADMIN"
+        F.FrmLoginCo.PasswordTextBox.Text = "ADMIN1"
+        F.FrmLoginCo.OK.PerformClick()
+        F.frmBillMDI.Show()
+        F.frmBillLogin.Show()
+        F.frmBillLogin.UsernameTextBox.Text = "ADMIN"
+        F.frmBillLogin.PasswordTextBox.Text = "ADMIN1"
+        F.frmBillLogin.OK.PerformClick()
+        RunSQLcmd("insert into products (prod_code, prod_name, unit, price, cost, op_qty, quantity, group_code) values ('P1','SOAP','PCS',25,10,20,20,'G1')")
+        RunSQLcmd("insert into prod_group (group_code, group_name) values ('G1','SOAPS')")
+        Dim anu = Account("ANU", 15, "9811111111")
+        Dim acme = Account("ACME", 16, "")
+
+        ' SOAP's purchase from ACME and sale to ANU, as the invoice screens store them
+        RunSQLcmd("insert into inventory_master (Entry_no,Voucher_no,Inv_no,trans_type,party_name,Entry_Date,Acc_No,Pay_mode,Amount,Amt_Action) values (1,'PU0001','INV-9','PUR','ACME',#" & Today.ToString("MM/dd/yyyy") & "#," & acme & ",2,120,1)")
+        RunSQLcmd("insert into inventory_trans (Entry_no,SL_no,prod_code,ProdName,unit,Rate,Quantity,trans_date,Trans_Type,qty_action) values (1,1,'P1','SOAP','PCS',12,10,#" & Today.ToString("MM/dd/yyyy") & "#,'PUR',1)")
+        RunSQLcmd("insert into acc_trans (trans_no,trans_Date,Vchr_no,Amount,DrAcc_No,CrAcc_No,Trans_Type) values (1,#" & Today.ToString("MM/dd/yyyy") & "#,'PU0001',120,25," & acme & ",'PUR')")
+        RunSQLcmd("insert into inventory_master (Entry_no,Voucher_no,trans_type,party_name,Entry_Date,Acc_No,Pay_mode,Amount,Amt_Action) values (1,'S0001','SLS','ANU',#" & Today.ToString("MM/dd/yyyy") & "#," & anu & ",2,50,1)")
+        RunSQLcmd("insert into inventory_trans (Entry_no,SL_no,prod_code,ProdName,unit,Rate,Quantity,trans_date,Trans_Type,qty_action) values (1,1,'P1','SOAP','PCS',25,2,#" & Today.ToString("MM/dd/yyyy") & "#,'SLS',-1)")
+        RunSQLcmd("insert into acc_trans (trans_no,trans_Date,Vchr_no,Amount,DrAcc_No,CrAcc_No,Trans_Type) values (1,#" & Today.ToString("MM/dd/yyyy") & "#,'S0001',50," & anu & ",26,'SLS')")
+        PostReceipt(anu, 30)
+        PostPayment(31, 40)
+    End Sub
+
+    ''' <summary>A cash receipt from a customer, typed on its screen.</summary>
+    Private Shared Sub PostReceipt(accNo As Integer, amount As Decimal)
+        F.frmHome.tsReceipts.PerformClick()
+        Dim r = F.frmHome.MdiChildren.OfType(Of frmReceipt).Last()
+        r.btnnew.PerformClick()
+        r.cmbpaytype.SelectedIndex = 4
+        r.cmbAccount.SelectedValue = accNo
+        r.amounttxt.Text = amount.ToString()
+        r.cmbPaymode.SelectedIndex = 0
+        r.btnSave.PerformClick()
+    End Sub
+
+    ''' <summary>A cash payment of an expense, typed on its screen.</summary>
+    Private Shared Sub PostPayment(accNo As Integer, amount As Decimal)
+        F.frmHome.tsPayments.PerformClick()
+        Dim p = F.frmHome.MdiChildren.OfType(Of frmPayment).Last()
+        p.btnnew.PerformClick()
+        p.cmbpaytype.SelectedIndex = 0
+        p.cmbAccount.SelectedValue = accNo
+        p.amounttxt.Text = amount.ToString()
+        p.cmbPaymode.SelectedIndex = 0
+        p.btnSave.PerformClick()
+    End Sub
+
+    ''' <summary>The grid of the newest report viewer.</summary>
+    Private Shared Function Viewer() As DataGridView
+        Dim v = Application.OpenForms.Cast(Of Form).Last(Function(x) TypeOf x Is frmReportviewer OrElse TypeOf x Is frmReportvieweBill)
+        Return v.Controls(0).Controls.OfType(Of DataGridView).First()
+    End Function
+
+    ''' <summary>A grid column's values joined by "|".</summary>
+    Private Shared Function Col(g As DataGridView, name As String) As String
+        Return String.Join("|", g.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)))
+    End Function
+
+    Private Shared Function Sum(g As DataGridView, name As String) As Double
+        Return g.Rows.Cast(Of DataGridViewRow).Sum(Function(r) Val(Convert.ToString(r.Cells(name).Value)))
+    End Function
+
+    ''' <summary>The Total of the statement row whose name holds the text.</summary>
+    Private Shared Function Line(g As DataGridView, name As String) As Double
+        Return Val(Convert.ToString(g.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells("Acc_Name").Value).Contains(name)).Cells("Total").Value))
+    End Function
+
+    ''' <summary>Preview opens a viewer showing the grid's rows.</summary>
+    Private Shared Sub PreviewShows(preview As Button, rows As Integer)
+        preview.PerformClick()
+        Assert.Equal(rows, Viewer().RowCount)
+    End Sub
+
+    ''' <summary>The lines of the newest sheet that the Excel stand-in saved.</summary>
+    Private Shared Function LastSheet() As String()
+        Dim saved = New DirectoryInfo(Path.GetTempPath()).GetFiles("*.xls*").OrderBy(Function(x) x.LastWriteTimeUtc).Last()
+        Return File.ReadAllLines(saved.FullName)
+    End Function
+
+    Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
+        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    <Fact>
+    Public Sub LedgerRunsTheBalanceAndOpensTheVoucher()
+        PostDay()
+        F.frmHome.tsLedger.PerformClick()
+        Dim led = F.frmRepLedger
+        led.cmbAccount.Text = "ANU"
+        led.btnShow.PerformClick()
+        Assert.Equal("-30|20", Col(led.DataGridView1, "Balance"))
+        PreviewShows(led.btnPreview, 2)
+        Raise(led.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal("R0001", Application.OpenForms.OfType(Of frmReceipt).Last().vchrnotxt.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExcelWritesTheGridsCells()
+        PostDay()
+        F.frmHome.tsLedger.PerformClick()
+        F.frmRepLedger.cmbAccount.Text = "ANU"
+        F.frmRepLedger.btnShow.PerformClick()
+        F.frmRepLedger.Button1.PerformClick()
+        Dim sheet = LastSheet()
+        Assert.StartsWith("Ledger Report From ", sheet(0))
+        Assert.StartsWith("Trans_Date,Vchr_No,Acc_No,Name,Debit,Credit,Balance", sheet(1))
+        Assert.Contains(",S0001,26,SALES,50,,20,", sheet(3))
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceAgrees()
+        PostDay()
+        F.frmHome.tsTB.PerformClick()
+        Dim tb = F.FrmAccRepTB
+        tb.btnShow.PerformClick()
+        Assert.Equal(180.0, Sum(tb.DataGridView1, "Debit"))
+        Assert.Equal(180.0, Sum(tb.DataGridView1, "Credit"))
+        PreviewShows(tb.Button1, 6)
+    End Sub
+
+    <Fact>
+    Public Sub ProfitAndLossAndItsMonths()
+        PostDay()
+        ' the monthly analysis is offered to a books without stock items
+        RunSQLcmd("delete from products")
+        F.frmHome.tsPL.PerformClick()
+        Dim pl = F.FrmAccRepPL
+        pl.ChkNetOnly.Checked = True
+        pl.chkMonthly.Checked = True
+        pl.btnShow.PerformClick()
+        pl.btnPrint.PerformClick()
+        Assert.StartsWith("Monthly Profit/Loss Analysis,", LastSheet()(0))
+        pl.chkMonthly.Checked = False
+        pl.btnShow.PerformClick()
+        Assert.Equal(50.0, Line(pl.DataGridView1, "Total Revenues"))
+        Assert.Equal(-110.0, Line(pl.DataGridView1, "(Net Loss)"))
+        PreviewShows(pl.btnPrint, pl.DataGridView1.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub BalanceSheetBalancesWithTheClosingStockSet()
+        PostDay()
+        Account("OPENING STOCK", 17, "")
+        F.frmHome.tsBS.PerformClick()
+        Dim bs = F.FrmAccRepBS
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim ss = Application.OpenForms.OfType(Of frmStockSet).FirstOrDefault(Function(x) x.Visible)
+                                If ss Is Nothing Then Exit Sub
+                                tm.Stop()
+                                ss.CalcCS.PerformClick()
+                                ss.OK.PerformClick()
+                            End Sub
+        tm.Start()
+        bs.btnSetStock.PerformClick()
+        bs.btnShow.PerformClick()
+        Assert.Equal(Line(bs.DG1, "Total Assets"), Line(bs.DG1, "Total Liabilities"))
+        Assert.Equal(290.0, Line(bs.DG1, "Total Assets"))
+        PreviewShows(bs.Button1, bs.DG1.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub DayBookListsTheCashVouchers()
+        PostDay()
+        F.frmHome.tsDB.PerformClick()
+        Dim db = F.FrmRepDaybook
+        db.btnShow.PerformClick()
+        Assert.Equal("R0001|P0001", Col(db.DG1, "Vchr_No"))
+        Assert.Equal("30|-10", Col(db.DG1, "Balance"))
+        PreviewShows(db.Button1, 2)
+    End Sub
+
+    <Fact>
+    Public Sub DaySummaryListsEveryVoucher()
+        PostDay()
+        F.frmHome.tsDSum.PerformClick()
+        Dim ds = F.FrmAccRepDaySum
+        ds.btnShow.PerformClick()
+        Assert.Equal("PU0001|PU0001|S0001|S0001|R0001|P0001", Col(ds.DG1, "Vchr_No"))
+        Assert.Equal(200.0, Sum(ds.DG1, "Debit"))
+        PreviewShows(ds.Button1, 6)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptsReport()
+        PostDay()
+        F.frmHome.tsRepRec.PerformClick()
+        F.frmRepRecs.btnShow.PerformClick()
+        Assert.Equal("R0001 ANU 30 Cash", String.Join(" ", {"Voucher_no", "Acc_Name", "Amount", "PayMode"}.Select(Function(c) Col(F.frmRepRecs.DataGridView1, c))))
+        PreviewShows(F.frmRepRecs.btnPreview, 1)
+    End Sub
+
+    <Fact>
+    Public Sub PaymentsReportListsAccountsOfThePayType()
+        PostDay()
+        F.frmHome.tsRepPay.PerformClick()
+        Dim rp = F.frmRepPay
+        rp.cmbPaytype.SelectedIndex = 1
+        Assert.Contains("ACME", CType(rp.cmbAccount.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("Acc_Name").ToString()))
+        rp.cmbPaytype.SelectedIndex = rp.cmbPaytype.Items.Count - 1
+        rp.btnShow.PerformClick()
+        Assert.Equal("P0001 SERVICE COST 40", String.Join(" ", {"Voucher_no", "Acc_Name", "Amount"}.Select(Function(c) Col(rp.DataGridView1, c))))
+        PreviewShows(rp.btnPreview, 1)
+    End Sub
+
+    <Fact>
+    Public Sub CustomerBalanceTakesAReceiptAndAReminder()
+        PostDay()
+        F.frmHome.tsbalrep.PerformClick()
+        Dim bal = F.FrmAccRepBal
+        bal.btnShow.PerformClick()
+        Dim g = bal.DataGridView1
+        Assert.Equal("ANU 20 9811111111", String.Join(" ", {"Acc_Name", "Debit", "Mobile"}.Select(Function(c) Col(g, c))))
+        PreviewShows(bal.Button1, 1)
+        Raise(g, "OnCellClick", New DataGridViewCellEventArgs(g.Columns("btnRec").Index, 0))
+        Assert.Equal("ANU", Application.OpenForms.OfType(Of frmReceipt).Last().cmbAccount.Text)
+        Raise(g, "OnCellClick", New DataGridViewCellEventArgs(g.Columns("btnReminder").Index, 0))
+        Assert.Equal("ANU 9811111111", F.frmToDos.partytxt.Text & " " & F.frmToDos.Phonetxt.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SalesReport()
+        PostDay()
+        F.frmBillMDI.SalesReportToolStripMenuItem.PerformClick()
+        F.frmRepSales.btnShow.PerformClick()
+        Assert.Equal("S0001 ANU 50", String.Join(" ", {"Voucher_no", "Customer", "Total"}.Select(Function(c) Col(F.frmRepSales.DataGridView1, c))))
+        PreviewShows(F.frmRepSales.btnPreview, 1)
+    End Sub
+
+    <Fact>
+    Public Sub SalesItemReport()
+        PostDay()
+        F.frmBillMDI.SalesReportItemToolStripMenuItem.PerformClick()
+        F.frmRepSaleItem.btnShow.PerformClick()
+        Assert.Equal("SOAP 2 50", String.Join(" ", {"Prod_Name", "Quantity", "Amount"}.Select(Function(c) Col(F.frmRepSaleItem.DataGridView1, c))))
+        PreviewShows(F.frmRepSaleItem.btnPreview, 1)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseReport()
+        PostDay()
+        F.frmBillMDI.PurchaseReportToolStripMenuItem.PerformClick()
+        F.frmRepPurch.btnShow.PerformClick()
+        Assert.Equal("PU0001 ACME 120", String.Join(" ", {"Voucher_no", "Supplier", "Total"}.Select(Function(c) Col(F.frmRepPurch.DataGridView1, c))))
+        PreviewShows(F.frmRepPurch.btnPreview, 1)
+    End Sub
+
+    <Fact>
+    Public Sub StockReportValuesTheStock()
+        PostDay()
+        F.frmBillMDI.StockReportToolStripMenuItem.PerformClick()
+        F.frmRepStock.btnShow.PerformClick()
+        Assert.Equal("SOAP 28 280", String.Join(" ", {"prod_name", "Stock", "Value"}.Select(Function(c) Col(F.frmRepStock.DataGridView1, c))))
+        PreviewShows(F.frmRepStock.btnPreview, 1)
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerRunsTheItemsBalance()
+        PostDay()
+        F.frmBillMDI.StockLedgerToolStripMenuItem.PerformClick()
+        Dim sl = F.frmRepStockLedger
+        sl.DtpFrom.Value = Today
+        sl.cmbItem.SelectedValue = "P1"
+        sl.btnShow.PerformClick()
+        Assert.Equal("20|10|-2", Col(sl.DataGridView1, "Quantity"))
+        Assert.Equal("20|30|28", Col(sl.DataGridView1, "Balance"))
+        Assert.Equal("|PU0001|S0001", Col(sl.DataGridView1, "Vchr_No"))
+        PreviewShows(sl.btnPreview, 3)
+    End Sub
+
+    ''' <summary>Shows the grid's rows as "col=value" lines.</summary>
+    Private Shared Function Dump(g As DataGridView) As String
+        Return String.Join(vbLf, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) g.Columns(c.ColumnIndex).Name & "=" & Convert.ToString(c.Value)))))
+    End Function
+End Class
