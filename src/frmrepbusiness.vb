@@ -39,8 +39,8 @@ Public Class frmrepbusiness
         Next
 
         Dim grdDet As New DataGridView
-        grdDet.DataSource = dttemp
         Me.Controls.Add(grdDet)
+        grdDet.DataSource = dttemp
 
         ' The grid only generates its columns once it is on the form, so this removal has to
         ' follow Controls.Add. Index 8 is RecMode in the SELECT list; dropping it leaves only its
@@ -147,8 +147,8 @@ Err_Handler:
         Dim dttemp As DataTable = GetDatatableOL("Select item_name as Service_Items,sum(qty) as Qty,sum((charge_cash+charge_bank)*qty) as Charge,sum((BD.cost_cash+BD.Cost_bank)*qty) as Cost,user_ID from Bills_det BD inner join Bills BM on BD.Entry_no=BM.Entry_No " & strQry & " group by item_name,user_id order by item_name", cnnAcc)
 
         Dim grdDet As New DataGridView
-        grdDet.DataSource = dttemp
         Me.Controls.Add(grdDet)
+        grdDet.DataSource = dttemp
         grdDet.Visible = False
         Dim oWB As Object
         Dim oSheet As Object
@@ -256,8 +256,8 @@ Err_Handler:
         Me.Cursor = Cursors.WaitCursor
         Dim dttemp As DataTable = GetDatatableOL(qrycust, cnnAcc)
         Dim grdDet As New DataGridView
-        grdDet.DataSource = dttemp
         Me.Controls.Add(grdDet)
+        grdDet.DataSource = dttemp
         grdDet.Visible = False
 
         ExporttoExcelDG("Customer Register ", grdDet, 0)
