@@ -313,6 +313,23 @@ Public Class ReportsTests
         PreviewShows(sl.btnPreview, 3)
     End Sub
 
+    <Fact>
+    Public Sub BusinessReportsWriteTheirSheets()
+        PostDay()
+        RunSQLcmd("insert into bills (Entry_no,VchrNo,entry_date,party_name,Phone_no,Charge,Cost,is_credit,user_id) values (1,'B0001',#" & Today.ToString("MM/dd/yyyy") & "#,'RAVI','9800000001',50,200,0,'ADMIN')")
+        RunSQLcmd("insert into bills_det (Entry_no,sl_no,item_name,Qty,Charge_cash,Cost_cash,RecMode) values (1,1,'PAN CARD',1,50,200,0)")
+        F.frmBillMDI.BusinessReportToolStripMenuItem.PerformClick()
+        Dim rb = F.frmrepbusiness
+        rb.Button1.PerformClick()
+        Dim sheet = LastSheet()
+        Assert.StartsWith("Billing Report from ", sheet(0))
+        Assert.Contains(",B0001,RAVI,9800000001,PAN CARD,50,200,,Cash,ADMIN", sheet(3))
+        MsgBoxes.Start(DialogResult.Yes)
+        rb.Button4.PerformClick()
+        Assert.Equal("Soruce of Customer ", MsgBoxes.LastSaid())
+        Assert.Contains("ANU,9811111111", String.Join(vbLf, LastSheet()))
+    End Sub
+
     ''' <summary>Shows the grid's rows as "col=value" lines.</summary>
     Private Shared Function Dump(g As DataGridView) As String
         Return String.Join(vbLf, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) g.Columns(c.ColumnIndex).Name & "=" & Convert.ToString(c.Value)))))
