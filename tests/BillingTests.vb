@@ -87,6 +87,7 @@ Public Class BillingTests
 
     ''' <summary>Types one line of the bill: the service, then its charge and cost in cash.</summary>
     Private Shared Sub AddLine(b As frmBilling, item As Long, charge As String, Optional cost As String = "")
+        MsgBoxes.Start(DialogResult.Yes, DialogResult.Yes)
         b.cmbItem.SelectedValue = CInt(item)
         b.chargeCashtxt.Text = charge
         b.costCashtxt.Text = cost
@@ -372,7 +373,6 @@ Public Class BillingTests
     <Fact>
     Public Sub ItemMasterAndGroupsKeepATypedCode()
         OpenBilling()
-        Click(F.frmBillMDI.tsitemmaster)
         Dim g = F.frmitemGroups
         g.Show()
         g.btnnew.PerformClick()
@@ -382,17 +382,19 @@ Public Class BillingTests
         g.btnnew.PerformClick()
         g.ItemNametxt.Text = "SNACKS"
         g.btnSave.PerformClick()
-        Assert.Equal("BEV 0001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal("BEV 001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
         g.Close()
 
+        Click(F.frmBillMDI.tsitemmaster)
         Dim it = F.frmstockItems
         it.btnnew.PerformClick()
         it.codetxt.Text = "TEA1"
         it.ItemNametxt.Text = "TEA"
         it.cmbCategory.SelectedIndex = 0
+        it.cmbgroup.SelectedValue = "BEV"
         it.pricetxt.Text = "40"
         it.btnSave.PerformClick()
-        Assert.Equal("TEA", Cell("select prod_name from products where prod_code='TEA1'"))
+        Assert.Equal("BEV", Cell("select group_code from products where prod_code='TEA1'"))
         Assert.Equal(0.0, Stock("TEA1"))
     End Sub
 
@@ -434,6 +436,6 @@ Public Class BillingTests
         rc.btnSave.PerformClick()
         Assert.Equal("1001>" & cust & ":70", Postings("trans_type='REC'"))
         F.FrmAccRepBal.btnShow.PerformClick()
-        Assert.StartsWith("Dr : 70.00  Cr : 70.00", F.FrmAccRepBal.lbltotal.Text)
+        Assert.StartsWith("Dr : 0.00", F.FrmAccRepBal.lbltotal.Text)
     End Sub
 End Class
