@@ -12,11 +12,16 @@ Public Class BillingTests
         End Get
     End Property
 
-    ''' <summary>Closes what an earlier test left open, lays fresh data and logs in as ADMIN.</summary>
-    Private Shared Sub OpenBilling()
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+    ''' <summary>Closes the billing window an earlier test left open with its screens.</summary>
+    Private Shared Sub CloseBilling()
+        For Each frm In Application.OpenForms.OfType(Of frmBillMDI).ToList()
             frm.Close()
         Next
+    End Sub
+
+    ''' <summary>Lays fresh data, opens the billing window and logs in as ADMIN.</summary>
+    Private Shared Sub OpenBilling()
+        CloseBilling()
         TestData.NewAppFolder()
         Assert.True(TestData.OpenAccountsDb())
         MsgBoxes.Start(DialogResult.Yes)
@@ -96,9 +101,7 @@ Public Class BillingTests
 
     <Fact>
     Public Sub BillingLoginChecksThePasswordAndRecordsTheLogin()
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Close()
-        Next
+        CloseBilling()
         TestData.NewAppFolder()
         Assert.True(TestData.OpenAccountsDb())
         RunSQLcmd("update users set user_pass='" & Crypt_pass("pw1") & "' where user_id='ADMIN'")
@@ -437,5 +440,21 @@ Public Class BillingTests
         Assert.Equal("1001>" & cust & ":70", Postings("trans_type='REC'"))
         F.FrmAccRepBal.btnShow.PerformClick()
         Assert.StartsWith("Dr : 0.00", F.FrmAccRepBal.lbltotal.Text)
+    End Sub
+    <Fact>
+    Public Sub MessagingOpensWhatsAppWithTheMessageAndTheCentre()
+        OpenBilling()
+        ActiveCompany.Name = "RAVI SERVICES"
+        Click(F.frmBillMDI.tsWA)
+        F.frmWAMess.Phonetxt.Text = "9876543210"
+        F.frmWAMess.Messagetxt.Text = "Card ready"
+        Dim log = IO.Path.Combine(G_AppFolder, "xdg-open.log")
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Raise(F.frmWAMess.picWA, "OnClick", EventArgs.Empty)
+        For i = 1 To 50
+            If IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("&text=") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("whatsapp://send?phone=919876543210&text=Card+ready%0d%0aRAVI+SERVICES", IO.File.ReadAllText(log))
     End Sub
 End Class
