@@ -249,7 +249,7 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
-    Public Sub CustomerBalanceTakesAReceiptAndAReminder()
+    Public Sub CustomerBalanceTakesAReceiptAReminderAndWhatsApp()
         PostDay()
         F.frmHome.tsbalrep.PerformClick()
         Dim bal = F.FrmAccRepBal
@@ -261,6 +261,12 @@ Public Class ReportsTests
         Assert.Equal("ANU", Application.OpenForms.OfType(Of frmReceipt).Last().cmbAccount.Text)
         Raise(g, "OnCellClick", New DataGridViewCellEventArgs(g.Columns("btnReminder").Index, 0))
         Assert.Equal("ANU 9811111111", F.frmToDos.partytxt.Text & " " & F.frmToDos.Phonetxt.Text)
+        Dim log = Path.Combine(G_AppFolder, "opened.log")
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        ActiveCompany.UpiID = "anu@upi"
+        Raise(g, "OnCellClick", New DataGridViewCellEventArgs(g.Columns("btnWA").Index, 0))
+        Threading.Thread.Sleep(500)
+        Assert.Contains("whatsapp://send?phone=919811111111&text=", File.ReadAllText(log))
     End Sub
 
     <Fact>
