@@ -146,6 +146,7 @@ Public Class FrmAttachAnyfile
         DA.Fill(DSet)
         C.Dispose()
         ' Without this, each reload would add another pair of button columns.
+        DG1.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         DG1.Columns.Clear()
         DG1.DataSource = DSet.Tables(0)
 

@@ -27,6 +27,7 @@ Public Class frmVehInsurance
         ' select list for the command builder and the row lookups.
         Dim str As String = "Select Insurer ,policy_no,start_date ,expiry_date,policy_type_str ,ncb_rate ,OD_amt ,TP_amt ,GST_amt ,Total_amt ,policy_Date  ,remind_date ,commission ,point ,status ,notes,Remarks ,latest ,pKey,back_colour,VehID from Vehicle_Insurance  where VehID=" & lblVehicle.Tag & " order by expiry_date desc"
 
+        dgEntry.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         dgEntry.Columns.Clear()
         comm.CommandText = str
         DA.SelectCommand = comm

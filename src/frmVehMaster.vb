@@ -30,6 +30,7 @@ Public Class frmVehMaster
         Dim jSql As String
         jSql = "Select Veh_ID,VehReg_No , Cust_name,Veh_model,veh_type_str,Mobile ,Address,Folder_Path  ,Inactive,pkey from Vehicle_Master " + _
                                               IIf(Functions.Isempty(mstr), "", " where VehReg_No like ? or Mobile like ? or Cust_name like ?") & " order by Veh_ID desc"
+        dgEntry.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         dgEntry.Columns.Clear()
         comm.CommandText = jSql
         comm.Parameters.Clear()

@@ -82,6 +82,7 @@ Public Class frmVehReminder
 
         ' The two queries return different column sets, and the button columns are re-inserted on
         ' each load, so old columns must go first.
+        dgEntry.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         dgEntry.Columns.Clear()
         comm.CommandText = Str
         comm.Parameters.Clear()
