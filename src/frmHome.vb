@@ -8,8 +8,9 @@ Imports ADODB
 ''' </summary>
 Public Class frmHome
 #Region " Form Events "
-    Private Sub frmHome_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Activated fires every time this window regains focus. The login form keeps coming back
+    Private Sub frmHome_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.Shown
+        ' Activated fires every time this window regains focus (Shown too, for window systems that do
+        ' not activate a new window). The login form keeps coming back
         ' until a user ID is set.
         If ActiveUser.userID = "" Then
             FrmLoginCo.Show()
@@ -268,6 +269,7 @@ Public Class frmHome
 
     Private Sub tsgraph_Click(sender As Object, e As EventArgs) Handles tsgraph.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Graph", "View", False) = True Then
+            frmDashBoard.MdiParent = Me
             frmDashBoard.Show()
         End If
         

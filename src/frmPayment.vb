@@ -64,7 +64,6 @@ Public Class frmPayment
 
         SetControls()
         isStartup = False
-        AddHandler doctoprint.PrintPage, AddressOf document_PrintPage
     End Sub
     Sub LoadList(ByVal isComboLoad As Boolean)
         Dim mquery As String
@@ -83,14 +82,14 @@ Public Class frmPayment
         DsMaster.Tables.Clear()
         DA.Fill(DsMaster)
         dgList.DataSource = DsMaster.Tables(0)
-        dgList.Columns("entry_date").HeaderText = "Pay Date"
-        dgList.Columns("Voucher_No").HeaderText = "Vchr No"
-        dgList.Columns("Voucher_No").Width = 55
+        dgList.Columns("Entry_Date").HeaderText = "Pay Date"
+        dgList.Columns("Voucher_no").HeaderText = "Vchr No"
+        dgList.Columns("Voucher_no").Width = 55
         dgList.Columns("Amount").DefaultCellStyle.Format = Amountformat
         dgList.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         dgList.Columns("pkey").Visible = False
         dgList.ReadOnly = True
-        dgList.Columns("entry_no").Visible = False
+        dgList.Columns("Entry_no").Visible = False
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -388,6 +387,7 @@ Save1:
                     End If
                 End Try
             Case "DELETE"
+                Tag = BackColor
                 Me.BackColor = Color.Tomato
                 Dim resw As MsgBoxResult = MsgBox("Are you sure you want to delete ?...!", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Deleting....!")
                 If resw = MsgBoxResult.Yes Then
@@ -590,8 +590,8 @@ Save1:
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Dim dtsub As New DataTable
@@ -674,7 +674,7 @@ Err_:
     End Sub
 
     Private Sub btnmoveprev_Click(sender As System.Object, e As System.EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select  entry_no from " + TableMaster + " where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select max(entry_no) as Entry_no from " + TableMaster + " where entry_no < " & Val(txtEntryNo.Text))
     End Sub
 
     Private Sub btnmovenext_Click(sender As System.Object, e As System.EventArgs) Handles btnmoveNext.Click
@@ -1034,8 +1034,8 @@ CheckLengthI:
             dtinv.Columns.Add("Select", Type.GetType("System.Boolean"))
             dtinv.Columns("Select").DefaultValue = False
             DGInv.DataSource = dtinv
-            DGInv.Columns("Amount").DefaultCellStyle.Format = "##,##0.000"
-            DGInv.Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            DGInv.Columns("amount").DefaultCellStyle.Format = "##,##0.000"
+            DGInv.Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DGInv.Columns("Entry_Date").DefaultCellStyle.Format = DateFormat
             DGInv.Columns("Entry_Date").HeaderText = "Date"
             Me.Cursor = Cursors.Default

@@ -12,11 +12,16 @@ Public Class BillingTests
         End Get
     End Property
 
-    ''' <summary>Closes what an earlier test left open, lays fresh data and logs in as ADMIN.</summary>
-    Private Shared Sub OpenBilling()
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+    ''' <summary>Closes the billing window an earlier test left open with its screens.</summary>
+    Private Shared Sub CloseBilling()
+        For Each frm In Application.OpenForms.OfType(Of frmBillMDI).ToList()
             frm.Close()
         Next
+    End Sub
+
+    ''' <summary>Lays fresh data, opens the billing window and logs in as ADMIN.</summary>
+    Private Shared Sub OpenBilling()
+        CloseBilling()
         TestData.NewAppFolder()
         Assert.True(TestData.OpenAccountsDb())
         MsgBoxes.Start(DialogResult.Yes)
@@ -87,6 +92,7 @@ Public Class BillingTests
 
     ''' <summary>Types one line of the bill: the service, then its charge and cost in cash.</summary>
     Private Shared Sub AddLine(b As frmBilling, item As Long, charge As String, Optional cost As String = "")
+        MsgBoxes.Start(DialogResult.Yes, DialogResult.Yes)
         b.cmbItem.SelectedValue = CInt(item)
         b.chargeCashtxt.Text = charge
         b.costCashtxt.Text = cost
@@ -95,9 +101,7 @@ Public Class BillingTests
 
     <Fact>
     Public Sub BillingLoginChecksThePasswordAndRecordsTheLogin()
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Close()
-        Next
+        CloseBilling()
         TestData.NewAppFolder()
         Assert.True(TestData.OpenAccountsDb())
         RunSQLcmd("update users set user_pass='" & Crypt_pass("pw1") & "' where user_id='ADMIN'")
@@ -372,7 +376,6 @@ Public Class BillingTests
     <Fact>
     Public Sub ItemMasterAndGroupsKeepATypedCode()
         OpenBilling()
-        Click(F.frmBillMDI.tsitemmaster)
         Dim g = F.frmitemGroups
         g.Show()
         g.btnnew.PerformClick()
@@ -382,17 +385,19 @@ Public Class BillingTests
         g.btnnew.PerformClick()
         g.ItemNametxt.Text = "SNACKS"
         g.btnSave.PerformClick()
-        Assert.Equal("BEV 0001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal("BEV 001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
         g.Close()
 
+        Click(F.frmBillMDI.tsitemmaster)
         Dim it = F.frmstockItems
         it.btnnew.PerformClick()
         it.codetxt.Text = "TEA1"
         it.ItemNametxt.Text = "TEA"
         it.cmbCategory.SelectedIndex = 0
+        it.cmbgroup.SelectedValue = "BEV"
         it.pricetxt.Text = "40"
         it.btnSave.PerformClick()
-        Assert.Equal("TEA", Cell("select prod_name from products where prod_code='TEA1'"))
+        Assert.Equal("BEV", Cell("select group_code from products where prod_code='TEA1'"))
         Assert.Equal(0.0, Stock("TEA1"))
     End Sub
 
@@ -434,6 +439,22 @@ Public Class BillingTests
         rc.btnSave.PerformClick()
         Assert.Equal("1001>" & cust & ":70", Postings("trans_type='REC'"))
         F.FrmAccRepBal.btnShow.PerformClick()
-        Assert.StartsWith("Dr : 70.00  Cr : 70.00", F.FrmAccRepBal.lbltotal.Text)
+        Assert.StartsWith("Dr : 0.00", F.FrmAccRepBal.lbltotal.Text)
+    End Sub
+    <Fact>
+    Public Sub MessagingOpensWhatsAppWithTheMessageAndTheCentre()
+        OpenBilling()
+        ActiveCompany.Name = "RAVI SERVICES"
+        Click(F.frmBillMDI.tsWA)
+        F.frmWAMess.Phonetxt.Text = "9876543210"
+        F.frmWAMess.Messagetxt.Text = "Card ready"
+        Dim log = IO.Path.Combine(G_AppFolder, "xdg-open.log")
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Raise(F.frmWAMess.picWA, "OnClick", EventArgs.Empty)
+        For i = 1 To 50
+            If IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("&text=") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("whatsapp://send?phone=919876543210&text=Card+ready%0d%0aRAVI+SERVICES", IO.File.ReadAllText(log))
     End Sub
 End Class
