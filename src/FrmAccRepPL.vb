@@ -274,7 +274,7 @@ Public Class FrmAccRepPL
         DataGridView1.Columns("Grp_Name").Width = 150
         DataGridView1.Columns("Grp_Code").Width = 50
         DataGridView1.Columns("Grp_Name").Visible = False
-        DataGridView1.Columns("Grp_code").Visible = False
+        DataGridView1.Columns("Grp_Code").Visible = False
         DataGridView1.Columns("DispOrder").Visible = False
         btnPrint.Enabled = True
         Cursor = Cursors.Default
@@ -719,6 +719,10 @@ Public Class FrmAccRepPL
         ' Sorting happens after all months are merged, because accounts are added in the order
         ' they first turn up.
         dtDisp = SortDataTable(dtDisp, "DispOrd1")
+        ' Unused months go before binding: Mono's grid keeps columns removed from a bound table.
+        For i As Integer = MonthDiff + 1 To 12
+            dtDisp.Columns.Remove("Amount_" & i.ToString)
+        Next
         DataGridView1.DataSource = dtDisp
         DataGridView1.Columns("Acc_Name").Width = 250
         For i As Integer = 1 To MonthDiff
@@ -727,11 +731,8 @@ Public Class FrmAccRepPL
             DataGridView1.Columns("Amount_" & i.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             DataGridView1.Columns("Amount_" & i.ToString).HeaderText = MonthList(i - 1)
         Next
-        For i As Integer = MonthDiff + 1 To 12
-            dtDisp.Columns.Remove("Amount_" & i.ToString)
-        Next
 
-        DataGridView1.Columns("dispord1").Visible = False
+        DataGridView1.Columns("DispOrd1").Visible = False
         DataGridView1.Columns("Acc_No").Visible = False
         DataGridView1.Columns("Total").Width = 120
         DataGridView1.Columns("Total").DefaultCellStyle.Format = Amountformat
@@ -739,7 +740,7 @@ Public Class FrmAccRepPL
         DataGridView1.Columns("Grp_Name").Width = 150
         DataGridView1.Columns("Grp_Code").Width = 50
         DataGridView1.Columns("Grp_Name").Visible = False
-        DataGridView1.Columns("Grp_code").Visible = False
+        DataGridView1.Columns("Grp_Code").Visible = False
         DataGridView1.Columns("DispOrder").Visible = False
         btnPrint.Enabled = True
         Cursor = Cursors.Default

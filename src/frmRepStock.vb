@@ -105,10 +105,10 @@ Public Class frmRepStock
 		' Cost, Price and Value exist only when chkcost is checked. Looking them up otherwise
 		' finds no column.
 		If chkcost.Checked = True Then
-			DataGridView1.Columns("Cost").DefaultCellStyle.Format = Rateformat
-			DataGridView1.Columns("Cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-			DataGridView1.Columns("Price").DefaultCellStyle.Format = Rateformat
-			DataGridView1.Columns("Price").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+			DataGridView1.Columns("cost").DefaultCellStyle.Format = Rateformat
+			DataGridView1.Columns("cost").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+			DataGridView1.Columns("price").DefaultCellStyle.Format = Rateformat
+			DataGridView1.Columns("price").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 			DataGridView1.Columns("Value").Width = 80
 			DataGridView1.Columns("Value").DefaultCellStyle.Format = Amountformat
 			DataGridView1.Columns("Value").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
