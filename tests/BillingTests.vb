@@ -12,27 +12,6 @@ Public Class BillingTests
         End Get
     End Property
 
-    ''' <summary>Closes the billing window an earlier test left open with its screens.</summary>
-    Private Shared Sub CloseBilling()
-        For Each frm In Application.OpenForms.OfType(Of frmBillMDI).ToList()
-            frm.Close()
-        Next
-    End Sub
-
-    ''' <summary>Lays fresh data, opens the billing window and logs in as ADMIN.</summary>
-    Private Shared Sub OpenBilling()
-        CloseBilling()
-        TestData.NewAppFolder()
-        Assert.True(TestData.OpenAccountsDb())
-        MsgBoxes.Start(DialogResult.Yes)
-        F.frmBillMDI.Show()
-        F.frmBillLogin.Show()
-        F.frmBillLogin.UsernameTextBox.Text = "ADMIN"
-        F.frmBillLogin.PasswordTextBox.Text = ""
-        F.frmBillLogin.OK.PerformClick()
-        Assert.Equal("ADMIN", F.frmBillMDI.BillUser)
-    End Sub
-
     Private Shared Function Q(sql As String) As DataTable
         Return GetDatatable(sql, cnnAcc)
     End Function
@@ -107,15 +86,11 @@ Public Class BillingTests
         RunSQLcmd("update users set user_pass='" & Crypt_pass("pw1") & "' where user_id='ADMIN'")
         MsgBoxes.Start()
         F.frmBillMDI.Show()
-        F.frmBillLogin.Show()
-        F.frmBillLogin.UsernameTextBox.Text = "ADMIN"
-        F.frmBillLogin.PasswordTextBox.Text = "wrong"
-        F.frmBillLogin.OK.PerformClick()
+        LogIn("wrong")
         Assert.Contains("Incorrect", MsgBoxes.LastSaid())
         Assert.True(Isempty(F.frmBillMDI.BillUser))
 
-        F.frmBillLogin.PasswordTextBox.Text = "pw1"
-        F.frmBillLogin.OK.PerformClick()
+        LogIn("pw1")
         Assert.Equal("ADMIN", F.frmBillMDI.BillUser)
         Assert.True(ActiveUserBill.IsAdmin)
         Assert.True(F.Frmmain.billLoggedIn)

@@ -28,12 +28,10 @@ Public Class ReportsTests
 
     ''' <summary>
     ''' Opens billing and accounts behind the plan gate, signed in as ADMIN, and posts a day:
-    ''' SOAP (20 in stock at cost 10), 2 sold at 25 on credit to ANU, 30 received from ANU in cash, 40 paid in cash for service cost.
+    ''' SOAP (20 in stock at cost 10), 10 bought at 12 on credit from ACME, 2 sold at 25 on credit to ANU, 30 received from ANU in cash, 40 paid in cash for service cost.
     ''' </summary>
     Private Shared Sub PostDay()
-        TestData.NewAppFolder()
-        Assert.True(TestData.OpenAccountsDb())
-        MsgBoxes.Start(DialogResult.Yes)
+        OpenBilling()
         TodaysDt = Now
         F.frmusersetup.setUserType = 1
         F.frmusersetup.Show()
@@ -45,23 +43,33 @@ Public Class ReportsTests
         F.FrmLoginCo.UsernameTextBox.Text = "ADMIN"
         F.FrmLoginCo.PasswordTextBox.Text = "ADMIN1"
         F.FrmLoginCo.OK.PerformClick()
-        F.frmBillMDI.Show()
-        F.frmBillLogin.Show()
-        F.frmBillLogin.UsernameTextBox.Text = "ADMIN"
-        F.frmBillLogin.PasswordTextBox.Text = "ADMIN1"
-        F.frmBillLogin.OK.PerformClick()
         RunSQLcmd("insert into products (prod_code, prod_name, unit, price, cost, op_qty, quantity, group_code) values ('P1','SOAP','PCS',25,10,20,20,'G1')")
         RunSQLcmd("insert into prod_group (group_code, group_name) values ('G1','SOAPS')")
         Dim anu = Account("ANU", 15, "9811111111")
         Dim acme = Account("ACME", 16, "")
 
-        ' SOAP's purchase from ACME and sale to ANU, as the invoice screens store them
-        RunSQLcmd("insert into inventory_master (Entry_no,Voucher_no,Inv_no,trans_type,party_name,Entry_Date,Acc_No,Pay_mode,Amount,Amt_Action) values (1,'PU0001','INV-9','PUR','ACME',#" & Today.ToString("MM/dd/yyyy") & "#," & acme & ",2,120,1)")
-        RunSQLcmd("insert into inventory_trans (Entry_no,SL_no,prod_code,ProdName,unit,Rate,Quantity,trans_date,Trans_Type,qty_action) values (1,1,'P1','SOAP','PCS',12,10,#" & Today.ToString("MM/dd/yyyy") & "#,'PUR',1)")
-        RunSQLcmd("insert into acc_trans (trans_no,trans_Date,Vchr_no,Amount,DrAcc_No,CrAcc_No,Trans_Type) values (1,#" & Today.ToString("MM/dd/yyyy") & "#,'PU0001',120,25," & acme & ",'PUR')")
-        RunSQLcmd("insert into inventory_master (Entry_no,Voucher_no,trans_type,party_name,Entry_Date,Acc_No,Pay_mode,Amount,Amt_Action) values (1,'S0001','SLS','ANU',#" & Today.ToString("MM/dd/yyyy") & "#," & anu & ",2,50,1)")
-        RunSQLcmd("insert into inventory_trans (Entry_no,SL_no,prod_code,ProdName,unit,Rate,Quantity,trans_date,Trans_Type,qty_action) values (1,1,'P1','SOAP','PCS',25,2,#" & Today.ToString("MM/dd/yyyy") & "#,'SLS',-1)")
-        RunSQLcmd("insert into acc_trans (trans_no,trans_Date,Vchr_no,Amount,DrAcc_No,CrAcc_No,Trans_Type) values (1,#" & Today.ToString("MM/dd/yyyy") & "#,'S0001',50," & anu & ",26,'SLS')")
+        ' SOAP bought from ACME and sold to ANU, both on credit, on the invoice screens
+        F.frmBillMDI.tspurch.PerformClick()
+        Dim p = F.frmpurchase
+        p.btnnew.PerformClick()
+        p.cmbAccount.SelectedValue = acme
+        p.cmbPayMode.SelectedIndex = 2
+        p.invnotxt.Text = "INV-9"
+        p.codetxt.Text = "P1"
+        Enter(p.codetxt)
+        p.qtytxt.Text = "10"
+        p.pratetxt.Text = "12"
+        p.btnAdd.PerformClick()
+        p.btnSave.PerformClick()
+        F.frmBillMDI.tsSales.PerformClick()
+        Dim s = F.frmsales
+        s.btnnew.PerformClick()
+        s.codetxt.Text = "P1"
+        Enter(s.codetxt)
+        s.qtytxt.Text = "2"
+        Enter(s.pricetxt)
+        s.cmbAccount.SelectedValue = anu
+        s.btnSave.PerformClick()
         PostReceipt(anu, 30)
         PostPayment(31, 40)
     End Sub
@@ -322,8 +330,20 @@ Public Class ReportsTests
     <Fact>
     Public Sub BusinessReportsWriteTheirSheets()
         PostDay()
-        RunSQLcmd("insert into bills (Entry_no,VchrNo,entry_date,party_name,Phone_no,Charge,Cost,is_credit,user_id) values (1,'B0001',#" & Today.ToString("MM/dd/yyyy") & "#,'RAVI','9800000001',50,200,0,'ADMIN')")
-        RunSQLcmd("insert into bills_det (Entry_no,sl_no,item_name,Qty,Charge_cash,Cost_cash,RecMode) values (1,1,'PAN CARD',1,50,200,0)")
+        ' a cash service bill to a walk-in customer, on the billing screen
+        RunSQLcmd("insert into items (item_name, charge, cost, Charge_AccNo, Cost_AccNo) values ('PAN CARD',50,200,12,31)")
+        F.frmBillMDI.tsbilling.PerformClick()
+        Dim b = F.frmBilling
+        b.Loaditems()
+        b.btnnew.PerformClick()
+        b.Phonetxt.Text = "9800000001"
+        b.partytxt.Text = "RAVI"
+        MsgBoxes.Start(DialogResult.Yes, DialogResult.Yes)
+        b.cmbItem.SelectedValue = CInt(Cell("select max(item_id) from items"))
+        b.chargeCashtxt.Text = "50"
+        b.costCashtxt.Text = "200"
+        b.btnAdd.PerformClick()
+        b.btnSave.PerformClick()
         F.frmBillMDI.BusinessReportToolStripMenuItem.PerformClick()
         Dim rb = F.frmrepbusiness
         rb.Button1.PerformClick()
@@ -335,9 +355,4 @@ Public Class ReportsTests
         Assert.Equal("Soruce of Customer ", MsgBoxes.LastSaid())
         Assert.Contains("ANU,9811111111", String.Join(vbLf, LastSheet()))
     End Sub
-
-    ''' <summary>Shows the grid's rows as "col=value" lines.</summary>
-    Private Shared Function Dump(g As DataGridView) As String
-        Return String.Join(vbLf, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) g.Columns(c.ColumnIndex).Name & "=" & Convert.ToString(c.Value)))))
-    End Function
 End Class
