@@ -2,6 +2,7 @@
 # Builds the program and starts it under the current DISPLAY, with the stand-in web service.
 set -euo pipefail
 cd "$(dirname "$0")"
+lpstat -r | grep -q "is running" || cupsd
 dotnet build src/BriteVo.vbproj -c Release -nologo -v q
 export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 port=${PORTAL_PORT:-8642}
