@@ -92,15 +92,33 @@ Namespace Global.Excel
 
         Friend Sub Show()
             Dim sheet = Worksheets(1)
-            Dim grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
-                .ColumnCount = Math.Max(sheet.LastColumn, 1), .RowCount = sheet.LastRow}
+            Dim grid As New DataGridView With {.Dock = DockStyle.Fill, .ColumnCount = Math.Max(sheet.LastColumn, 1)}
             For r = 1 To sheet.LastRow
+                grid.Rows.Add()
                 For c = 1 To sheet.LastColumn
                     grid(c - 1, r - 1).Value = sheet.Cells(r, c).Value
                 Next
             Next
             Dim win As New Form With {.Text = Name, .Width = 800, .Height = 500}
+            ' The sheet can be filled in and saved, as a user does in Excel before an import.
+            Dim save As New Button With {.Text = "Save As...", .Dock = DockStyle.Top}
+            AddHandler save.Click,
+                Sub()
+                    Using dlg As New SaveFileDialog With {.FileName = Name}
+                        If dlg.ShowDialog(win) <> DialogResult.OK Then Return
+                        grid.EndEdit()
+                        For Each row As DataGridViewRow In grid.Rows
+                            If row.IsNewRow Then Continue For
+                            For Each cell As DataGridViewCell In row.Cells
+                                sheet.SetValue(row.Index + 1, cell.ColumnIndex + 1, cell.Value)
+                            Next
+                        Next
+                        SaveAs(dlg.FileName)
+                        win.Text = Name
+                    End Using
+                End Sub
             win.Controls.Add(grid)
+            win.Controls.Add(save)
             win.Show()
         End Sub
     End Class
