@@ -432,7 +432,7 @@ Public Class Frmmain
             If Isemptyol(sender.Tag) Then
                 MsgBox("Sorry, no videos available", MsgBoxStyle.Information)
             End If
-            System.Diagnostics.Process.Start(sender.Tag)
+            System.Diagnostics.Process.Start("xdg-open", """" & sender.Tag & """")
 
         Catch
             MsgBox("Please check the url :" & sender.Tag, MsgBoxStyle.Critical, "Invalid link")
