@@ -311,6 +311,8 @@ Public Class AccountsTests
         Assert.Equal(receipts, F.frmHome.MdiChildren.OfType(Of frmReceipt).Count)
         F.frmHome.tsPayments.PerformClick()
         Assert.True(F.frmPayment.Visible)
+        F.frmPayment.btnnew.PerformClick()
+        Assert.Equal("Access Denied", MsgBoxes.LastSaid())
     End Sub
 
     <Fact>
