@@ -458,6 +458,7 @@ Public Class FrmUsersAcc
         frmUserPermission.Hide()
         frmUserPermission.codetxt.Text = codetxt.Text
         frmUserPermission.LoadPermissions()
+        frmUserPermission.MdiParent = frmHome
         frmUserPermission.Show()
     End Sub
 

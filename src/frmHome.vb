@@ -161,6 +161,9 @@ Public Class frmHome
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsPayments.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Payments", "View", False) = True Then
+            ' Made a child here, before it shows: Mono keeps painting a window that was reparented
+            ' in its own Load after that form is closed, and the error ends the whole program.
+            frmPayment.MdiParent = Me
             frmPayment.Show()
             frmPayment.BringToFront()
         End If
@@ -168,6 +171,7 @@ Public Class frmHome
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsAccounts.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Accounts", "View", False) = True Then
+            frmAccounts.MdiParent = Me
             frmAccounts.Show()
             frmAccounts.BringToFront()
         End If
@@ -175,6 +179,7 @@ Public Class frmHome
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsLedger.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Ledger", "View", False) = True Then
+            frmRepLedger.MdiParent = Me
             frmRepLedger.Show()
             frmRepLedger.BringToFront()
         End If
@@ -182,12 +187,14 @@ Public Class frmHome
 
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsPL.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Report-Profit", "View", False) = True Then
+            FrmAccRepPL.MdiParent = Me
             FrmAccRepPL.Show()
             FrmAccRepPL.BringToFront()
         End If
     End Sub
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsTB.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Report-TB", "View", False) = True Then
+            FrmAccRepTB.MdiParent = Me
             FrmAccRepTB.Show()
             FrmAccRepTB.BringToFront()
 
@@ -196,6 +203,7 @@ Public Class frmHome
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsDB.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Daybook", "View", False) = True Then
+            FrmRepDaybook.MdiParent = Me
             FrmRepDaybook.Show()
             FrmRepDaybook.BringToFront()
         End If
@@ -209,6 +217,7 @@ Public Class frmHome
 
     Private Sub tsJournal_Click(sender As Object, e As EventArgs) Handles tsJournal.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Journal", "View", False) = True Then
+            frmJournal.MdiParent = Me
             frmJournal.Show()
             frmJournal.BringToFront()
         End If
@@ -216,6 +225,7 @@ Public Class frmHome
 
     Private Sub tsChequeClear_Click(sender As Object, e As EventArgs) Handles tsChequeClear.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Cheque Clearing", "View", False) = True Then
+            FrmChequeClear.MdiParent = Me
             FrmChequeClear.Show()
             FrmChequeClear.BringToFront()
         End If
@@ -223,6 +233,7 @@ Public Class frmHome
 
     Private Sub tsRepPay_Click(sender As Object, e As EventArgs) Handles tsRepPay.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Payments", "View", False) = True Then
+            frmRepPay.MdiParent = Me
             frmRepPay.Show()
             frmRepPay.BringToFront()
         End If
@@ -230,18 +241,21 @@ Public Class frmHome
     End Sub
     Private Sub tsRepRec_Click(sender As Object, e As EventArgs) Handles tsRepRec.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Receipts", "View", False) = True Then
+            frmRepRecs.MdiParent = Me
             frmRepRecs.Show()
             frmRepRecs.BringToFront()
         End If
     End Sub
     Private Sub tsDSum_Click(sender As Object, e As EventArgs) Handles tsDSum.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-DaySum", "View", False) = True Then
+            FrmAccRepDaySum.MdiParent = Me
             FrmAccRepDaySum.Show()
             FrmAccRepDaySum.BringToFront()
         End If
     End Sub
     Private Sub tsBS_Click(sender As Object, e As EventArgs) Handles tsBS.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-BSheet", "View", False) = True Then
+            FrmAccRepBS.MdiParent = Me
             FrmAccRepBS.Show()
             FrmAccRepBS.BringToFront()
         End If
@@ -250,6 +264,7 @@ Public Class frmHome
     Private Sub tsUsers_Click(sender As Object, e As EventArgs) Handles tsUsers.Click
         ' Users and Settings check only IsAdmin, not CheckUserAccess.
         If ActiveUser.IsAdmin = True Then
+            FrmUsersAcc.MdiParent = Me
             FrmUsersAcc.Show()
             FrmUsersAcc.BringToFront()
         End If
@@ -261,6 +276,7 @@ Public Class frmHome
 
     Private Sub tsSettings_Click(sender As Object, e As EventArgs) Handles tsSettings.Click
         If ActiveUser.IsAdmin Then
+            frmSettings.MdiParent = Me
             frmSettings.Show()
             frmSettings.BringToFront()
         End If
@@ -277,7 +293,6 @@ Public Class frmHome
 
     Private Sub tsbalrep_Click(sender As Object, e As EventArgs) Handles tsbalrep.Click
         If CheckUserAccess(ActiveUser.userID, TodaysDt, "Reports-Balance", "View", False) = True Then
-            ' Of the toolbar forms, only this one and Receipts are made MDI children here.
             FrmAccRepBal.MdiParent = Me
             FrmAccRepBal.Show()
             FrmAccRepBal.BringToFront()

@@ -199,6 +199,7 @@ Public Class frmSettings
             Exit Sub
         End If
         MsgBox("Please close application from other PC and Also Close Billing Section, before starting Year End Procedure", MsgBoxStyle.Information)
+        frmYearEnd.MdiParent = frmHome
         frmYearEnd.Show()
     End Sub
 
