@@ -31,6 +31,7 @@ Public Class frmBillMDI
             frmBillLogin.Show()
             Exit Sub
         End If
+        frmServItems.MdiParent = Me
         frmServItems.Show()
         frmServItems.BringToFront()
     End Sub
@@ -315,8 +316,7 @@ Public Class frmBillMDI
             frmBillLogin.Show()
             Exit Sub
         End If
-        ' This form is not given this window as MdiParent, so it opens as a separate top-level
-        ' window. The same is true of the service master and insurance expiry forms.
+        frmrepbusiness.MdiParent = Me
         frmrepbusiness.Show()
         frmrepbusiness.BringToFront()
     End Sub

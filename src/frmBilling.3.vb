@@ -240,6 +240,7 @@ Partial Public Class frmBilling
     End Sub
 
     Private Sub btnReports_Click(sender As Object, e As EventArgs)
+        frmrepbusiness.MdiParent = frmBillMDI
         frmrepbusiness.Show()
     End Sub
 
