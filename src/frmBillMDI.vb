@@ -255,6 +255,7 @@ Public Class frmBillMDI
             frmBillLogin.Show()
             Exit Sub
         End If
+        frmVehReminder.MdiParent = Me
         frmVehReminder.Show()
 
     End Sub
