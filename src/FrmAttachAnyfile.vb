@@ -220,7 +220,7 @@ Public Class FrmAttachAnyfile
                 Dim ImgSource As String = PhotoFolder & DRC(0).Item("DocFileName")
                 If My.Computer.FileSystem.FileExists(ImgSource) Then
                     My.Computer.FileSystem.CopyFile(ImgSource, ImgFile)
-                    System.Diagnostics.Process.Start(ImgFile)
+                    System.Diagnostics.Process.Start("xdg-open", """" & ImgFile & """")
                     TmpfilesList.Add(ImgFile)
                 End If
                 Me.Cursor = Cursors.Default
