@@ -98,8 +98,8 @@ Public Class VehTests
 
     ''' <summary>The cells of the sheet the Excel stand-in shows last, one line per row.</summary>
     Private Shared Function ShownSheet() As String()
-        Dim g = Application.OpenForms.OfType(Of Form).Last(Function(w) w.Controls.Count = 1 AndAlso TypeOf w.Controls(0) Is DataGridView).Controls(0)
-        Return CType(g, DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToArray
+        Dim g = Application.OpenForms.OfType(Of Form).Last(Function(w) w.Controls.Count = 2 AndAlso TypeOf w.Controls(0) Is DataGridView AndAlso TypeOf w.Controls(1) Is Button).Controls(0)
+        Return CType(g, DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToArray
     End Function
 
     Private Shared Sub AddCustomer()
