@@ -75,7 +75,7 @@ Public Class frmRepSaleItem
 
         ' Quantity and Amount take the sign of qty_action, negated, so the summary below can add
         ' sales and return rows directly.
-        sql = "Select Voucher_No, entry_date,prod_code,ProdName as Prod_Name,quantity* qty_action*-1 as Quantity,Unit ,Rate, rate*Quantity * qty_action*-1 as Amount ,D.Trans_Type, M.Entry_no from inventory_trans D inner join Inventory_Master M on D.Entry_no=M.Entry_No " _
+        sql = "Select Voucher_No, entry_date,prod_code,ProdName as Prod_Name,quantity* qty_action*-1 as Quantity,Unit ,Rate, rate*Quantity * qty_action*-1 as Amount ,D.Trans_Type, M.Entry_no from inventory_trans D inner join Inventory_Master M on (D.Entry_no=M.Entry_No and D.Trans_Type=M.Trans_Type) " _
             & " where D.trans_type in ('SLS','SRT') and M.trans_type in ('SLS','SRT') and (Entry_date between " & DateStr(DtpFrom.Value) & " and " & DateStr(Dtpto.Value) & ") " _
             & extracriteria & " order by entry_date,D.Trans_type,voucher_no"
 

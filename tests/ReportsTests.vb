@@ -289,10 +289,20 @@ Public Class ReportsTests
     <Fact>
     Public Sub SalesItemReport()
         PostDay()
+        ' one SOAP taken back for cash: the return's entry number is the sale's
+        F.frmBillMDI.tssaleret.PerformClick()
+        Dim r = F.frmSalesRet
+        r.btnnew.PerformClick()
+        r.codetxt.Text = "P1"
+        Enter(r.codetxt)
+        r.qtytxt.Text = "1"
+        Enter(r.pricetxt)
+        r.cmbPayMode.SelectedIndex = 1
+        r.btnSave.PerformClick()
         F.frmBillMDI.SalesReportItemToolStripMenuItem.PerformClick()
         F.frmRepSaleItem.btnShow.PerformClick()
-        Assert.Equal("SOAP 2 50", String.Join(" ", {"Prod_Name", "Quantity", "Amount"}.Select(Function(c) Col(F.frmRepSaleItem.DataGridView1, c))))
-        PreviewShows(F.frmRepSaleItem.btnPreview, 1)
+        Assert.Equal("S0001|SR0001 SOAP|SOAP 2|-1 50|-25", String.Join(" ", {"Voucher_no", "Prod_Name", "Quantity", "Amount"}.Select(Function(c) Col(F.frmRepSaleItem.DataGridView1, c))))
+        PreviewShows(F.frmRepSaleItem.btnPreview, 2)
     End Sub
 
     <Fact>
