@@ -11,31 +11,6 @@ Public Class AccountsTests
         End Get
     End Property
 
-    ''' <summary>A fresh data folder opened as btnAcc_Click does; ADMIN's password set, then signed in through FrmLoginCo.</summary>
-    Private Sub SignIn(Optional user As String = "ADMIN", Optional pw As String = "ADMIN1")
-        TestData.NewAppFolder()
-        For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            fm.Close()
-        Next
-        TodaysDt = Now
-        Assert.True(TestData.OpenAccountsDb(), String.Join("|", MsgBoxes.Said))
-        MsgBoxes.Start()
-        F.frmusersetup.setUserType = 1
-        F.frmusersetup.Show()
-        F.frmusersetup.txtPW1.Text = "ADMIN1"
-        F.frmusersetup.txtPW2.Text = "ADMIN1"
-        F.frmusersetup.btnSave.PerformClick()
-        F.frmHome.Show()
-        Login(user, pw)
-    End Sub
-
-    Private Sub Login(user As String, pw As String)
-        F.FrmLoginCo.Show()
-        F.FrmLoginCo.UsernameTextBox.Text = user
-        F.FrmLoginCo.PasswordTextBox.Text = pw
-        F.FrmLoginCo.OK.PerformClick()
-    End Sub
-
     ''' <summary>Runs a form's grid click handler for the row whose cell col holds value, as a click on column button does.</summary>
     Private Sub ClickGrid(form As Form, grid As DataGridView, col As String, value As Object, button As String)
         Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(col).Value.ToString = value.ToString)
@@ -75,10 +50,10 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub LoginNeedsTheNewAdminPassword()
-        SignIn("ADMIN", "WRONG")
+        AccountsWindow.SignIn("ADMIN", "WRONG")
         Assert.Equal("", ActiveUser.userID)
         Assert.Equal("Invalid Password", MsgBoxes.LastSaid())
-        Login("ADMIN", "ADMIN1")
+        AccountsWindow.Login("ADMIN", "ADMIN1")
         Assert.Equal("ADMIN", ActiveUser.userID)
         Assert.True(ActiveUser.IsAdmin)
         Assert.False(F.FrmLoginCo.Visible)
@@ -87,7 +62,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub AccountHeadsAddEditGroupAndRefuseDelete()
-        SignIn()
+        AccountsWindow.SignIn()
         F.frmAccGroups.Show()
         With F.frmAccGroups
             .btnnew.PerformClick()
@@ -135,7 +110,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub CustomerReceiptSettlesInvoiceNavigatesAndSendsWhatsApp()
-        SignIn()
+        AccountsWindow.SignIn()
         Dim cust = NewAccount("RAVI", 15, "9876543210")
         RunSQLcmd("insert into inventory_master (Entry_no,Voucher_no,trans_type,Entry_Date,Acc_No,Pay_mode,Amount,Tax_Amt,Additions,Discount,Amt_Action) values (7,'S0007','SLS',#12/01/2026#," & cust & ",1,500,25,0,5,1)")
         F.frmHome.tsReceipts.PerformClick()
@@ -179,7 +154,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub ChequePaymentClearsAndUnclearsThroughTheBank()
-        SignIn()
+        AccountsWindow.SignIn()
         Dim sup = NewAccount("ACME", 16)
         Dim bank = NewAccount("SBI", 1)
         F.frmHome.tsPayments.PerformClick()
@@ -224,7 +199,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub JournalPostsEditsAndDeletes()
-        SignIn()
+        AccountsWindow.SignIn()
         F.frmHome.tsJournal.PerformClick()
         With F.frmJournal
             .btnnew.PerformClick()
@@ -248,7 +223,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub GraphNetsIncomeAndExpenseOfTheMonth()
-        SignIn()
+        AccountsWindow.SignIn()
         Dim d = "#" & Format(Now, "MM/dd/yyyy") & "#"
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (" & d & ",100,1001,12,'JRN')")
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (" & d & ",30,12,1001,'JRN')")
@@ -265,7 +240,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub ClosingAccountsBacksUpToTheSettingsFolder()
-        SignIn()
+        AccountsWindow.SignIn()
         Dim folder = Path.Combine(G_AppFolder, "bkp")
         GetMySetting("BACKUP", "Folder1", folder, "", True, "S", "Backup folder 1")
         MsgBoxes.Start(DialogResult.Yes)
@@ -277,7 +252,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub NonAdminUserIsRefusedScreensWithoutPermission()
-        SignIn()
+        AccountsWindow.SignIn()
         F.frmHome.tsReceipts.PerformClick()
         CheckUserAccess("ADMIN", TodaysDt, "Payments", "View", True)
         F.frmHome.tsUsers.PerformClick()
@@ -302,7 +277,7 @@ Public Class AccountsTests
             .btnSaveSerial.PerformClick()
         End With
         ActiveUser.userID = ""
-        Login("CLERK", "PASS")
+        AccountsWindow.Login("CLERK", "PASS")
         Assert.Equal("CLERK", ActiveUser.userID)
         Dim receipts = F.frmHome.MdiChildren.OfType(Of frmReceipt).Count
         MsgBoxes.Start()
@@ -317,7 +292,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub YearEndOpensANewPeriodAndChangePeriodGoesBack()
-        SignIn()
+        AccountsWindow.SignIn()
         F.frmHome.tsSettings.PerformClick()
         F.frmSettings.Button1.PerformClick()
         With F.frmYearEnd
@@ -343,7 +318,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub SerialSettingsNumberTheNextReceipt()
-        SignIn()
+        AccountsWindow.SignIn()
         F.frmHome.tsSettings.PerformClick()
         F.frmSettings.Button3.PerformClick()
         With F.frmSerials
@@ -362,7 +337,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub AccountBalanceAddsDebitsAndTakesCreditsUpToTheDate()
-        SignIn()
+        AccountsWindow.SignIn()
         RunSQLcmd("update accounts set op_balance=100, op_bal_type='Cr' where acc_no=12")
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (#03/10/2027#,40,12,1001,'JRN')")
         RunSQLcmd("insert into acc_trans (trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (#03/12/2027#,15,1001,12,'JRN')")
@@ -374,7 +349,7 @@ Public Class AccountsTests
 
     <Fact>
     Public Sub UserAccessHoldsToTheAllowedDays()
-        SignIn()
+        AccountsWindow.SignIn()
         RunSQLcmd("insert into UserPermissions (ScreenName,User_Id,IsView,IsNew,IsEdit,IsDelete) values ('Receipts','CLERK',1,1,0,0)")
         ActiveUser = New Module1.UserData With {.userID = "CLERK", .DaysBackward = 2, .DaysForward = 0}
         MsgBoxes.Start()

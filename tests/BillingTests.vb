@@ -86,11 +86,11 @@ Public Class BillingTests
         RunSQLcmd("update users set user_pass='" & Crypt_pass("pw1") & "' where user_id='ADMIN'")
         MsgBoxes.Start()
         F.frmBillMDI.Show()
-        LogIn("wrong")
+        BillingWindow.LogIn("wrong")
         Assert.Contains("Incorrect", MsgBoxes.LastSaid())
         Assert.True(Isempty(F.frmBillMDI.BillUser))
 
-        LogIn("pw1")
+        BillingWindow.LogIn("pw1")
         Assert.Equal("ADMIN", F.frmBillMDI.BillUser)
         Assert.True(ActiveUserBill.IsAdmin)
         Assert.True(F.Frmmain.billLoggedIn)

@@ -14,23 +14,7 @@ Public Class PrintTests
     <Fact>
     Public Sub ReceiptPreviewDrawsItsPagesOnTheSavedPrinter()
         Assert.True(PrinterSettings.InstalledPrinters.Cast(Of String).Contains("PDF"), "No CUPS printer ""PDF"": the print service (cupsd) with the queue of .ci/run is needed")
-        TestData.NewAppFolder()
-        For Each fm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            fm.Close()
-        Next
-        TodaysDt = Now
-        Assert.True(TestData.OpenAccountsDb(), String.Join("|", MsgBoxes.Said))
-        MsgBoxes.Start()
-        F.frmusersetup.setUserType = 1
-        F.frmusersetup.Show()
-        F.frmusersetup.txtPW1.Text = "ADMIN1"
-        F.frmusersetup.txtPW2.Text = "ADMIN1"
-        F.frmusersetup.btnSave.PerformClick()
-        F.frmHome.Show()
-        F.FrmLoginCo.Show()
-        F.FrmLoginCo.UsernameTextBox.Text = "ADMIN"
-        F.FrmLoginCo.PasswordTextBox.Text = "ADMIN1"
-        F.FrmLoginCo.OK.PerformClick()
+        AccountsWindow.SignIn()
         SetRegistryKey("RecPayPrinter", "PDF")
         RunSQLcmd("insert into Receipts (Entry_no,Voucher_no,Entry_Date,Acc_no,Amount,pay_type,pay_mode) values (1,'R0001',#12/02/2026#,12,1250,0,0)")
         F.frmHome.tsReceipts.PerformClick()

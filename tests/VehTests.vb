@@ -23,15 +23,7 @@ Public Class VehTests
         For Each o In Application.OpenForms.Cast(Of Form).ToList()
             o.Close()
         Next
-        TestData.NewAppFolder()
-        TestData.OpenAccountsDb()
-        MsgBoxes.Start()
-        F.frmBillMDI.Show()
-        F.frmBillLogin.Show()
-        F.frmBillLogin.UsernameTextBox.Text = "ADMIN"
-        F.frmBillLogin.PasswordTextBox.Text = ""
-        F.frmBillLogin.OK.PerformClick()
-        Assert.Equal("ADMIN", F.frmBillMDI.BillUser)
+        BillingWindow.OpenBilling()
         MsgBoxes.Start()
         File.Delete(OpenedLog)
     End Sub
