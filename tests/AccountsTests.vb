@@ -5,12 +5,6 @@ Imports System.IO
 ''' a fresh copy of the shipped data, behind the plan gate as btnAcc_Click opens it.
 ''' </summary>
 Public Class AccountsTests
-    Private ReadOnly Property F As Global.BriteVo.My.MyProject.MyForms
-        Get
-            Return Global.BriteVo.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>Runs a form's grid click handler for the row whose cell col holds value, as a click on column button does.</summary>
     Private Sub ClickGrid(form As Form, grid As DataGridView, col As String, value As Object, button As String)
         Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(col).Value.ToString = value.ToString)
@@ -30,22 +24,9 @@ Public Class AccountsTests
         tm.Start()
     End Sub
 
-    ''' <summary>Runs a form's private event handler, as a click on a control without PerformClick does.</summary>
-    Private Sub Raise(form As Form, handler As String)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
-    End Sub
-
-    Private Function Rows(sql As String) As DataTable
-        Return GetDatatable(sql, cnnAcc)
-    End Function
-
     Private Function NewAccount(name As String, grp As Integer, Optional phone As String = "") As Integer
         RunSQLcmd("insert into accounts (Acc_no,Acc_name,grp_code,grp_name,op_balance,op_bal_type,isVisible,Phone) values ((select max(acc_no)+1 from accounts where acc_no<>1001),'" & name & "'," & grp & ",'',0,'Dr',1,'" & phone & "')")
-        Return Rows("select acc_no from accounts where acc_name='" & name & "'").Rows(0)(0)
-    End Function
-
-    Private Function Postings(type As String) As String
-        Return String.Join(";", Rows("select DrAcc_No,CrAcc_No,Amount from acc_trans where trans_type='" & type & "' order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ">" & r(1) & "=" & CDec(r(2))))
+        Return Q("select acc_no from accounts where acc_name='" & name & "'").Rows(0)(0)
     End Function
 
     <Fact>
@@ -71,7 +52,7 @@ Public Class AccountsTests
             .cmbBalType.Text = "Cr"
             .btnSave.PerformClick()
         End With
-        Assert.Equal(1, Rows("select * from acc_group where grp_code=37 and grp_name='RENT INCOME' and schedule='II' and bal_type='Cr'").Rows.Count)
+        Assert.Equal(1, Q("select * from acc_group where grp_code=37 and grp_name='RENT INCOME' and schedule='II' and bal_type='Cr'").Rows.Count)
 
         F.frmHome.tsAccounts.PerformClick()
         With F.frmAccounts
@@ -82,7 +63,7 @@ Public Class AccountsTests
             .opBaltxt.Text = "100"
             .btnSave.PerformClick()
         End With
-        Dim acc = Rows("select * from accounts where acc_name='SHOP RENT'")
+        Dim acc = Q("select * from accounts where acc_name='SHOP RENT'")
         Assert.True(acc.Rows.Count = 1, String.Join("|", MsgBoxes.Said))
         Assert.Equal(1002L, CLng(acc.Rows(0)("acc_no")))
         Assert.Equal(37, CInt(acc.Rows(0)("grp_code")))
@@ -95,7 +76,7 @@ Public Class AccountsTests
             .opBaltxt.Text = "250"
             .btnSave.PerformClick()
         End With
-        acc = Rows("select * from accounts where acc_no=1002")
+        acc = Q("select * from accounts where acc_no=1002")
         Assert.Equal(250D, CDec(acc.Rows(0)("op_balance")))
         Assert.True(CBool(acc.Rows(0)("Inactive")))
 
@@ -124,8 +105,8 @@ Public Class AccountsTests
         rec.cmbPaymode.SelectedIndex = 0
         rec.btnSave.PerformClick()
         Assert.Equal("R0001", rec.vchrnotxt.Text)
-        Assert.Equal("1001>" & cust & "=520", Postings("REC"))
-        Assert.Equal(1, Rows("select * from Inv_Settle where trans_type='REC' and doc_EntryNo=7 and Amtpaid=520").Rows.Count)
+        Assert.Equal("1001>" & cust & ":520", Postings("trans_type='REC'"))
+        Assert.Equal(1, Q("select * from Inv_Settle where trans_type='REC' and doc_EntryNo=7 and Amtpaid=520").Rows.Count)
 
 
         ' Two more receipts; Prev from the third goes to the second, not the first.
@@ -144,7 +125,7 @@ Public Class AccountsTests
         rec.CheckNload(1, "")
         Dim log = Path.Combine(G_AppFolder, "xdg-open.log")
         Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
-        Raise(rec, "picWA_Click")
+        Run(rec, "picWA_Click", rec, EventArgs.Empty)
         For i = 1 To 50
             If File.Exists(log) AndAlso File.ReadAllText(log).Contains("&text=") Then Exit For
             Threading.Thread.Sleep(100)
@@ -168,7 +149,7 @@ Public Class AccountsTests
             .amounttxt.Text = "1500.50"
             .btnSave.PerformClick()
         End With
-        Assert.Equal(sup & ">15=1500.5", Postings("PAY"))
+        Assert.Equal(sup & ">15:1500.5", Postings("trans_type='PAY'"))
 
         F.frmHome.tsChequeClear.PerformClick()
         With F.FrmChequeClear
@@ -181,8 +162,8 @@ Public Class AccountsTests
                                         End Sub)
             MsgBoxes.Start(DialogResult.Yes)
             ClickGrid(F.FrmChequeClear, .dgRep, "Cheque_No", "445566", "btnEdit")
-            Assert.Equal(sup & ">15=1500.5;15>" & bank & "=1500.5", Postings("PAY"))
-            Assert.Equal(1, CInt(Rows("select cheq_status from Payments").Rows(0)(0)))
+            Assert.Equal(sup & ">15:1500.5 15>" & bank & ":1500.5", Postings("trans_type='PAY'"))
+            Assert.Equal(1, CInt(Q("select cheq_status from Payments").Rows(0)(0)))
 
             .cmbOption.SelectedIndex = 1
             WhenShown(Of frmCheqStatus)(Sub(d)
@@ -193,8 +174,8 @@ Public Class AccountsTests
             MsgBoxes.Start(DialogResult.Yes)
             ClickGrid(F.FrmChequeClear, .dgRep, "Cheque_No", "445566", "btnEdit")
         End With
-        Assert.Equal(sup & ">15=1500.5", Postings("PAY"))
-        Assert.Equal(0, CInt(Rows("select cheq_status from Payments").Rows(0)(0)))
+        Assert.Equal(sup & ">15:1500.5", Postings("trans_type='PAY'"))
+        Assert.Equal(0, CInt(Q("select cheq_status from Payments").Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -209,15 +190,15 @@ Public Class AccountsTests
             .Narrationtxt.Text = "Festival discount"
             .btnSave.PerformClick()
             Assert.Equal("J0001", .vchrnotxt.Text)
-            Assert.Equal("10>1001=75", Postings("JRN"))
+            Assert.Equal("10>1001:75", Postings("trans_type='JRN'"))
             .btnEdit.PerformClick()
             .amounttxt.Text = "80"
             .btnSave.PerformClick()
-            Assert.Equal("10>1001=80", Postings("JRN"))
+            Assert.Equal("10>1001:80", Postings("trans_type='JRN'"))
             MsgBoxes.Start(DialogResult.Yes)
             .btnDel.PerformClick()
         End With
-        Assert.Equal("", Postings("JRN"))
+        Assert.Equal("", Postings("trans_type='JRN'"))
         Assert.Equal(0L, GetRecordCount("select * from journal"))
     End Sub
 

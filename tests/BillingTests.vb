@@ -6,31 +6,6 @@ Imports BriteVo
 ''' frmBillMDI on a fresh copy of the shipped data as openbillform leaves it, and logs in.
 ''' </summary>
 Public Class BillingTests
-    Private Shared ReadOnly Property F As Global.BriteVo.My.MyProject.MyForms
-        Get
-            Return Global.BriteVo.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Q(sql As String) As DataTable
-        Return GetDatatable(sql, cnnAcc)
-    End Function
-
-    Private Shared Function Cell(sql As String) As Object
-        Return Q(sql).Rows(0)(0)
-    End Function
-
-    ''' <summary>Ledger lines of one voucher as "Dr>Cr:amount", in posting order.</summary>
-    Private Shared Function Postings(where As String) As String
-        Return String.Join(" ", Q("select DrAcc_No, CrAcc_No, Amount from acc_trans where " & where & " order by pkey").Rows.Cast(Of DataRow).
-                           Select(Function(r) r(0) & ">" & r(1) & ":" & CDec(r(2)).ToString("0.##")))
-    End Function
-
-    ''' <summary>Raises a control's event as the user's key or click would (OnKeyPress, OnCellClick ...).</summary>
-    Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
-        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Shared Sub Enter(c As Control)
         Raise(c, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub

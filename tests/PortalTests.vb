@@ -46,16 +46,6 @@ Public Class PortalTests
         End Sub
     End Class
 
-    ''' <summary>Raises a control's event as a click or key press on it does, through its protected On... method.</summary>
-    Private Shared Sub Raise(control As Object, onEvent As String, e As EventArgs)
-        control.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
-    End Sub
-
-    ''' <summary>Calls a private member of a form.</summary>
-    Private Shared Function Run(form As Object, name As String, ParamArray args() As Object) As Object
-        Return form.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, args)
-    End Function
-
     ''' <summary>
     ''' The main window as the login shows it. Its own start-up (update dialog, login) runs before in
     ''' the program, so it is taken off here.

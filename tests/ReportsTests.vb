@@ -6,16 +6,6 @@ Imports System.Reflection
 ''' opened from its menu, shown with its Show button, then previewed and sent to Excel.
 ''' </summary>
 Public Class ReportsTests
-    Private Shared ReadOnly Property F As Global.BriteVo.My.MyProject.MyForms
-        Get
-            Return Global.BriteVo.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Cell(sql As String) As Object
-        Return GetDatatable(sql, cnnAcc).Rows(0)(0)
-    End Function
-
     Private Shared Sub Enter(c As Control)
         c.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(ChrW(13))})
     End Sub
@@ -130,10 +120,6 @@ Public Class ReportsTests
         Return File.ReadAllLines(saved.FullName)
     End Function
 
-    Private Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
-        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     <Fact>
     Public Sub LedgerRunsTheBalanceAndOpensTheVoucher()
         PostDay()
@@ -143,21 +129,13 @@ Public Class ReportsTests
         led.btnShow.PerformClick()
         Assert.Equal("-30|20", Col(led.DataGridView1, "Balance"))
         PreviewShows(led.btnPreview, 2)
-        Raise(led.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-        Assert.Equal("R0001", Application.OpenForms.OfType(Of frmReceipt).Last().vchrnotxt.Text)
-    End Sub
-
-    <Fact>
-    Public Sub ExcelWritesTheGridsCells()
-        PostDay()
-        F.frmHome.tsLedger.PerformClick()
-        F.frmRepLedger.cmbAccount.Text = "ANU"
-        F.frmRepLedger.btnShow.PerformClick()
-        F.frmRepLedger.Button1.PerformClick()
+        led.Button1.PerformClick()
         Dim sheet = LastSheet()
         Assert.StartsWith("Ledger Report From ", sheet(0))
         Assert.StartsWith("Trans_Date,Vchr_No,Acc_No,Name,Debit,Credit,Balance", sheet(1))
         Assert.Contains(",S0001,26,SALES,50,,20,", sheet(3))
+        Raise(led.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal("R0001", Application.OpenForms.OfType(Of frmReceipt).Last().vchrnotxt.Text)
     End Sub
 
     <Fact>

@@ -50,11 +50,6 @@ Public Class VehTests
         tm.Start()
     End Sub
 
-    ''' <summary>Raises a control's event as the user's action does (OnCellClick, OnValidating, OnClick ...).</summary>
-    Private Shared Sub Raise(c As Object, onEvent As String, e As EventArgs)
-        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     Private Shared Sub ClickCell(g As DataGridView, col As String, row As Integer, Optional onEvent As String = "OnCellClick")
         Raise(g, onEvent, New DataGridViewCellEventArgs(g.Columns(col).Index, row))
     End Sub
@@ -82,10 +77,6 @@ Public Class VehTests
     ''' <summary>The rows of a query, "|" between rows and "," between values.</summary>
     Private Shared Function Table(sql As String) As String
         Return String.Join("|", GetDatatable(sql, cnnAcc).Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
-    End Function
-
-    Private Shared Function Cell(sql As String) As Object
-        Return GetDatatable(sql, cnnAcc).Rows(0)(0)
     End Function
 
     ''' <summary>The cells of the sheet the Excel stand-in shows last, one line per row.</summary>
