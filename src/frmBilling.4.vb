@@ -37,11 +37,14 @@ Partial Public Class frmBilling
         End If
         Select Case ActionFlag
             Case "NEW", "EDIT"
-                Supcmd.CommandText = "Select * from " & TableMaster & " where Entry_no=" & Trim(txtEntryNo.Text)
+                Supcmd.CommandText = "Select * from " & TableMaster & " where Entry_no=?"
+                Supcmd.Parameters.AddWithValue("@Entry_no", Val(txtEntryNo.Text))
                 daMast.Fill(dsAdd, TableMaster)
-                subcmd.CommandText = "Select * from " & TableSub & " where Entry_no=" & Trim(txtEntryNo.Text)
+                subcmd.CommandText = "Select * from " & TableSub & " where Entry_no=?"
+                subcmd.Parameters.AddWithValue("@Entry_no", Val(txtEntryNo.Text))
                 daSub.Fill(dsAdd, TableSub)
-                acramtcmd.CommandText = "select * from " & TableAcc & " where Trans_no=" & Trim(txtEntryNo.Text) & " and trans_type like '" & TransType & "' "
+                acramtcmd.CommandText = "select * from " & TableAcc & " where Trans_no=? and trans_type like '" & TransType & "' "
+                acramtcmd.Parameters.AddWithValue("@Trans_no", Val(txtEntryNo.Text))
                 daAcTran.Fill(dsAdd, TableAcc)
                 If ActionFlag = "NEW" Then
                     If dsAdd.Tables(TableMaster).Rows.Count > 0 Then
