@@ -163,9 +163,11 @@ Public Class frmJournal
                 Return False
             End If
         End If
-        cmdMast.CommandText = "Select * from Journal where Entry_no=" & Val(txtEntryNo.Text)
+        cmdMast.CommandText = "Select * from Journal where Entry_no=?"
+        cmdMast.Parameters.AddWithValue("@Entry_no", Val(txtEntryNo.Text))
         daMast.Fill(dsAdd, TableMaster)
-        cmdAcc.CommandText = "select * from Acc_Trans where Trans_no=" & Val(txtEntryNo.Text) & " and trans_type like '" & TransType & "' "
+        cmdAcc.CommandText = "select * from Acc_Trans where Trans_no=? and trans_type like '" & TransType & "' "
+        cmdAcc.Parameters.AddWithValue("@Trans_no", Val(txtEntryNo.Text))
         daAcTran.Fill(dsAdd, TableAcc)
         If ActionFlag = "NEW" Then
             drMast = dsAdd.Tables(TableMaster).NewRow
@@ -290,9 +292,9 @@ Public Class frmJournal
     Function CheckNload(ByVal Eno As Long, ByVal ENoStr As String) As Boolean
         Dim tbl As DataTable
         If Eno > 0 Then
-            tbl = GetDatatable("SELECT * from Journal where Entry_no=" & Eno, cnnAcc)
+            tbl = GetDatatable("SELECT * from Journal where Entry_no=?", cnnAcc, Eno)
         Else
-            tbl = GetDatatable("SELECT * from Journal where Voucher_no='" & Replace(ENoStr, "'", "''") & "'", cnnAcc)
+            tbl = GetDatatable("SELECT * from Journal where Voucher_no=?", cnnAcc, ENoStr)
         End If
         If tbl.Rows.Count = 0 Then
             MsgBox("Not Found", vbInformation, "Load Voucher")
@@ -326,17 +328,17 @@ Public Class frmJournal
     End Sub
 
     Private Sub btnmoveprev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select max(entry_no) as Entry_no from Journal where entry_no < " & Val(txtEntryNo.Text))
+        NavigateTo("Select max(entry_no) as Entry_no from Journal where entry_no < ?", Val(txtEntryNo.Text))
     End Sub
 
     Private Sub btnmovenext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmoveNext.Click
-        NavigateTo("Select min(entry_no) as Entry_no from Journal where entry_no > " & Val(txtEntryNo.Text))
+        NavigateTo("Select min(entry_no) as Entry_no from Journal where entry_no > ?", Val(txtEntryNo.Text))
     End Sub
 
-    ''' <summary>Loads the entry number SQuery returns; zero means none in that direction.</summary>
-    Private Sub NavigateTo(ByVal SQuery As String)
-        Dim ENo As Long = GetNavigNo(SQuery)
-        If ENo <> 0 Then CheckNload(ENo, "")
+    ''' <summary>Loads the entry number SQuery returns with Values bound to its ? marks; none is loaded when there is none in that direction.</summary>
+    Private Sub NavigateTo(ByVal SQuery As String, ByVal ParamArray Values() As Object)
+        Dim tbl As DataTable = GetDatatable(SQuery, cnnAcc, Values)
+        If tbl.Rows.Count > 0 AndAlso Not IsDBNull(tbl.Rows(0)(0)) Then CheckNload(tbl.Rows(0)(0), "")
     End Sub
 
     Private Sub vchrnotxt_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles vchrnotxt.Validating
