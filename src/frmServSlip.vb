@@ -42,11 +42,14 @@ Public Class frmServSlip
 
     Public Sub LoadList()
         If isformloading Then Exit Sub
-        Dim SqCriteria As String = ""
-        searchtxt.Text = searchtxt.Text.Replace("'", "").Replace("%", "").Replace("*", "")
-        If Not Isemptyol(searchtxt.Text) Then SqCriteria = " where party_name like '%" & searchtxt.Text & "%' or Phone_no like '%" & searchtxt.Text & "%' or VchrNo like '%" & searchtxt.Text & "%'"
+        Dim SqList As String = "Select VchrNo,Entry_date,Token_No,party_name,Phone_no,Status_mess,Entry_no from Service_Slip "
+        Dim mstr As String = "%" & searchtxt.Text & "%"
         dgList.Columns.Clear()
-        dtlist = GetDatatableOL("Select VchrNo,Entry_date,Token_No,party_name,Phone_no,Status_mess,Entry_no from Service_Slip " & SqCriteria & " order by Entry_No desc", cnnAcc)
+        If Isemptyol(searchtxt.Text) Then
+            dtlist = GetDatatable(SqList & " order by Entry_No desc", cnnAcc)
+        Else
+            dtlist = GetDatatable(SqList & " where party_name like ? or Phone_no like ? or VchrNo like ? order by Entry_No desc", cnnAcc, mstr, mstr, mstr)
+        End If
         dgList.DataSource = dtlist
         dgList.Columns("VchrNo").HeaderText = "Slip No"
         dgList.Columns("Entry_date").HeaderText = "Date"
@@ -217,7 +220,7 @@ Public Class frmServSlip
     End Sub
 
     Public Function CheckNload(ENoStr As String) As Boolean
-        Dim dt As DataTable = GetDatatableOL("SELECT * from Service_Slip where Entry_no=" & Val(ENoStr), cnnAcc)
+        Dim dt As DataTable = GetDatatable("SELECT * from Service_Slip where Entry_no=?", cnnAcc, Val(ENoStr))
         If dt.Rows.Count = 0 Then
             MsgBox("Not Found", MsgBoxStyle.Information, "Load Voucher")
             Return False
@@ -258,9 +261,9 @@ Public Class frmServSlip
     Private Sub Phonetxt_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Phonetxt.Validating
         ' A known mobile number fills the party name from the latest slip or bill.
         If ActionFlag <> "NEW" Or Isempty(Phonetxt.Text) Or Not Isempty(partytxt.Text) Then Exit Sub
-        Dim Ph As String = Phonetxt.Text.Trim.Replace("'", "''")
-        Dim dt As DataTable = GetDatatableOL("select top 1 party_name,Add1 from Service_Slip where Phone_no='" & Ph & "' order by Entry_No desc", cnnAcc)
-        If dt.Rows.Count = 0 Then dt = GetDatatableOL("select top 1 party_name,'' as Add1 from Bills where Phone_no='" & Ph & "' order by Entry_No desc", cnnAcc)
+        Dim Ph As String = Phonetxt.Text.Trim
+        Dim dt As DataTable = GetDatatable("select top 1 party_name,Add1 from Service_Slip where Phone_no=? order by Entry_No desc", cnnAcc, Ph)
+        If dt.Rows.Count = 0 Then dt = GetDatatable("select top 1 party_name,'' as Add1 from Bills where Phone_no=? order by Entry_No desc", cnnAcc, Ph)
         If dt.Rows.Count > 0 Then
             partytxt.Text = StrDBNotEmpty(dt.Rows(0)(0))
             Addresstxt.Text = StrDBNotEmpty(dt.Rows(0)(1))
@@ -274,14 +277,14 @@ Public Class frmServSlip
         NavigateTo("Select max(entry_no) as Entry_no from Service_Slip")
     End Sub
     Private Sub btnmoveprev_Click(sender As Object, e As EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select entry_no from Service_Slip where entry_no < " & Val(txtEntryNo.Text) & " order by entry_no desc")
+        NavigateTo("Select entry_no from Service_Slip where entry_no < ? order by entry_no desc", Val(txtEntryNo.Text))
     End Sub
     Private Sub btnmovenext_Click(sender As Object, e As EventArgs) Handles btnmoveNext.Click
-        NavigateTo("Select entry_no from Service_Slip where entry_no > " & Val(txtEntryNo.Text) & " order by entry_no")
+        NavigateTo("Select entry_no from Service_Slip where entry_no > ? order by entry_no", Val(txtEntryNo.Text))
     End Sub
-    Private Sub NavigateTo(SQuery As String)
-        Dim SqNav As Long = GetNavigNoOL(SQuery, cnnAcc)
-        If SqNav <> 0 Then CheckNload(SqNav)
+    Private Sub NavigateTo(SQuery As String, ParamArray Values() As Object)
+        Dim dt As DataTable = GetDatatable(SQuery, cnnAcc, Values)
+        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)(0)) Then CheckNload(dt.Rows(0)(0).ToString)
     End Sub
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged

@@ -174,7 +174,7 @@ Public Class BillingTests
         Dim item = ServiceItem("PASSPORT", 100, 0)
         Click(F.frmBillMDI.tsservslip)
         Dim sl = F.frmServSlip
-        For Each party In {"MANU", "SARA"}
+        For Each party In {"MANU", "D'SOUZA"}
             sl.btnnew.PerformClick()
             sl.Phonetxt.Text = "98" & party.Length
             sl.partytxt.Text = party
@@ -184,6 +184,13 @@ Public Class BillingTests
         Assert.Equal("SL0002", sl.vchrnotxt.Text.Trim)
         Assert.Equal("2", sl.tokentxt.Text)
         Assert.Equal("1 2", String.Join(" ", Q("select Token_No from service_slip order by entry_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        sl.searchtxt.Text = "D'S"
+        Assert.Equal("D'SOUZA", String.Join(" ", sl.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("party_name").Value)))
+        sl.btnnew.PerformClick()
+        sl.Phonetxt.Text = "987"
+        Raise(sl.Phonetxt, "OnValidating", New System.ComponentModel.CancelEventArgs)
+        Assert.Equal("D'SOUZA", sl.partytxt.Text)
+        sl.btnAbort.PerformClick()
 
         Dim b = NewBill()
         b.partytxt.Text = ""
