@@ -43,10 +43,14 @@ Public Class frmStockAdj
 
     Sub LoadList()
         If isformloading Then Exit Sub
-        Dim mstr As String = Replace(searchtxt.Text, "'", "''")
+        Dim SqList As String = "Select Voucher_no,Entry_Date,notes,Entry_no from Inventory_Master where trans_type like '" & TransType & "'"
+        Dim mstr As String = "%" & searchtxt.Text & "%"
         dgList.Columns.Clear()
-        dgList.DataSource = GetDatatable("Select Voucher_no,Entry_Date,notes,Entry_no from Inventory_Master where trans_type like '" & TransType & "'" &
-                                         IIf(Isempty(mstr), "", " and (Voucher_no like '%" & mstr & "%' or notes like '%" & mstr & "%')") & " order by Entry_no desc", cnnAcc)
+        If Isempty(searchtxt.Text) Then
+            dgList.DataSource = GetDatatable(SqList & " order by Entry_no desc", cnnAcc)
+        Else
+            dgList.DataSource = GetDatatable(SqList & " and (Voucher_no like ? or notes like ?) order by Entry_no desc", cnnAcc, mstr, mstr)
+        End If
         dgList.Columns("Voucher_no").HeaderText = "Vchr No"
         dgList.Columns("Entry_Date").HeaderText = "Date"
         dgList.Columns("Entry_no").Visible = False
@@ -82,7 +86,7 @@ Public Class frmStockAdj
         Dim dAAdapter As New OleDbDataAdapter(cmdsub)
         Dim ds As New DataSet, drow As DataRow, sRow As DataRow, dbTransact As OleDbTransaction
         Dim IDNo As Long = 0
-        Dim OldLines As DataTable = GetDatatable("select prod_code, Quantity * qty_action as Quantity from " & TableSub & " where entry_no=" & Val(txtEntryNo.Text) & " and trans_type like '" & TransType & "'", cnnAcc)
+        Dim OldLines As DataTable = GetDatatable("select prod_code, Quantity * qty_action as Quantity from " & TableSub & " where entry_no=? and trans_type like '" & TransType & "'", cnnAcc, Val(txtEntryNo.Text))
         If ActionFlag = "NEW" Then
             vchrnotxt.Text = SerialGetUpd("SERIAL", VchrField, True, 1, IDNo, True)
             txtEntryNo.Text = Str(IDNo)
@@ -192,7 +196,7 @@ Public Class frmStockAdj
     ''' <summary>Adds each line's signed quantity to stock, times Factor (-1 takes it back).</summary>
     Private Sub UpDateStock(dTable As DataTable, Factor As Integer)
         For Each drow As DataRow In dTable.Rows
-            RunSQLcmd("update products set quantity=quantity + " & (drow("Quantity") * Factor).ToString & " where prod_code='" & Replace(drow("prod_code").ToString, "'", "''") & "'")
+            RunSQLcmd("update products set quantity=quantity + ? where prod_code=?", drow("Quantity") * Factor, drow("prod_code").ToString)
         Next
     End Sub
 
@@ -260,7 +264,7 @@ Public Class frmStockAdj
     End Sub
 
     Public Function CheckNload(ENoStr As String) As Boolean
-        Dim dt As DataTable = GetDatatable("SELECT * from Inventory_Master where Entry_no=" & Val(ENoStr) & " and trans_type like '" & TransType & "'", cnnAcc)
+        Dim dt As DataTable = GetDatatable("SELECT * from Inventory_Master where Entry_no=? and trans_type like '" & TransType & "'", cnnAcc, Val(ENoStr))
         If dt.Rows.Count = 0 Then
             MsgBox("Not Found", MsgBoxStyle.Information, "Load Voucher")
             Return False
@@ -270,7 +274,7 @@ Public Class frmStockAdj
         DtptransDate.Value = CDate(dt.Rows(0)("Entry_Date"))
         notestxt.Text = StrDBNotEmpty(dt.Rows(0)("notes"))
         dttemp.Rows.Clear()
-        For Each rw As DataRow In GetDatatable("select T.*, P.prod_name from Inventory_Trans T, products P where T.prod_code=P.prod_code and T.entry_no=" & Val(ENoStr) & " and T.trans_type like '" & TransType & "' order by T.sl_no", cnnAcc).Rows
+        For Each rw As DataRow In GetDatatable("select T.*, P.prod_name from Inventory_Trans T, products P where T.prod_code=P.prod_code and T.entry_no=? and T.trans_type like '" & TransType & "' order by T.sl_no", cnnAcc, Val(ENoStr)).Rows
             dttemp.Rows.Add(rw("sl_no"), rw("prod_code"), rw("prod_name"), rw("unit"), rw("Quantity") * rw("qty_action"), rw("Cost"))
         Next
         btnEdit.Enabled = True
@@ -354,14 +358,14 @@ Public Class frmStockAdj
         NavigateTo("Select max(entry_no) as Entry_no from Inventory_Master where trans_type like '" & TransType & "'")
     End Sub
     Private Sub btnmoveprev_Click(sender As Object, e As EventArgs) Handles btnmovePrev.Click
-        NavigateTo("Select entry_no from Inventory_Master where entry_no < " & Val(txtEntryNo.Text) & " and trans_type like '" & TransType & "' order by entry_no desc")
+        NavigateTo("Select entry_no from Inventory_Master where entry_no < ? and trans_type like '" & TransType & "' order by entry_no desc", Val(txtEntryNo.Text))
     End Sub
     Private Sub btnmovenext_Click(sender As Object, e As EventArgs) Handles btnmoveNext.Click
-        NavigateTo("Select entry_no from Inventory_Master where entry_no > " & Val(txtEntryNo.Text) & " and trans_type like '" & TransType & "' order by entry_no")
+        NavigateTo("Select entry_no from Inventory_Master where entry_no > ? and trans_type like '" & TransType & "' order by entry_no", Val(txtEntryNo.Text))
     End Sub
-    Private Sub NavigateTo(SQuery As String)
-        Dim ENo As Long = GetNavigNo(SQuery)
-        If ENo <> 0 Then CheckNload(ENo)
+    Private Sub NavigateTo(SQuery As String, ParamArray Values() As Object)
+        Dim dt As DataTable = GetDatatable(SQuery, cnnAcc, Values)
+        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)(0)) Then CheckNload(dt.Rows(0)(0).ToString)
     End Sub
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged
