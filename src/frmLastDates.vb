@@ -292,7 +292,7 @@ Public Class frmLastDates
                     cmbCat.Text = dg1.Rows(e.RowIndex).Cells("category").Value
                     titletxt.Text = dg1.Rows(e.RowIndex).Cells("title").Value
                     desctxt.Text = dg1.Rows(e.RowIndex).Cells("description").Value
-                    dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("LastDate").Value
+                    dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("lastdate").Value
                     dtplastdate.Checked = True
 
                     ' Delete goes through btnSave_Click, so the fields are filled first to pass
@@ -317,7 +317,7 @@ Public Class frmLastDates
                     cmbCat.Text = dg1.Rows(e.RowIndex).Cells("category").Value
                     titletxt.Text = dg1.Rows(e.RowIndex).Cells("title").Value
                     desctxt.Text = dg1.Rows(e.RowIndex).Cells("description").Value
-                    dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("LastDate").Value
+                    dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("lastdate").Value
                     dtplastdate.Checked = True
                     btnSave.Enabled = True
                     titletxt.Focus()
@@ -326,7 +326,7 @@ Public Class frmLastDates
                 cmbCat.Text = dg1.Rows(e.RowIndex).Cells("category").Value
                 titletxt.Text = dg1.Rows(e.RowIndex).Cells("title").Value
                 desctxt.Text = dg1.Rows(e.RowIndex).Cells("description").Value
-                dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("LastDate").Value
+                dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("lastdate").Value
                 ' A plain cell click only shows the row. ActionFlag and mrowID are left as they
                 ' were.
                 chkPublic.Checked = IIf(dg1.Rows(e.RowIndex).Cells("is_public").Value, True, False)

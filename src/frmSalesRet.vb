@@ -681,7 +681,7 @@ Public Class frmSalesRet
             End If
 
             Dim mEno As String, vData As String
-            vData = dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString
+            vData = dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString
             If Isempty(vData) Then Exit Sub
             mEno = vData
 

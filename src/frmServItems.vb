@@ -188,7 +188,7 @@ Public Class frmServItems
             Try
                 ' The id is read first because LoadRecords below rebinds the grid and moves the
                 ' current row.
-                Dim currid As String = dgEntry.CurrentRow.Cells("Item_id").Value.ToString
+                Dim currid As String = dgEntry.CurrentRow.Cells("item_id").Value.ToString
                 If Isemptyol(currid) Then Exit Sub
                 If dgEntry.Columns(e.ColumnIndex).Name = "btnDelRec" Then
                     ' Deletion works on freshly loaded rows, found again by id.

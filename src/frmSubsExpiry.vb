@@ -148,7 +148,7 @@ Public Class frmSubsExpiry
         If e.ColumnIndex < 0 Or e.RowIndex < 0 Then Exit Sub
 
         If dgreq.Columns(e.ColumnIndex).Name = "btnWA" Then
-            Dim mkey As String = dgreq.Rows(e.RowIndex).Cells("pkey").Value.ToString
+            Dim mkey As String = dgreq.Rows(e.RowIndex).Cells("pKey").Value.ToString
             If Isempty(mkey) Then
                 Exit Sub
             End If

@@ -65,13 +65,13 @@ Public Class frmToDoExpiry
                     ' blue, because 12 Mar midnight is below the untruncated 12 Mar 15:00.
                     Select Case ro("exp_date")
                         Case Is < GetServerDateTime.Date
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.Red
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.Red
                         Case Is = TODAY.Date
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.DeepPink
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.DeepPink
                         Case Is = newdate.Date
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.DarkSalmon
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.DarkSalmon
                         Case Is < newdate2
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.LightSkyBlue
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.LightSkyBlue
                     End Select
                 End If
                 i = i + 1
@@ -81,14 +81,14 @@ Public Class frmToDoExpiry
                 If ro("finished") = False Then
                     Select Case ro("due_date")
                         Case Is < GetServerDateTime.Date
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.Red
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.Red
                         Case Is = TODAY.Date
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.DeepPink
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.DeepPink
 
                         Case Is = newdate.Date
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.DarkSalmon
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.DarkSalmon
                         Case Is < newdate2
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.LightSkyBlue
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.LightSkyBlue
 
                     End Select
                 End If

@@ -151,11 +151,11 @@ Public Class frmVehReminder
                 ' back_colour is an ARGB integer. Null or 0 leaves the default row colour.
                 If Not IsDBNull(DR("back_colour")) AndAlso DR("back_colour") <> 0 Then dgEntry.Rows(ii).DefaultCellStyle.BackColor = Color.FromArgb(DR("back_colour"))
                 If DR("expiry_date") < GetServerDateTime.Date Then
-                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.Red
+                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.Red
                 ElseIf DR("expiry_date") < dt15 Then
-                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.DeepPink
+                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.DeepPink
                 ElseIf DR("expiry_date") < dt2 Then
-                    dgEntry.Rows(ii).Cells("expiry_date").Style.BackColor = Color.Gold
+                    dgEntry.Rows(ii).Cells("Expiry_Date").Style.BackColor = Color.Gold
                 End If
                 ' Each code is replaced by its status name. A stored code outside 0..5 throws
                 ' here.

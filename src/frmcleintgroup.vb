@@ -545,9 +545,9 @@ L0:
             ' CellContentClick fires before the tick is committed, so Value still holds the old
             ' state. EditedFormattedValue holds the new one, and it is copied into Value before it
             ' is read.
-            rw.Cells("Selected").Value = Convert.ToBoolean(rw.Cells("Selected").EditedFormattedValue)
+            rw.Cells("selected").Value = Convert.ToBoolean(rw.Cells("selected").EditedFormattedValue)
 
-            If Convert.ToBoolean(rw.Cells("Selected").Value) Then ' True
+            If Convert.ToBoolean(rw.Cells("selected").Value) Then ' True
                 ' Each tick writes to group_items at once. There is no Save step for group
                 ' membership.
                 RunSQLcmdOL(cnnConnect, "insert into group_items (web_id,group_id) values (" & rw.Cells("website_id").Value.ToString & "," & mgroupID & ")")

@@ -654,7 +654,7 @@ Public Class frmpurchret
         Try
             If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If ActionFlag <> "" Then Exit Sub
-            Dim pentryNo As String = dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString
+            Dim pentryNo As String = dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString
             If Isempty(pentryNo) Then Exit Sub
             CheckNload(pentryNo)
         Catch ex As Exception

@@ -489,7 +489,7 @@ Partial Public Class frmsales
             If ActionFlag <> "" Then
                 Exit Sub
             End If
-            ENoStr = dgList.Rows(e.RowIndex).Cells("Entry_no").Value.ToString
+            ENoStr = dgList.Rows(e.RowIndex).Cells("Entry_No").Value.ToString
             If Isempty(ENoStr) Then Exit Sub
             CheckNload(ENoStr)
 
