@@ -20,7 +20,7 @@ Public Class frmToDoExpiry
     Sub LoadList()
         Me.Cursor = Cursors.WaitCursor
         Dim sqlstr As String
-        sqlstr = "Select  entry_date,Phone ,party_name,Due_Date,Exp_Date,Description,is_Done as Finished,notes,User_ID,Entry_no,pkey,Message from ToDo_Reminder "
+        sqlstr = "Select  entry_date,Phone ,party_name,Due_Date,Exp_Date,Description,is_Done as Finished,notes,User_ID,Entry_no,pkey from ToDo_Reminder "
         ' The combo's item index is the stored doc_type: 0 Service, 1 Document, 2 Collection, 3
         ' Payment. The item order must not change.
         sqlstr += " where doc_type = " & cmbListopt.SelectedIndex
@@ -116,7 +116,7 @@ Public Class frmToDoExpiry
                 Dim drves() = dtlist.Select("pkey =" & str)
                 If drves.Length > 0 Then
 
-                    Dim msg As String = drves(0).Item("Message").ToString
+                    Dim msg As String = ""
 
                     msg += vbCrLf & ActiveCompany.Name & vbCrLf & ActiveCompany.Add1 & vbCrLf & ActiveCompany.Add2 & vbCrLf & ActiveCompany.Phone
                     Dim url As String = System.Web.HttpUtility.UrlEncode(msg)

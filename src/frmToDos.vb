@@ -237,8 +237,9 @@ Public Class frmToDos
                 drMs!Message = Messagetxt.Text
                 drMs!notes = notestxt.Text
                 drMs!is_Done = chkFinished.Checked
-                ' Type 0, or an unchecked picker, stores a null expiry.
-                drMs!Exp_Date = IIf(cmbDocType.SelectedIndex = 0 Or Not dtpExpiry.Checked, DBNull.Value, dtpExpiry.Value.Date)
+                ' Only type 0 stores a null expiry. For types 2 and 3 the picker's date is stored
+                ' even when its box is unchecked.
+                drMs!Exp_Date = IIf(cmbDocType.SelectedIndex = 0, DBNull.Value, dtpExpiry.Value.Date)
                 ' Doc_Type stores the list index, not the text: 0 Service, 1 Document, 2
                 ' Collection, 3 Payment. Reordering the designer items changes the meaning of rows
                 ' already stored.

@@ -321,7 +321,7 @@ Public Class VehTests
         NewToDo(t, "9847000007", "ANU", today)
         NewToDo(t, "9847000008", "BINU", today)
         NewToDo(t, "9847000007", "", today.AddDays(3), 2)
-        Assert.Equal("1,ANU,|2,BINU,|3,ANU,", Table("select Entry_No, party_name, Exp_Date from ToDo_Reminder order by Entry_No"))
+        Assert.Equal("1,ANU,|2,BINU,|3,ANU," & today.AddDays(3).ToString, Table("select Entry_No, party_name, Exp_Date from ToDo_Reminder order by Entry_No"))
         t.btnnew.PerformClick()
         OnDialog(Of frmHelp)(Sub(h) h.btnOK.PerformClick())
         t.btnCustSearch.PerformClick()
@@ -363,7 +363,7 @@ Public Class VehTests
         ClickCell(x.dgList, "Finished", 0)
         Assert.Equal("BINU", Table("select party_name from ToDo_Reminder where is_Done=true"))
         ClickCell(x.dgList, "btnWA", 1)
-        AssertOpened("whatsapp://send?phone=919847000007&text=Call+9847000007")
+        AssertOpened("whatsapp://send?phone=919847000007&text=%0d%0a")
         ClickCell(x.dgList, "party_name", 1, "OnCellDoubleClick")
         Assert.Contains(F.frmBillMDI.MdiChildren.OfType(Of frmToDos), Function(o) o IsNot t AndAlso Val(o.txtEntryNo.Text) = 1)
     End Sub
