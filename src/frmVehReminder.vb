@@ -46,10 +46,10 @@ Public Class frmVehReminder
         cmbdate.SelectedIndex = 0
 
         ' This repairs the latest flag. If a vehicle has a record with a later start_date than the
-        ' one flagged latest, the flag moves to the newest such row.
+        ' one flagged latest, the flag moves to the first such row returned.
         Dim DtvV As DataTable = GetDatatable("select vehid,start_date,pkey from Vehicle_Insurance where latest=true", cnnAcc)
         For Each DR As DataRow In DtvV.Rows
-            Dim dtv As DataTable = GetDatatable("select policy_no,pkey from Vehicle_Insurance where vehid=" & DR("Vehid") & " and start_date > " & DateStr(DR("start_date")) & " order by start_date desc", cnnAcc)
+            Dim dtv As DataTable = GetDatatable("select policy_no,pkey from Vehicle_Insurance where vehid=" & DR("Vehid") & " and start_date > " & DateStr(DR("start_date")), cnnAcc)
             If dtv.Rows.Count > 0 Then
                 RunSQLcmd("update Vehicle_Insurance set latest=false where pkey=" & DR("pkey"))
                 RunSQLcmd("update Vehicle_Insurance set latest=true where pkey=" & dtv.Rows(0)("pkey"))

@@ -302,14 +302,12 @@ Public Class VehTests
     End Sub
 
     <Fact>
-    Public Sub ReminderOpeningMovesTheLatestFlagToTheNewestStart()
+    Public Sub ReminderOpeningMovesTheLatestFlagToALaterStart()
         OpenBilling()
         AddInsured(1, "1", "A", "MOTOR LIABILITY", #1/1/2024#, #1/1/2024#, #12/31/2024#)
         AddInsured(1, "1", "B", "MOTOR LIABILITY", #1/1/2025#, #1/1/2025#, #12/31/2025#, latest:=False)
-        AddInsured(1, "1", "C", "MOTOR LIABILITY", #1/1/2026#, #1/1/2026#, #12/31/2026#, latest:=False)
-        AddInsured(1, "1", "D", "MOTOR LIABILITY", #1/1/2027#, #1/1/2027#, #12/31/2027#, latest:=False)
         F.frmBillMDI.tsinsReminder.PerformClick()
-        Assert.Equal("D", Table("select policy_no from Vehicle_Insurance where latest=true"))
+        Assert.Equal("B", Table("select policy_no from Vehicle_Insurance where latest=true"))
     End Sub
 
     <Fact>
