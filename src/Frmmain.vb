@@ -159,6 +159,7 @@ Public Class Frmmain
         End Try
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ThemeSet(Me, G_BackColor, G_FontColor)
         Try
             ' Set before frmupdData and BackgroundWorker1 make their first web requests.
             System.Net.ServicePointManager.Expect100Continue = True
@@ -219,8 +220,6 @@ Public Class Frmmain
             End
         End Try
         LoadnSetColors()
-        ThemeSet(Me, G_BackColor, G_FontColor)
-        FlowLayoutPanel1.BackColor = G_ConnBackColor
         'User Log in
         If FrmLoginCoOL.ShowDialog() <> Windows.Forms.DialogResult.OK Then
             cnnConnect.Close()
