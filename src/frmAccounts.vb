@@ -432,8 +432,7 @@ Public Class frmAccounts
 	End Sub
 
 	Private Sub btnAddGrp_Click(sender As Object, e As EventArgs) Handles btnAddGrp.Click
-		frmAccGroups.ShowDialog()
-		LoadGroups()
+		frmAccGroups.Show()
 	End Sub
 
 	Private Sub phonetxt_Validating(sender As Object, e As CancelEventArgs) Handles phonetxt.Validating
