@@ -9,8 +9,7 @@ Imports ADODB
 Public Class frmHome
 #Region " Form Events "
     Private Sub frmHome_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.Shown
-        ' Activated fires every time this window regains focus (Shown too, for window systems that do
-        ' not activate a new window). The login form keeps coming back
+        ' Activated fires every time this window regains focus. The login form keeps coming back
         ' until a user ID is set.
         If ActiveUser.userID = "" Then
             FrmLoginCo.Show()
