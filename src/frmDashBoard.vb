@@ -118,14 +118,12 @@ Public Class frmDashBoard
 
                 End If
             Next
-            ' Removes the two designer series; one series per grp_name value is added below.
+            ' Removes the two designer series; the cross-table binding creates one series per
+            ' grp_name value.
             chartyear.Series.Clear()
-            For Each g As String In {"INCOME", "EXPENSE"}
-                Dim sr As Series = chartyear.Series.Add(g)
-                For Each r As DataRow In dtsourc.Select("grp_name='" & g & "'", "MName")
-                    sr.Points.Add(New DataPoint(CDbl(r("MName")), CDbl(r("Total"))) With {.AxisLabel = r("chName")})
-                Next
-            Next
+            Dim dv As DataView = New DataView(dtsourc)
+
+            chartyear.DataBindCrossTable(dv, "grp_name", "chName", "Total", "")
             If chartyear.Series.Count > 0 Then
                 chartyear.Series(0).Color = Color.Green
                 chartyear.Series(0).BackGradientStyle = DataVisualization.Charting.GradientStyle.TopBottom

@@ -1,7 +1,9 @@
 ' Stand-in for System.Windows.Forms.DataVisualization.Charting: Mono's Chart cannot add chart areas,
-' legends or series (their collections throw NotImplementedException), nor begin its initialisation.
-' Only the members the program uses: a chart whose series are drawn as columns, one group of columns
-' per point, with the points' axis labels below and the series names as a legend.
+' legends or series (their collections throw NotImplementedException), nor begin its initialisation,
+' and its DataBindCrossTable is not implemented.
+' Only the members the program uses: DataBindCrossTable makes the series from a table, and the chart
+' draws them as columns, one group of columns per point, with the points' axis labels below and the
+' series names as a legend.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 
@@ -25,12 +27,11 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class DataPoint
-        Public Property XValue As Double
         Public Property YValues As Double()
-        Public Property AxisLabel As String = ""
+        Public Property AxisLabel As String
 
-        Public Sub New(xValue As Double, yValue As Double)
-            Me.XValue = xValue
+        Friend Sub New(label As String, yValue As Double)
+            AxisLabel = label
             YValues = {yValue}
         End Sub
     End Class
@@ -65,12 +66,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 Return Me.First(Function(s) s.Name = name)
             End Get
         End Property
-
-        Public Overloads Function Add(name As String) As Series
-            Dim s As New Series With {.Name = name}
-            Add(s)
-            Return s
-        End Function
     End Class
 
     Public Class Chart
@@ -90,6 +85,24 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            Invalidate()
+        End Sub
+
+        ''' <summary>
+        ''' Adds one series for each value of the group column, named by it, in the order the values
+        ''' first come. Each row adds a point to its series, labelled from the x column, with its value
+        ''' from the y column. Other point fields are not bound.
+        ''' </summary>
+        Public Sub DataBindCrossTable(dataSource As IEnumerable, seriesGroupByField As String, xField As String, yFields As String, otherFields As String)
+            For Each row As DataRowView In dataSource
+                Dim name = Convert.ToString(row(seriesGroupByField))
+                Dim s = Series.FirstOrDefault(Function(x) x.Name = name)
+                If s Is Nothing Then
+                    s = New Series With {.Name = name}
+                    Series.Add(s)
+                End If
+                s.Points.Add(New DataPoint(Convert.ToString(row(xField)), Convert.ToDouble(row(yFields))))
+            Next
             Invalidate()
         End Sub
 
