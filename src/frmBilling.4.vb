@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class frmBilling
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Writes the bill for the current ActionFlag: Bills, Bills_Det and its BIL ledger lines in one
