@@ -5,19 +5,30 @@
 ''' </summary>
 Module PatchMsgBoxModule
     Private Captions() As String
-    Private WithEvents PatchTimer As New Timer With {.Interval = 20}
+    Private WithEvents PatchTimer As New Timer
 
     Public Sub PatchMsgBox(ByVal NewCaptions() As String)
         Captions = NewCaptions
+        PatchTimer.Interval = 20
         PatchTimer.Start()
     End Sub
 
     Private Sub PatchTimer_Tick(sender As Object, e As EventArgs) Handles PatchTimer.Tick
         For Each f As Form In Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                Dim btns = f.Controls.OfType(Of Button).OrderBy(Function(b) b.Left).ToList()
-                For i = 0 To Math.Min(Captions.Length, btns.Count) - 1
-                    btns(i).Text = Captions(i)
+                Dim btns As New List(Of Button)
+                Dim lefts As New List(Of Integer)
+                For Each c As Control In f.Controls
+                    If TypeOf c Is Button Then
+                        btns.Add(c)
+                        lefts.Add(c.Left)
+                    End If
+                Next
+                ' Sorted by position, left to right.
+                Dim sorted() As Button = btns.ToArray
+                Array.Sort(lefts.ToArray, sorted)
+                For i = 0 To Math.Min(Captions.Length, sorted.Length) - 1
+                    sorted(i).Text = Captions(i)
                 Next
                 PatchTimer.Stop()
                 Exit For

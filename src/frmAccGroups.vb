@@ -30,10 +30,19 @@ Public Class frmAccGroups
         dgEntry.Columns("grp_name").Width = dgEntry.Width * 0.4
         dgEntry.Columns("bal_type").HeaderText = "Dr/Cr"
         dgEntry.Columns("schedule").HeaderText = "Schedule"
-        Dim btnEditColumn As New DataGridViewButtonColumn With {.HeaderText = "Edit", .Text = "Edit", .Name = "btnEdit", .UseColumnTextForButtonValue = True}
+        Dim btnEditColumn As New DataGridViewButtonColumn()
         dgEntry.Columns.Add(btnEditColumn)
-        Dim btnDelColumn As New DataGridViewButtonColumn With {.HeaderText = "Delete", .Text = "Delete", .Name = "btnDelRec", .UseColumnTextForButtonValue = True}
+        btnEditColumn.HeaderText = "Edit"
+        btnEditColumn.Text = "Edit"
+        btnEditColumn.Name = "btnEdit"
+        btnEditColumn.UseColumnTextForButtonValue = True
+
+        Dim btnDelColumn As New DataGridViewButtonColumn()
         dgEntry.Columns.Add(btnDelColumn)
+        btnDelColumn.HeaderText = "Delete"
+        btnDelColumn.Text = "Delete"
+        btnDelColumn.Name = "btnDelRec"
+        btnDelColumn.UseColumnTextForButtonValue = True
     End Sub
 
     Private Sub InitialiseControls()
@@ -70,13 +79,22 @@ Public Class frmAccGroups
             cmbSchedule.DroppedDown = True
             Exit Sub
         End If
-        Dim code As Integer = If(ActionFlag = "NEW", GetNavigNo("select max(grp_code) as grp_code from acc_group") + 1, Val(codetxt.Text))
+        Dim code As Integer
+        If ActionFlag = "NEW" Then
+            code = GetNavigNo("select max(grp_code) as grp_code from acc_group") + 1
+        Else
+            code = Val(codetxt.Text)
+        End If
         If GetValue("select count(*) from acc_group where grp_name=? and grp_code<>?", ItemNametxt.Text, code) > 0 Then
             MsgBox("Group already Exists", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        Dim sql As String = If(ActionFlag = "NEW", "insert into acc_group (grp_name,bal_type,schedule,active,grp_code) values (?,?,?,?,?)",
-                               "update acc_group set grp_name=?,bal_type=?,schedule=?,active=? where grp_code=?")
+        Dim sql As String
+        If ActionFlag = "NEW" Then
+            sql = "insert into acc_group (grp_name,bal_type,schedule,active,grp_code) values (?,?,?,?,?)"
+        Else
+            sql = "update acc_group set grp_name=?,bal_type=?,schedule=?,active=? where grp_code=?"
+        End If
         Try
             GetValue(sql, ItemNametxt.Text, cmbBalType.Text, cmbSchedule.SelectedValue.ToString, chkActive.Checked, code)
             ' Accounts keep their own copy of the group name.
@@ -119,17 +137,18 @@ Public Class frmAccGroups
 
     ''' <summary>Runs sql with the values bound in order and returns the first column of the first row (0 if none), or for a change the rows changed.</summary>
     Private Function GetValue(sql As String, ParamArray values() As Object) As Long
-        Using cmd As OleDbCommand = cnnAcc.CreateCommand()
-            cmd.CommandText = sql
-            For Each v As Object In values
-                cmd.Parameters.AddWithValue("?", v)
-            Next
-            If Not sql.StartsWith("select") Then Return cmd.ExecuteNonQuery()
-            Using da As New OleDbDataAdapter(cmd), dt As New DataTable
-                da.Fill(dt)
-                Return If(dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)), 0, CLng(dt.Rows(0)(0)))
-            End Using
-        End Using
+        Dim cmd As OleDbCommand = cnnAcc.CreateCommand
+        cmd.CommandText = sql
+        For Each v As Object In values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        If Not sql.StartsWith("select") Then Return cmd.ExecuteNonQuery()
+        Dim da As New OleDbDataAdapter(cmd)
+        Dim dt As New DataTable
+        da.Fill(dt)
+        If dt.Rows.Count = 0 Then Return 0
+        If IsDBNull(dt.Rows(0)(0)) Then Return 0
+        Return CLng(dt.Rows(0)(0))
     End Function
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged

@@ -42,11 +42,16 @@ Public Class frmHelp
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged
         If dtHelp Is Nothing Then Exit Sub
         Dim s As String = searchtxt.Text.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("*", "[*]")
-        Dim f As New List(Of String)
-        For Each c As DataColumn In dtHelp.Columns
-            f.Add("Convert([" & c.ColumnName & "],'System.String') like '%" & s & "%'")
-        Next
-        dtHelp.DefaultView.RowFilter = If(Isempty(s), "", String.Join(" or ", f))
+        If Isempty(s) Then
+            dtHelp.DefaultView.RowFilter = ""
+        Else
+            Dim f As String = ""
+            For Each c As DataColumn In dtHelp.Columns
+                If f <> "" Then f &= " or "
+                f &= "Convert([" & c.ColumnName & "],'System.String') like '%" & s & "%'"
+            Next
+            dtHelp.DefaultView.RowFilter = f
+        End If
     End Sub
 
     Private Sub SelectRow()

@@ -79,9 +79,14 @@ Public Class frmVehInsurance
         btnColor.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
         btnColor.UseColumnTextForButtonValue = True
 
-        Dim btnAttach As New DataGridViewButtonColumn With {.HeaderText = "Attach", .Text = "Attach", .Name = "btnAttach", .UseColumnTextForButtonValue = True}
+        Dim btnAttach As DataGridViewButtonColumn = New DataGridViewButtonColumn
         dgEntry.Columns.Insert(5, btnAttach)
+
+        btnAttach.HeaderText = "Attach"
+        btnAttach.Text = "Attach"
+        btnAttach.Name = "btnAttach"
         btnAttach.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        btnAttach.UseColumnTextForButtonValue = True
 
         Dim i As Integer = 0
         ' Grid row i matches table row i only because the grid was just bound to this table,
