@@ -1,7 +1,8 @@
 ' Stand-in for Microsoft Excel, the host program reached late-bound through
 ' CreateObject("Excel.Application"). A sheet keeps its cells in memory; SaveAs writes them to the
 ' file as comma-separated text and Workbooks.Open reads that form back. Making the application
-' visible shows each open sheet in a plain read-only grid.
+' visible shows each open sheet in a plain grid, which can be filled in and saved in that form
+' (Save As...).
 Imports System.Runtime.InteropServices
 
 Namespace Global.Excel
