@@ -20,7 +20,7 @@ Public Class frmToDoExpiry
     Sub LoadList()
         Me.Cursor = Cursors.WaitCursor
         Dim sqlstr As String
-        sqlstr = "Select  entry_date,Phone ,party_name,Due_Date,Exp_Date,Description,is_Done as Finished,notes,User_ID,Entry_no,pkey,Message from ToDo_Reminder "
+        sqlstr = "Select  entry_date,Phone ,party_name,Due_Date,Exp_Date,Description,is_Done as Finished,notes,User_ID,Entry_no,pkey from ToDo_Reminder "
         ' The combo's item index is the stored doc_type: 0 Service, 1 Document, 2 Collection, 3
         ' Payment. The item order must not change.
         sqlstr += " where doc_type = " & cmbListopt.SelectedIndex
@@ -65,13 +65,13 @@ Public Class frmToDoExpiry
                     ' blue, because 12 Mar midnight is below the untruncated 12 Mar 15:00.
                     Select Case ro("exp_date")
                         Case Is < GetServerDateTime.Date
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.Red
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.Red
                         Case Is = TODAY.Date
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.DeepPink
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.DeepPink
                         Case Is = newdate.Date
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.DarkSalmon
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.DarkSalmon
                         Case Is < newdate2
-                            dgList.Rows(i).Cells("Exp_Date").Style.BackColor = Color.LightSkyBlue
+                            dgList.Rows(i).Cells("exp_date").Style.BackColor = Color.LightSkyBlue
                     End Select
                 End If
                 i = i + 1
@@ -81,14 +81,14 @@ Public Class frmToDoExpiry
                 If ro("finished") = False Then
                     Select Case ro("due_date")
                         Case Is < GetServerDateTime.Date
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.Red
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.Red
                         Case Is = TODAY.Date
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.DeepPink
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.DeepPink
 
                         Case Is = newdate.Date
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.DarkSalmon
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.DarkSalmon
                         Case Is < newdate2
-                            dgList.Rows(i).Cells("Due_date").Style.BackColor = Color.LightSkyBlue
+                            dgList.Rows(i).Cells("due_date").Style.BackColor = Color.LightSkyBlue
 
                     End Select
                 End If
@@ -116,7 +116,7 @@ Public Class frmToDoExpiry
                 Dim drves() = dtlist.Select("pkey =" & str)
                 If drves.Length > 0 Then
 
-                    Dim msg As String = drves(0).Item("Message").ToString
+                    Dim msg As String = ""
 
                     msg += vbCrLf & ActiveCompany.Name & vbCrLf & ActiveCompany.Add1 & vbCrLf & ActiveCompany.Add2 & vbCrLf & ActiveCompany.Phone
                     Dim url As String = System.Web.HttpUtility.UrlEncode(msg)

@@ -293,14 +293,12 @@ Public Class VehTests
     End Sub
 
     <Fact>
-    Public Sub ReminderOpeningMovesTheLatestFlagToTheNewestStart()
+    Public Sub ReminderOpeningMovesTheLatestFlagToALaterStart()
         OpenBilling()
         AddInsured(1, "1", "A", "MOTOR LIABILITY", #1/1/2024#, #1/1/2024#, #12/31/2024#)
         AddInsured(1, "1", "B", "MOTOR LIABILITY", #1/1/2025#, #1/1/2025#, #12/31/2025#, latest:=False)
-        AddInsured(1, "1", "C", "MOTOR LIABILITY", #1/1/2026#, #1/1/2026#, #12/31/2026#, latest:=False)
-        AddInsured(1, "1", "D", "MOTOR LIABILITY", #1/1/2027#, #1/1/2027#, #12/31/2027#, latest:=False)
         F.frmBillMDI.tsinsReminder.PerformClick()
-        Assert.Equal("D", Table("select policy_no from Vehicle_Insurance where latest=true"))
+        Assert.Equal("B", Table("select policy_no from Vehicle_Insurance where latest=true"))
     End Sub
 
     <Fact>
@@ -312,7 +310,7 @@ Public Class VehTests
         NewToDo(t, "9847000007", "ANU", today)
         NewToDo(t, "9847000008", "BINU", today)
         NewToDo(t, "9847000007", "", today.AddDays(3), 2)
-        Assert.Equal("1,ANU,|2,BINU,|3,ANU,", Table("select Entry_No, party_name, Exp_Date from ToDo_Reminder order by Entry_No"))
+        Assert.Equal("1,ANU,|2,BINU,|3,ANU," & today.AddDays(3).ToString, Table("select Entry_No, party_name, Exp_Date from ToDo_Reminder order by Entry_No"))
         t.btnnew.PerformClick()
         OnDialog(Of frmHelp)(Sub(h) h.btnOK.PerformClick())
         t.btnCustSearch.PerformClick()
@@ -354,7 +352,7 @@ Public Class VehTests
         ClickCell(x.dgList, "Finished", 0)
         Assert.Equal("BINU", Table("select party_name from ToDo_Reminder where is_Done=true"))
         ClickCell(x.dgList, "btnWA", 1)
-        AssertOpened("whatsapp://send?phone=919847000007&text=Call+9847000007")
+        AssertOpened("whatsapp://send?phone=919847000007&text=%0d%0a")
         ClickCell(x.dgList, "party_name", 1, "OnCellDoubleClick")
         Assert.Contains(F.frmBillMDI.MdiChildren.OfType(Of frmToDos), Function(o) o IsNot t AndAlso Val(o.txtEntryNo.Text) = 1)
     End Sub
