@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Account groups (acc_group): the group an account sits under, its usual balance side and the
 ''' schedule that places it in the reports. A new group takes the next free grp_code.
@@ -85,7 +83,7 @@ Public Class frmAccGroups
         Else
             code = Val(codetxt.Text)
         End If
-        If GetValue("select count(*) from acc_group where grp_name=? and grp_code<>?", ItemNametxt.Text, code) > 0 Then
+        If GetDatatable("select count(*) from acc_group where grp_name=? and grp_code<>?", cnnAcc, ItemNametxt.Text, code).Rows(0)(0) > 0 Then
             MsgBox("Group already Exists", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -95,14 +93,9 @@ Public Class frmAccGroups
         Else
             sql = "update acc_group set grp_name=?,bal_type=?,schedule=?,active=? where grp_code=?"
         End If
-        Try
-            GetValue(sql, ItemNametxt.Text, cmbBalType.Text, cmbSchedule.SelectedValue.ToString, chkActive.Checked, code)
-            ' Accounts keep their own copy of the group name.
-            If ActionFlag = "EDIT" Then GetValue("update accounts set grp_name=? where grp_code=?", ItemNametxt.Text, code)
-        Catch ex As Exception
-            MsgBox("Update failed :" & ex.Message, MsgBoxStyle.Information)
-            Exit Sub
-        End Try
+        If Not RunSQLcmd(sql, ItemNametxt.Text, cmbBalType.Text, cmbSchedule.SelectedValue.ToString, chkActive.Checked, code) Then Exit Sub
+        ' Accounts keep their own copy of the group name.
+        If ActionFlag = "EDIT" Then RunSQLcmd("update accounts set grp_name=? where grp_code=?", ItemNametxt.Text, code)
         LoadRecords(searchtxt.Text)
         InitialiseControls()
         panelentry.Enabled = False
@@ -123,33 +116,17 @@ Public Class frmAccGroups
             panelentry.Enabled = True
             btnSave.Enabled = True
         ElseIf dgEntry.Columns(e.ColumnIndex).Name = "btnDelRec" Then
-            If GetValue("select count(*) from accounts where grp_code=?", code) > 0 Then
+            If GetDatatable("select count(*) from accounts where grp_code=?", cnnAcc, code).Rows(0)(0) > 0 Then
                 MsgBox("Accounts exist under this group, Request denied", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             If MsgBox("Are you sure to Remove : " & row.Cells("grp_name").Value.ToString, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2) = vbYes Then
-                GetValue("delete from acc_group where grp_code=?", code)
+                RunSQLcmd("delete from acc_group where grp_code=?", code)
                 InitialiseControls()
                 LoadRecords(searchtxt.Text)
             End If
         End If
     End Sub
-
-    ''' <summary>Runs sql with the values bound in order and returns the first column of the first row (0 if none), or for a change the rows changed.</summary>
-    Private Function GetValue(sql As String, ParamArray values() As Object) As Long
-        Dim cmd As OleDbCommand = cnnAcc.CreateCommand
-        cmd.CommandText = sql
-        For Each v As Object In values
-            cmd.Parameters.AddWithValue("?", v)
-        Next
-        If Not sql.StartsWith("select") Then Return cmd.ExecuteNonQuery()
-        Dim da As New OleDbDataAdapter(cmd)
-        Dim dt As New DataTable
-        da.Fill(dt)
-        If dt.Rows.Count = 0 Then Return 0
-        If IsDBNull(dt.Rows(0)(0)) Then Return 0
-        Return CLng(dt.Rows(0)(0))
-    End Function
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged
         LoadRecords(searchtxt.Text)
