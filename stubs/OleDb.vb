@@ -358,11 +358,20 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
-    ''' <summary>Reads SQLite rows, giving each column the .NET type Jet gives its type name (LONG, INTEGER and AUTOINCREMENT Int32, SHORT Int16, SINGLE Single, BYTE Byte).</summary>
+    ''' <summary>
+    ''' Reads SQLite rows, giving each column the .NET type Jet gives its type name (LONG, INTEGER and AUTOINCREMENT Int32,
+    ''' SHORT Int16, SINGLE Single, BYTE Byte; the others as Mono.Data.Sqlite maps them). A column without a declared
+    ''' type (an expression such as sum(amount) or 0) takes a type that holds the value of every row: whole numbers
+    ''' Int64, whole and fractional numbers Double, text String, values of different kinds Object. The rows of each
+    ''' result are read ahead for this, as a column's type is asked for before its rows are read.
+    ''' </summary>
     Public Class OleDbDataReader
         Inherits DbDataReader
         Private ReadOnly r As SqliteDataReader
         Private ReadOnly cmd As SqliteCommand
+        Private rows As New List(Of Object())
+        Private types() As Type
+        Private pos As Integer
         Private Shared ReadOnly JetTypes As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase) From {
             {"SHORT", GetType(Short)}, {"SMALLINT", GetType(Short)}, {"SINGLE", GetType(Single)}, {"REAL", GetType(Single)},
             {"BYTE", GetType(Byte)}, {"LONGBINARY", GetType(Byte())}, {"LONG", GetType(Integer)}, {"INTEGER", GetType(Integer)},
@@ -371,18 +380,55 @@ Namespace Global.System.Data.OleDb
         Friend Sub New(ByVal reader As SqliteDataReader, ByVal command As SqliteCommand)
             r = reader
             cmd = command
+            ReadAhead()
+        End Sub
+        ''' <summary>Reads the rows of the current result and types its columns.</summary>
+        Private Sub ReadAhead()
+            ReDim types(r.FieldCount - 1)
+            For i = 0 To r.FieldCount - 1
+                If r.GetDataTypeName(i) <> "" Then types(i) = If(JetType(i), r.GetFieldType(i))
+            Next
+            rows = New List(Of Object())
+            pos = -1
+            While r.Read()
+                Dim v(r.FieldCount - 1) As Object
+                For i = 0 To r.FieldCount - 1
+                    v(i) = r.GetValue(i)
+                Next
+                rows.Add(v)
+            End While
+            For i = 0 To r.FieldCount - 1
+                If types(i) Is Nothing Then types(i) = HoldingType(i)
+            Next
         End Sub
         Private Function JetType(ByVal i As Integer) As Type
             Dim t As Type = Nothing
             JetTypes.TryGetValue(Regex.Replace(If(r.GetDataTypeName(i), ""), "\s*\(.*", ""), t)
             Return t
         End Function
+        ''' <summary>The type that holds column i of every row read.</summary>
+        Private Function HoldingType(ByVal i As Integer) As Type
+            Dim t As Type = Nothing
+            For Each row In rows
+                If Convert.IsDBNull(row(i)) OrElse row(i).GetType() Is t Then Continue For
+                Dim vt = row(i).GetType()
+                If t Is Nothing Then
+                    t = vt
+                ElseIf (t Is GetType(Long) OrElse t Is GetType(Double)) AndAlso (vt Is GetType(Long) OrElse vt Is GetType(Double)) Then
+                    t = GetType(Double)
+                Else
+                    Return GetType(Object)
+                End If
+            Next
+            Return If(t, GetType(Object))
+        End Function
         Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
-            Return If(JetType(ordinal), r.GetFieldType(ordinal))
+            Return types(ordinal)
         End Function
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
-            Dim v = r.GetValue(ordinal), t = JetType(ordinal)
-            If t Is Nothing OrElse Convert.IsDBNull(v) OrElse t Is GetType(Byte()) Then Return v
+            If pos < 0 OrElse pos >= rows.Count Then Throw New InvalidOperationException("No data exists for the row/column.")
+            Dim v = rows(pos)(ordinal), t = types(ordinal)
+            If Convert.IsDBNull(v) OrElse t Is GetType(Object) OrElse t Is GetType(Byte()) OrElse t Is v.GetType() Then Return v
             Return Convert.ChangeType(v, t, CultureInfo.InvariantCulture)
         End Function
         Public Overrides Function GetValues(ByVal values() As Object) As Integer
@@ -396,8 +442,7 @@ Namespace Global.System.Data.OleDb
             Dim s = r.GetSchemaTable()
             If s Is Nothing Then Return s
             For i = 0 To s.Rows.Count - 1
-                Dim t = JetType(i)
-                If t IsNot Nothing Then s.Rows(i)("DataType") = t
+                s.Rows(i)("DataType") = types(i)
             Next
             Return s
         End Function
@@ -418,19 +463,27 @@ Namespace Global.System.Data.OleDb
             Return Convert.ToByte(GetValue(ordinal))
         End Function
         Public Overrides Function GetBytes(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer() As Byte, ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return r.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
+            Dim b = CType(GetValue(ordinal), Byte())
+            If buffer Is Nothing Then Return b.Length
+            Dim n = Math.Max(0, Math.Min(length, b.Length - dataOffset))
+            Array.Copy(b, dataOffset, buffer, bufferOffset, n)
+            Return n
         End Function
         Public Overrides Function GetChar(ByVal ordinal As Integer) As Char
-            Return r.GetChar(ordinal)
+            Return Convert.ToChar(GetValue(ordinal))
         End Function
         Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer() As Char, ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return r.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
+            Dim s = GetString(ordinal)
+            If buffer Is Nothing Then Return s.Length
+            Dim n = Math.Max(0, Math.Min(length, s.Length - dataOffset))
+            s.CopyTo(CInt(dataOffset), buffer, bufferOffset, CInt(n))
+            Return n
         End Function
         Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
             Return r.GetDataTypeName(ordinal)
         End Function
         Public Overrides Function GetDateTime(ByVal ordinal As Integer) As Date
-            Return r.GetDateTime(ordinal)
+            Return Convert.ToDateTime(GetValue(ordinal))
         End Function
         Public Overrides Function GetDecimal(ByVal ordinal As Integer) As Decimal
             Return Convert.ToDecimal(GetValue(ordinal))
@@ -442,7 +495,7 @@ Namespace Global.System.Data.OleDb
             Return Convert.ToSingle(GetValue(ordinal))
         End Function
         Public Overrides Function GetGuid(ByVal ordinal As Integer) As Guid
-            Return r.GetGuid(ordinal)
+            Return CType(GetValue(ordinal), Guid)
         End Function
         Public Overrides Function GetInt16(ByVal ordinal As Integer) As Short
             Return Convert.ToInt16(GetValue(ordinal))
@@ -463,7 +516,7 @@ Namespace Global.System.Data.OleDb
             Return r.GetOrdinal(name)
         End Function
         Public Overrides Function IsDBNull(ByVal ordinal As Integer) As Boolean
-            Return r.IsDBNull(ordinal)
+            Return Convert.IsDBNull(GetValue(ordinal))
         End Function
         Public Overrides ReadOnly Property FieldCount As Integer
             Get
@@ -477,7 +530,7 @@ Namespace Global.System.Data.OleDb
         End Property
         Public Overrides ReadOnly Property HasRows As Boolean
             Get
-                Return r.HasRows
+                Return rows.Count > 0
             End Get
         End Property
         Public Overrides ReadOnly Property IsClosed As Boolean
@@ -491,10 +544,13 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
         Public Overrides Function NextResult() As Boolean
-            Return r.NextResult()
+            If Not r.NextResult() Then Return False
+            ReadAhead()
+            Return True
         End Function
         Public Overrides Function Read() As Boolean
-            Return r.Read()
+            If pos < rows.Count Then pos += 1
+            Return pos < rows.Count
         End Function
         Public Overrides Sub Close()
             r.Close()

@@ -317,6 +317,45 @@ Public Class AccountsTests
     End Sub
 
     <Fact>
+    Public Sub YearEndOpensEachBalanceToThePaisaAsTheTrialBalanceShowsIt()
+        AccountsWindow.SignIn()
+        Dim anu = NewAccount("ANU", 15)
+        Dim ravi = NewAccount("RAVI", 15)
+        F.frmHome.tsReceipts.PerformClick()
+        Dim rec = F.frmHome.MdiChildren.OfType(Of frmReceipt).Last()
+        For Each r In {anu & "=100", ravi & "=59.65"}
+            rec.btnnew.PerformClick()
+            rec.cmbpaytype.SelectedIndex = 4
+            rec.cmbAccount.SelectedValue = CInt(r.Split("="c)(0))
+            rec.amounttxt.Text = r.Split("="c)(1)
+            rec.cmbPaymode.SelectedIndex = 0
+            rec.btnSave.PerformClick()
+        Next
+        Dim expected = "1001:159.65;" & anu & ":-100;" & ravi & ":-59.65"
+        F.frmHome.tsTB.PerformClick()
+        F.FrmAccRepTB.btnShow.PerformClick()
+        Assert.Equal(expected, String.Join(";", F.FrmAccRepTB.DataGridView1.Rows.Cast(Of DataGridViewRow).
+            Select(Function(r) r.Cells("Acc_No").Value & ":" & (Val(Convert.ToString(r.Cells("Debit").Value)) - Val(Convert.ToString(r.Cells("Credit").Value)))).
+            Where(Function(x) Not x.EndsWith(":0")).OrderBy(Function(x) x)))
+
+        F.frmHome.tsSettings.PerformClick()
+        F.frmSettings.Button1.PerformClick()
+        With F.frmYearEnd
+            .txttemp.Text = Path.Combine(G_AppFolder, "temp")
+            .DtpCloseDate.Value = Now.Date
+            .btnPrepare.PerformClick()
+            .btnExecute.PerformClick()
+        End With
+        Dim cnn = Activator.CreateInstance(cnnAcc.GetType())
+        cnn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")
+        cnn.Open()
+        Dim opening = GetDatatableByConn("select acc_no,op_balance,op_bal_type from accounts where op_balance<>0", cnn)
+        cnn.Close()
+        Assert.Equal(expected, String.Join(";", opening.Rows.Cast(Of DataRow).
+            Select(Function(r) r(0) & ":" & CDbl(r(1)) * If(r(2) = "Dr", 1, -1)).OrderBy(Function(x) x)))
+    End Sub
+
+    <Fact>
     Public Sub SerialSettingsNumberTheNextReceipt()
         AccountsWindow.SignIn()
         F.frmHome.tsSettings.PerformClick()
