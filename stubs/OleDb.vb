@@ -733,10 +733,13 @@ Namespace Global.System.Data.OleDb
             Return Date.Parse(s, CultureInfo.InvariantCulture)
         End Function
 
-        ''' <summary>A parameter value as SQLite stores it: dates in the one text form, Yes/No as 1/0, numbers as double.</summary>
+        ''' <summary>
+        ''' A parameter value as SQLite stores it: dates in the one text form, Yes/No as 1/0, numbers as double. A date is
+        ''' what Jet keeps of it, an OLE date: an empty date (0001-01-01) is day 0, 1899-12-30, and a time alone falls on it.
+        ''' </summary>
         Friend Shared Function ToDb(ByVal v As Object) As Object
             If v Is Nothing Then Return DBNull.Value
-            If TypeOf v Is Date Then Return CDate(v).ToString(DateForm, CultureInfo.InvariantCulture)
+            If TypeOf v Is Date Then Return Date.FromOADate(CDate(v).ToOADate()).ToString(DateForm, CultureInfo.InvariantCulture)
             If TypeOf v Is Boolean Then Return If(CBool(v), 1, 0)
             If TypeOf v Is Single Then Return Double.Parse(CSng(v).ToString("R", CultureInfo.InvariantCulture), CultureInfo.InvariantCulture)
             If TypeOf v Is Decimal Then Return CDbl(v)

@@ -198,6 +198,34 @@ Public Class AccountsTests
     End Sub
 
     <Fact>
+    Public Sub CashReceiptAndPaymentReopenFromTheirLists()
+        AccountsWindow.SignIn()
+        F.frmHome.tsReceipts.PerformClick()
+        Dim rec = F.frmHome.MdiChildren.OfType(Of frmReceipt).Last()
+        rec.btnnew.PerformClick()
+        rec.cmbpaytype.SelectedIndex = 4
+        rec.cmbAccount.SelectedValue = 50
+        rec.amounttxt.Text = "40"
+        rec.cmbPaymode.SelectedIndex = 0
+        rec.btnSave.PerformClick()
+        F.frmHome.tsPayments.PerformClick()
+        With F.frmPayment
+            .btnnew.PerformClick()
+            .cmbpaytype.SelectedIndex = 0
+            .cmbAccount.SelectedValue = 31
+            .amounttxt.Text = "15"
+            .cmbPaymode.SelectedIndex = 0
+            .btnSave.PerformClick()
+        End With
+        MsgBoxes.Start()
+        ClickGrid(rec, rec.dgList, "Voucher_No", "R0001", "Amount")
+        ClickGrid(F.frmPayment, F.frmPayment.dgList, "Voucher_No", "P0001", "Amount")
+        Assert.Empty(MsgBoxes.Said)
+        Assert.Equal("R0001 40", rec.vchrnotxt.Text & " " & rec.amounttxt.Text)
+        Assert.Equal("P0001 15", F.frmPayment.vchrnotxt.Text & " " & F.frmPayment.amounttxt.Text)
+    End Sub
+
+    <Fact>
     Public Sub JournalPostsEditsAndDeletes()
         AccountsWindow.SignIn()
         F.frmHome.tsJournal.PerformClick()
