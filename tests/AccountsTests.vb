@@ -61,6 +61,17 @@ Public Class AccountsTests
     End Sub
 
     <Fact>
+    Public Sub FirstLoginOpensTheCompanyEditorAndTheNextLoginLoadsItsSave()
+        AccountsWindow.SignIn()
+        Assert.Equal("Update finished", MsgBoxes.LastSaid())
+        ActiveUser.userID = ""
+        MsgBoxes.Start()
+        AccountsWindow.Login("ADMIN", "ADMIN1")
+        Assert.Empty(MsgBoxes.Said)
+        Assert.Equal(AccountsWindow.Company, ActiveCompany.Name)
+    End Sub
+
+    <Fact>
     Public Sub AccountHeadsAddEditGroupAndRefuseDelete()
         AccountsWindow.SignIn()
         F.frmAccGroups.Show()

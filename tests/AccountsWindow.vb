@@ -22,11 +22,27 @@ Public Module AccountsWindow
         Login(user, pw)
     End Sub
 
+    ''' <summary>The company name typed on the company info editor that the first login opens.</summary>
+    Public Const Company As String = "SRI RAM AGENCIES"
+
+    ''' <summary>Signs in through FrmLoginCo; when the login opens the company info editor, it is filled in and saved.</summary>
     Public Sub Login(user As String, pw As String)
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim info = Application.OpenForms.OfType(Of frmcompInfo).FirstOrDefault(Function(x) x.Visible)
+                                If info Is Nothing Then Exit Sub
+                                tm.Stop()
+                                info.compnametxt.Text = Company
+                                info.cmbCountry.SelectedIndex = 0
+                                info.cmbtaxsystem.SelectedIndex = 0
+                                info.btnsave.PerformClick()
+                            End Sub
+        tm.Start()
         Dim login = Global.BriteVo.My.MyProject.Forms.FrmLoginCo
         login.Show()
         login.UsernameTextBox.Text = user
         login.PasswordTextBox.Text = pw
         login.OK.PerformClick()
+        tm.Stop()
     End Sub
 End Module

@@ -39,10 +39,7 @@ Public Class ReportsTests
         F.frmusersetup.txtPW2.Text = "ADMIN1"
         F.frmusersetup.btnSave.PerformClick()
         F.frmHome.Show()
-        F.FrmLoginCo.Show()
-        F.FrmLoginCo.UsernameTextBox.Text = "ADMIN"
-        F.FrmLoginCo.PasswordTextBox.Text = "ADMIN1"
-        F.FrmLoginCo.OK.PerformClick()
+        AccountsWindow.Login("ADMIN", "ADMIN1")
         RunSQLcmd("insert into products (prod_code, prod_name, unit, price, cost, op_qty, quantity, group_code) values ('P1','SOAP','PCS',25,10,20,20,'G1')")
         RunSQLcmd("insert into prod_group (group_code, group_name) values ('G1','SOAPS')")
         Dim anu = Account("ANU", 15, "9811111111")

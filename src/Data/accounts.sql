@@ -89,8 +89,6 @@ INSERT INTO accounts (Acc_no, Acc_name, grp_code, grp_name, RGrp_Code, RGrp_Name
   (34, 'TAX ON PURCHASE', 18, 'DUTIES AND TAXES', 2, 'LIABILITY', 0, 'Dr', 1, 'G'),
   (50, 'MEMBER SUBSCRIPTIONS', 9, 'INDIRECT INCOME', 3, 'INCOME', 0, 'Cr', 1, 'G'),
   (1001, 'CASH', 2, 'CASH IN HAND', 1, 'ASSET', 0, 'Dr', 1, 'G');
-INSERT INTO comp_info (comp_name, comp_code, country_id, country_name, tax_system, tax_rate, istax_extra, currency_name, coin_name)
-  VALUES ('', '01', 0, 'India', 'OFF', 5, 1, 'Rupees', 'Paise');
 INSERT INTO Users (User_Id, User_name, user_Pass, isbuiltin, isadmin, isApprover, user_type, is_updated) VALUES ('ADMIN', 'ADMINISTRATOR', '', 1, 1, 1, 1, 0);
 INSERT INTO SERIAL (SL_NAME, SL_No, sl_Reset_value, Entry_No, Vchr_len, PREFIX, SUFFIX, Description, editable) VALUES
   ('ACC_No', 1002, 1002, 1002, 4, '', '', 'Account number', 0),
