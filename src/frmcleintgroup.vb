@@ -499,14 +499,17 @@ L0:
         dgItems.Columns(0).Width = 60
         dgItems.Columns(0).ReadOnly = True
         dgItems.Columns(1).ReadOnly = True
-        ' The description column takes the grid width less 100. For example, at the designed width
-        ' of 816 it is 716.
-        dgItems.Columns(1).Width = dgItems.Width - 100
+        ' The description column takes the grid width less 200, which leaves room for the row
+        ' headers, the id and tick columns and a vertical scroll bar, so the grid never scrolls
+        ' sideways (Mono keeps a sideways scroll when New unbinds the grid, and its next paint then
+        ' fails). For example, at the designed width of 816 it is 616.
+        dgItems.Columns(1).Width = dgItems.Width - 200
 
 
         dgItems.Columns(2).Width = 60
         ' The tick column is shown next to the id. Only its display position changes, not its
-        ' index.
+        ' index. Mono does not move the column that holds display index 1, so there the tick
+        ' column stays last.
         dgItems.Columns(2).DisplayIndex = 1
 
         Cursor = Cursors.Default

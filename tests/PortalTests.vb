@@ -346,6 +346,34 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub GroupsScreenTicksASiteIntoANewGroup()
+        AsAdmin()
+        AddSites()
+        MsgBoxes.Start()
+        Dim groups As New frmCleintGroup
+        groups.Show()
+        groups.BtnNew.PerformClick()
+        groups.nametxt.Text = "SHOPS"
+        groups.btnSave.PerformClick()
+        Raise(groups.DataGridView1, "OnRowEnter", New DataGridViewCellEventArgs(0, 0))
+        Dim grid = groups.dgItems
+        grid.Refresh()
+        Assert.Equal(2, grid.Rows.Count)
+        Assert.False(grid.Controls.OfType(Of HScrollBar).Single().Visible)
+        Dim tick = grid.GetCellDisplayRectangle(grid.Columns("Selected").Index, 0, False)
+        Dim at As New MouseEventArgs(MouseButtons.Left, 1, tick.X + tick.Width \ 2, tick.Y + tick.Height \ 2, 0)
+        Raise(grid, "OnMouseDown", at)
+        Raise(grid, "OnMouseUp", at)
+        Raise(grid, "OnMouseClick", at)
+        Assert.Equal(1L, GetRecordCountOL("select * from group_items where group_id=2 and web_id=1"))
+        groups.BtnNew.PerformClick()
+        grid.Refresh()
+        Assert.Empty(MsgBoxes.Said)
+        groups.BtnAbort.PerformClick()
+        groups.Hide()
+    End Sub
+
+    <Fact>
     Public Sub UserIsAddedEditedAndDeleted()
         AsAdmin()
         MsgBoxes.Start()
