@@ -49,6 +49,9 @@ Public Class frmLastDates
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
 
+        ' btnSave is also enabled for other users, so this check is what stops them from saving.
+        If Not ActiveUserOL.IsAdmin Then Exit Sub
+
         If Isempty(titletxt.Text) Or Isempty(desctxt.Text) Or Isempty(cmbCat.Text) Then
             MsgBox("Category / Title / Description is Required", MsgBoxStyle.Exclamation)
             Exit Sub
@@ -297,7 +300,8 @@ Public Class frmLastDates
 
                     ' Delete goes through btnSave_Click, so the fields are filled first to pass
                     ' its required-field checks. PerformClick does nothing while the button is
-                    ' disabled, which is why it is enabled just before.
+                    ' disabled, which is why it is enabled just before. btnSave_Click returns at
+                    ' once for non-administrators.
                     If MsgBox("Are you sure to delete this record ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         btnSave.Enabled = True
                         btnSave.PerformClick()
