@@ -45,6 +45,7 @@ Public Class frmupdData
                 UnZipNCopy(file1)
             End If
             SetRegistryKeyOL("lastupddate", Format(Now(), "yyyyMMdd"))
+            Me.Close()
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             Me.Cursor = Cursors.Default
@@ -54,11 +55,15 @@ Public Class frmupdData
         Me.Cursor = Cursors.Default
     End Sub
     Sub UnZipNCopy(ByVal inputZip As String)
+        Dim objShell
+        objShell = CreateObject("Shell.Application")
         Dim Folder As String = G_AppFolder & "\tempupd"
         System.IO.Directory.CreateDirectory(Folder)
+        Dim src = objShell.NameSpace(Folder)
+        Dim dst = objShell.NameSpace(inputZip)
         Dim rfile = Folder & "\functions.dll"
         If My.Computer.FileSystem.FileExists(rfile) = True Then My.Computer.FileSystem.DeleteFile(rfile)
-        System.IO.Compression.ZipFile.ExtractToDirectory(inputZip, Folder)
+        src.CopyHere(dst.Items, 4)
         Dim dfile = G_AppFolder & "\functions.dll"
         Try
             My.Computer.FileSystem.CopyFile(rfile, dfile, True)

@@ -93,10 +93,16 @@ Public Class PortalTests
             MsgBoxes.Start()
             GetRegistryKeyOL("lastupddate", "") ' Frmmain.Load reads it before it opens the dialog
             Dim upd As New frmupdData
-            upd.Show()
-            upd.Button1.PerformClick()
+            Dim clicker As New Timer With {.Interval = 50}
+            AddHandler clicker.Tick, Sub()
+                                         If Not upd.Visible Then Exit Sub
+                                         clicker.Stop()
+                                         upd.Button1.PerformClick()
+                                         If upd.Visible Then upd.Close() ' a failed update leaves the dialog open
+                                     End Sub
+            clicker.Start()
+            Assert.Equal(DialogResult.OK, upd.ShowDialog()) ' as Frmmain.Load opens it
             Assert.Empty(MsgBoxes.Said)
-            Assert.Equal(DialogResult.OK, upd.DialogResult)
             Assert.Equal(File.ReadAllBytes(web.DataFolder & "/functions.dll"), File.ReadAllBytes(G_AppFolder & "/functions.dll"))
             Assert.Equal(Format(Now, "yyyyMMdd"), GetRegistryKeyOL("lastupddate", ""))
         End Using
