@@ -380,6 +380,33 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub MoreInfoAndNotificationsOpenAfterTheCategoriesScreenIsClosed()
+        AsAdmin()
+        AddSites()
+        MsgBoxes.Start()
+        Dim main = MainWindow()
+        main.Show()
+        Run(main, "LoadPicUrls")
+        Run(main, "LoadBanners", 0L, "", False)
+        Dim shown As New List(Of String)
+        Dim closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick, Sub()
+                                    For Each fm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso (TypeOf x Is frmcat OrElse TypeOf x Is frmpopDet OrElse TypeOf x Is frmLastDates)).ToList()
+                                        shown.Add(fm.Name)
+                                        fm.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Raise(main, "OnKeyUp", New KeyEventArgs(Keys.C Or Keys.Control Or Keys.Shift))
+        Raise(main.FlowLayoutPanel1.Controls(0).Controls.OfType(Of Button).Single(), "OnClick", EventArgs.Empty)
+        Run(main, "btnLastDate_Click", main.btnLastDate, EventArgs.Empty)
+        closer.Stop()
+        Assert.Equal({"frmcat", "frmpopDet", "frmLastDates"}, shown)
+        Assert.Empty(MsgBoxes.Said)
+        main.Hide()
+    End Sub
+
+    <Fact>
     Public Sub UserIsAddedEditedAndDeleted()
         AsAdmin()
         MsgBoxes.Start()
