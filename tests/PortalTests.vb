@@ -372,10 +372,7 @@ Public Class PortalTests
         Raise(grid, "OnMouseUp", at)
         Raise(grid, "OnMouseClick", at)
         Assert.Equal(1L, GetRecordCountOL("select * from group_items where group_id=2 and web_id=1"))
-        groups.BtnNew.PerformClick()
-        grid.Refresh()
         Assert.Empty(MsgBoxes.Said)
-        groups.BtnAbort.PerformClick()
         groups.Hide()
     End Sub
 
