@@ -83,10 +83,16 @@ Public Class PortalTests
             MsgBoxes.Start()
             GetRegistryKeyOL("lastupddate", "") ' Frmmain.Load reads it before it opens the dialog
             Dim upd As New frmupdData
-            upd.Show()
-            upd.Button1.PerformClick()
+            Dim clicker As New Timer With {.Interval = 50}
+            AddHandler clicker.Tick, Sub()
+                                         If Not upd.Visible Then Exit Sub
+                                         clicker.Stop()
+                                         upd.Button1.PerformClick()
+                                         If upd.Visible Then upd.Close() ' a failed update leaves the dialog open
+                                     End Sub
+            clicker.Start()
+            Assert.Equal(DialogResult.OK, upd.ShowDialog()) ' as Frmmain.Load opens it
             Assert.Empty(MsgBoxes.Said)
-            Assert.Equal(DialogResult.OK, upd.DialogResult)
             Assert.Equal(File.ReadAllBytes(web.DataFolder & "/functions.dll"), File.ReadAllBytes(G_AppFolder & "/functions.dll"))
             Assert.Equal(Format(Now, "yyyyMMdd"), GetRegistryKeyOL("lastupddate", ""))
         End Using
@@ -333,6 +339,58 @@ Public Class PortalTests
         Assert.Equal("GOVT", GetDatatableOL("select Description from Category where sortorder=3", cnnConnect).Rows(0)(0))
         Assert.Empty(MsgBoxes.Said)
         cats.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub GroupsScreenTicksASiteIntoANewGroup()
+        AsAdmin()
+        AddSites()
+        MsgBoxes.Start()
+        Dim groups As New frmCleintGroup
+        groups.Show()
+        groups.BtnNew.PerformClick()
+        groups.nametxt.Text = "SHOPS"
+        groups.btnSave.PerformClick()
+        Raise(groups.DataGridView1, "OnRowEnter", New DataGridViewCellEventArgs(0, 0))
+        Dim grid = groups.dgItems
+        grid.Refresh()
+        Assert.Equal(2, grid.Rows.Count)
+        Assert.False(grid.Controls.OfType(Of HScrollBar).Single().Visible)
+        Dim tick = grid.GetCellDisplayRectangle(grid.Columns("Selected").Index, 0, False)
+        Dim at As New MouseEventArgs(MouseButtons.Left, 1, tick.X + tick.Width \ 2, tick.Y + tick.Height \ 2, 0)
+        Raise(grid, "OnMouseDown", at)
+        Raise(grid, "OnMouseUp", at)
+        Raise(grid, "OnMouseClick", at)
+        Assert.Equal(1L, GetRecordCountOL("select * from group_items where group_id=2 and web_id=1"))
+        Assert.Empty(MsgBoxes.Said)
+        groups.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub MoreInfoAndNotificationsOpenAfterTheCategoriesScreenIsClosed()
+        AsAdmin()
+        AddSites()
+        MsgBoxes.Start()
+        Dim main = MainWindow()
+        main.Show()
+        Run(main, "LoadPicUrls")
+        Run(main, "LoadBanners", 0L, "", False)
+        Dim shown As New List(Of String)
+        Dim closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick, Sub()
+                                    For Each fm In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso (TypeOf x Is frmcat OrElse TypeOf x Is frmpopDet OrElse TypeOf x Is frmLastDates)).ToList()
+                                        shown.Add(fm.Name)
+                                        fm.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Raise(main, "OnKeyUp", New KeyEventArgs(Keys.C Or Keys.Control Or Keys.Shift))
+        Raise(main.FlowLayoutPanel1.Controls(0).Controls.OfType(Of Button).Single(), "OnClick", EventArgs.Empty)
+        Run(main, "btnLastDate_Click", main.btnLastDate, EventArgs.Empty)
+        closer.Stop()
+        Assert.Equal({"frmcat", "frmpopDet", "frmLastDates"}, shown)
+        Assert.Empty(MsgBoxes.Said)
+        main.Hide()
     End Sub
 
     <Fact>
