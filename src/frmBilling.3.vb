@@ -214,7 +214,7 @@ Partial Public Class frmBilling
                     If MsgBox("Delete " & dgEntry.Item("item_name", e.RowIndex).Value, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
                         ' AcceptChanges drops rows marked deleted from dttemp, so CalcTotal never
                         ' reads fields of a deleted row, which would throw.
-                        dgEntry.Rows.RemoveAt(e.RowIndex)
+                        CType(dgEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Delete()
                         dttemp.AcceptChanges()
                         CalcTotal()
                     End If

@@ -1036,7 +1036,7 @@ errorhandler:
                     Exit Sub
                 End If
                 If MsgBox("Delete " & dgEntry.Item("prod_name", e.RowIndex).Value, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Nothing) = MsgBoxResult.Yes Then
-                    dgEntry.Rows.RemoveAt(e.RowIndex)
+                    CType(dgEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Delete()
                     dttemp.AcceptChanges()
                     CalcTotal()
                 End If

@@ -337,7 +337,7 @@ Public Class frmStockAdj
     Private Sub dgEntry_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgEntry.CellClick
         If e.RowIndex < 0 OrElse ActionFlag = "" Then Exit Sub
         If dgEntry.Columns(e.ColumnIndex).Name = "btnDel" Then
-            dgEntry.Rows.RemoveAt(e.RowIndex)
+            CType(dgEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Delete()
             dttemp.AcceptChanges()
             Dim i As Integer = 1
             For Each rw As DataRow In dttemp.Rows

@@ -966,7 +966,7 @@ ErrHandl:
                     Exit Sub
                 End If
                 If MsgBox("Delete " & dgEntry("prod_name", e.RowIndex).Value, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
-                    dgEntry.Rows.RemoveAt(e.RowIndex)
+                    CType(dgEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Delete()
                     ' AcceptChanges drops the removed row from dttemp at once. Later loops then
                     ' see only live rows.
                     dttemp.AcceptChanges()

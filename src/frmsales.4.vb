@@ -274,7 +274,7 @@ Partial Public Class frmsales
 
                     If MsgBox("Delete " & (dgEntry.Item("prod_name", e.RowIndex)).Value, MsgBoxStyle.DefaultButton2 _
                         + MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                        dgEntry.Rows.RemoveAt(e.RowIndex)
+                        CType(dgEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Delete()
                         ' AcceptChanges drops rows marked deleted from dttemp. Reading a field of
                         ' a deleted row in CalcTotal would throw.
                         dttemp.AcceptChanges()

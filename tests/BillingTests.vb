@@ -122,6 +122,25 @@ Public Class BillingTests
     End Sub
 
     <Fact>
+    Public Sub ADeletedBillLineLeavesTheBillItsTotalAndPostings()
+        OpenBilling()
+        Dim aadhaar = ServiceItem("AADHAAR UPDATE", 50, 0)
+        Dim pan = ServiceItem("PAN CARD", 100, 80)
+        Dim b = NewBill()
+        AddLine(b, aadhaar, "50")
+        AddLine(b, pan, "100", "80")
+        MsgBoxes.Start(DialogResult.Yes)
+        Raise(b.dgEntry, "OnCellClick", New DataGridViewCellEventArgs(b.dgEntry.Columns("btnDel").Index, 0))
+        Assert.Equal("Delete AADHAAR UPDATE", MsgBoxes.LastSaid())
+        Assert.Contains("180.00", b.lbltot.Text)
+        b.btnSave.PerformClick()
+        Assert.Equal("PAN CARD", Cell("select item_name from bills_det"))
+        Assert.Equal(1L, GetRecordCount("select * from bills_det"))
+        Assert.Equal(180D, CDec(Cell("select Charge + Cost from bills")))
+        Assert.Equal("1001>12:100 1001>31:80 31>20:80", Postings("trans_type='BIL'"))
+    End Sub
+
+    <Fact>
     Public Sub ServiceBillBankCreditEditAndNumbering()
         OpenBilling()
         Dim item = ServiceItem("LICENCE", 100, 0)
