@@ -100,7 +100,7 @@ Public Class frmBillAccs
         dgEntry.Columns("grp_code").Width = dgEntry.Width * 0.1
         dgEntry.Columns("op_balance").DefaultCellStyle.Format = Amountformat
         dgEntry.Columns("pkey").Visible = False
-        dgEntry.Columns("Isvisible").Visible = False
+        dgEntry.Columns("isVisible").Visible = False
         dgEntry.ReadOnly = True
         Dim btnEdit As New DataGridViewButtonColumn()
         ' After Acc_no, Acc_name and Phone, so Edit and Delete sit before Address. CellClick

@@ -323,7 +323,7 @@ Partial Public Class frmBilling
         ' list.
         LoadAccounts(True)
         If Not Isempty(HelpSelectStr2) Then
-            cmbCustomer.SelectedValue = HelpSelectStr2
+            cmbCustomer.SelectedValue = CInt(HelpSelectStr2)
         End If
 
     End Sub

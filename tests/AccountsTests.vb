@@ -359,4 +359,35 @@ Public Class AccountsTests
         Assert.False(CheckUserAccess("CLERK", TodaysDt, "Receipts", "Edit", True))
         Assert.Equal({"You are Not Authorized to update pre-dated vouchers ", "You are Not Authorized to update future-dated vouchers "}, MsgBoxes.Said)
     End Sub
+
+    <Fact>
+    Public Sub CustomerAccountFromTheCreditBillSavesEditsDeletesAndIsSelected()
+        OpenBilling()
+        F.frmBillMDI.tsbilling.PerformClick()
+        Dim b = F.frmBilling
+        b.btnnew.PerformClick()
+        b.Phonetxt.Text = "9811122222"
+        b.partytxt.Text = "LATHA"
+        b.chkcredit.Checked = True
+        Dim acc As Integer
+        WhenShown(Of frmBillAccs)(Sub(d)
+                                      d.btnnew.PerformClick()
+                                      d.btnSave.PerformClick()
+                                      acc = Rows("select acc_no from accounts where acc_name='LATHA'").Rows(0)(0)
+                                      ClickGrid(d, d.dgEntry, "Acc_no", acc, "btnEdit")
+                                      d.addresstxt.Text = "MG ROAD"
+                                      d.btnSave.PerformClick()
+                                      d.Close()
+                                  End Sub)
+        b.Button1.PerformClick()
+        Assert.Empty(MsgBoxes.Said)
+        Assert.Equal("MG ROAD", Rows("select address from accounts where acc_no=" & acc).Rows(0)(0))
+        Assert.Equal(acc, CInt(b.cmbCustomer.SelectedValue))
+
+        F.frmBillAccs.Show()
+        MsgBoxes.Start(DialogResult.Yes)
+        ClickGrid(F.frmBillAccs, F.frmBillAccs.dgEntry, "Acc_no", acc, "btnDelRec")
+        Assert.Equal("Are you sure to Remove : LATHA", MsgBoxes.LastSaid())
+        Assert.Equal(0L, GetRecordCount("select * from accounts where acc_no=" & acc))
+    End Sub
 End Class
