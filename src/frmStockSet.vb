@@ -3,10 +3,6 @@ Imports system.math
 
 Public Class frmStockSet
 
-    Private Sub frmStockSet_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
-    End Sub
-
     Private Sub frmStockSet_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call ThemeSet(Me, G_BackColor, G_FontColor)
         Dim rsTemp As DataTable = GetDatatable("select acc_no,Acc_Name,op_Balance from Accounts where grp_code = 17 ", cnnAcc)

@@ -361,6 +361,24 @@ Public Class AccountsTests
     End Sub
 
     <Fact>
+    Public Sub SetStockValueSavesAndHandsBackToTheBalanceSheet()
+        AccountsWindow.SignIn()
+        F.frmHome.tsBS.PerformClick()
+        ' with no opening-stock account yet the dialog says so and closes
+        F.FrmAccRepBS.btnSetStock.PerformClick()
+        Assert.StartsWith("Please Create an account 'OPENING STOCK'", MsgBoxes.LastSaid())
+        Dim stock = NewAccount("OPENING STOCK", 17)
+        WhenShown(Of frmStockSet)(Sub(d)
+                                      d.optxt.Text = "1500"
+                                      d.cltxt.Text = "2500"
+                                      d.OK.PerformClick()
+                                  End Sub)
+        F.FrmAccRepBS.btnSetStock.PerformClick()
+        Assert.Equal(1500D, CDec(Rows("select op_balance from accounts where acc_no=" & stock).Rows(0)(0)))
+        Assert.Equal("2500", GetMySetting("REPORT", "CL_STOCK", "0", "", 1, "S", "Closing stock"))
+    End Sub
+
+    <Fact>
     Public Sub CustomerAccountFromTheCreditBillSavesEditsDeletesAndIsSelected()
         OpenBilling()
         F.frmBillMDI.tsbilling.PerformClick()
