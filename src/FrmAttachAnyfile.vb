@@ -170,6 +170,14 @@ Public Class FrmAttachAnyfile
         btndel.Name = "btnDel"
         btndel.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
         btndel.UseColumnTextForButtonValue = True
+
+        Dim btnPreview As New DataGridViewButtonColumn
+        DG1.Columns.Insert(3, btnPreview)
+        btnPreview.HeaderText = "Preview"
+        btnPreview.Text = "Preview"
+        btnPreview.Name = "btnPreview"
+        btnPreview.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        btnPreview.UseColumnTextForButtonValue = True
         ' The next serial is the highest existing SL_No plus one, and gaps are not reused. For
         ' example, 1, 2 and 5 give 6, and an empty list gives 1.
         SlNo = 0
