@@ -69,6 +69,7 @@ Public Class frmBillAccs
 
         ' The Edit and Delete button columns are inserted on every load. Clearing the columns
         ' first keeps them from piling up.
+        dgEntry.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         dgEntry.Columns.Clear()
 
         comm.CommandText = strsql
