@@ -418,4 +418,53 @@ Public Class AccountsTests
         Assert.False(CheckUserAccess("CLERK", TodaysDt, "Receipts", "Edit", True))
         Assert.Equal({"You are Not Authorized to update pre-dated vouchers ", "You are Not Authorized to update future-dated vouchers "}, MsgBoxes.Said)
     End Sub
+
+    <Fact>
+    Public Sub SetStockValueSavesAndHandsBackToTheBalanceSheet()
+        AccountsWindow.SignIn()
+        F.frmHome.tsBS.PerformClick()
+        ' with no opening-stock account yet the dialog says so and closes
+        F.FrmAccRepBS.btnSetStock.PerformClick()
+        Assert.StartsWith("Please Create an account 'OPENING STOCK'", MsgBoxes.LastSaid())
+        Dim stock = NewAccount("OPENING STOCK", 17)
+        WhenShown(Of frmStockSet)(Sub(d)
+                                      d.optxt.Text = "1500"
+                                      d.cltxt.Text = "2500"
+                                      d.OK.PerformClick()
+                                  End Sub)
+        F.FrmAccRepBS.btnSetStock.PerformClick()
+        Assert.Equal(1500D, CDec(Rows("select op_balance from accounts where acc_no=" & stock).Rows(0)(0)))
+        Assert.Equal("2500", GetMySetting("REPORT", "CL_STOCK", "0", "", 1, "S", "Closing stock"))
+    End Sub
+
+    <Fact>
+    Public Sub CustomerAccountFromTheCreditBillSavesEditsDeletesAndIsSelected()
+        OpenBilling()
+        F.frmBillMDI.tsbilling.PerformClick()
+        Dim b = F.frmBilling
+        b.btnnew.PerformClick()
+        b.Phonetxt.Text = "9811122222"
+        b.partytxt.Text = "LATHA"
+        b.chkcredit.Checked = True
+        Dim acc As Integer
+        WhenShown(Of frmBillAccs)(Sub(d)
+                                      d.btnnew.PerformClick()
+                                      d.btnSave.PerformClick()
+                                      acc = Rows("select acc_no from accounts where acc_name='LATHA'").Rows(0)(0)
+                                      ClickGrid(d, d.dgEntry, "Acc_no", acc, "btnEdit")
+                                      d.addresstxt.Text = "MG ROAD"
+                                      d.btnSave.PerformClick()
+                                      d.Close()
+                                  End Sub)
+        b.Button1.PerformClick()
+        Assert.Empty(MsgBoxes.Said)
+        Assert.Equal("MG ROAD", Rows("select address from accounts where acc_no=" & acc).Rows(0)(0))
+        Assert.Equal(acc, CInt(b.cmbCustomer.SelectedValue))
+
+        F.frmBillAccs.Show()
+        MsgBoxes.Start(DialogResult.Yes)
+        ClickGrid(F.frmBillAccs, F.frmBillAccs.dgEntry, "Acc_no", acc, "btnDelRec")
+        Assert.Equal("Are you sure to Remove : LATHA", MsgBoxes.LastSaid())
+        Assert.Equal(0L, GetRecordCount("select * from accounts where acc_no=" & acc))
+    End Sub
 End Class
