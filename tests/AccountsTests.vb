@@ -433,7 +433,7 @@ Public Class AccountsTests
                                       d.OK.PerformClick()
                                   End Sub)
         F.FrmAccRepBS.btnSetStock.PerformClick()
-        Assert.Equal(1500D, CDec(Rows("select op_balance from accounts where acc_no=" & stock).Rows(0)(0)))
+        Assert.Equal(1500D, CDec(Cell("select op_balance from accounts where acc_no=" & stock)))
         Assert.Equal("2500", GetMySetting("REPORT", "CL_STOCK", "0", "", 1, "S", "Closing stock"))
     End Sub
 
@@ -450,7 +450,7 @@ Public Class AccountsTests
         WhenShown(Of frmBillAccs)(Sub(d)
                                       d.btnnew.PerformClick()
                                       d.btnSave.PerformClick()
-                                      acc = Rows("select acc_no from accounts where acc_name='LATHA'").Rows(0)(0)
+                                      acc = Cell("select acc_no from accounts where acc_name='LATHA'")
                                       ClickGrid(d, d.dgEntry, "Acc_no", acc, "btnEdit")
                                       d.addresstxt.Text = "MG ROAD"
                                       d.btnSave.PerformClick()
@@ -458,7 +458,7 @@ Public Class AccountsTests
                                   End Sub)
         b.Button1.PerformClick()
         Assert.Empty(MsgBoxes.Said)
-        Assert.Equal("MG ROAD", Rows("select address from accounts where acc_no=" & acc).Rows(0)(0))
+        Assert.Equal("MG ROAD", Cell("select address from accounts where acc_no=" & acc))
         Assert.Equal(acc, CInt(b.cmbCustomer.SelectedValue))
 
         F.frmBillAccs.Show()
