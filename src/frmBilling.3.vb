@@ -336,7 +336,7 @@ Partial Public Class frmBilling
 
         HelpCustomer("", Me, 0, 0)
         If Not Isempty(HelpSelectStr) Then
-            cmbCustomer.SelectedValue = HelpSelectStr
+            cmbCustomer.SelectedValue = CInt(HelpSelectStr)
         End If
     End Sub
 

@@ -390,7 +390,7 @@ Public Class frmRepLedger
     Private Sub btnCustSearch_Click(sender As Object, e As EventArgs) Handles btnCustSearch.Click
         Call HelpCustomer("", Me, 0, 0)
         If Not Isempty(HelpSelectStr) Then
-            cmbAccount.SelectedValue = HelpSelectStr
+            cmbAccount.SelectedValue = CInt(HelpSelectStr)
         End If
     End Sub
 End Class

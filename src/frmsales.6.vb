@@ -294,7 +294,7 @@ Partial Public Class frmsales
     Private Sub btnCustSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustSearch.Click
         HelpCustomer("", Me, 0, 0)
         If Not Isempty(HelpSelectStr) Then
-            cmbAccount.SelectedValue = HelpSelectStr
+            cmbAccount.SelectedValue = CInt(HelpSelectStr)
             If codetxt.Enabled Then codetxt.Focus()
         End If
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class frmsales
         ' list when SelectedValue is set.
         LoadAccounts()
         If Not Isempty(HelpSelectStr2) Then
-            cmbAccount.SelectedValue = HelpSelectStr2
+            cmbAccount.SelectedValue = CInt(HelpSelectStr2)
         End If
     End Sub
 
