@@ -8,14 +8,14 @@ packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages:
 export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 run_tests() {
   export MONO_REGISTRY_PATH="$(mktemp -d)"
-  rm -f tests/bin/results.xml
+  rm -f tests/bin/results.xml tests/bin/run.log
   setsid timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" \
     mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    tests/bin/Release/BriteVo.Tests.dll -parallel none -noappdomain -xml tests/bin/results.xml "$@" &
+    tests/bin/Release/BriteVo.Tests.dll -parallel none -noappdomain -xml tests/bin/results.xml "$@" > >(tee tests/bin/run.log) 2>&1 &
   runner=$!
-  # Mono (libgdiplus) can abort while freeing fonts and then hang in its crash report:
-  # once the report is written, the run is given a short while to end, then stopped.
-  while kill -0 "$runner" 2>/dev/null && [ ! -s tests/bin/results.xml ]; do sleep 1; done
+  # Mono (libgdiplus) can abort while freeing memory and then hang in its crash report:
+  # once the report is written, or the crash is printed, the run is given a short while to end, then stopped.
+  while kill -0 "$runner" 2>/dev/null && [ ! -s tests/bin/results.xml ] && ! grep -q "Native stacktrace" tests/bin/run.log 2>/dev/null; do sleep 1; done
   for _ in $(seq 20); do kill -0 "$runner" 2>/dev/null || break; sleep 1; done
   kill -KILL -- "-$runner" 2>/dev/null || true
   wait "$runner" || true
