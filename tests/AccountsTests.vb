@@ -311,33 +311,7 @@ Public Class AccountsTests
     End Sub
 
     <Fact>
-    Public Sub YearEndOpensANewPeriodAndChangePeriodGoesBack()
-        AccountsWindow.SignIn()
-        F.frmHome.tsSettings.PerformClick()
-        F.frmSettings.Button1.PerformClick()
-        With F.frmYearEnd
-            .txttemp.Text = Path.Combine(G_AppFolder, "temp")
-            .DtpCloseDate.Value = Now.Date
-            .btnPrepare.PerformClick()
-            .btnExecute.PerformClick()
-        End With
-        Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")))
-        Dim cnn = Activator.CreateInstance(cnnAcc.GetType())
-        Assert.True(OpenConfigDB(cnn))
-        Dim periods = GetDatatableByConn("select YearCode,Active from Financial_Periods order by YearCode", cnn)
-        cnn.Close()
-        Assert.Equal("01:False;02:True", String.Join(";", periods.Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CBool(r(1)))))
-
-        WhenShown(Of FrmSelectYear)(Sub(d)
-                                        d.LVYear.Items.Cast(Of ListViewItem).Last().Selected = True
-                                        d.OK.PerformClick()
-                                    End Sub)
-        F.frmSettings.Button2.PerformClick()
-        Assert.Equal("P01Accounts.mdb", G_DbName)
-    End Sub
-
-    <Fact>
-    Public Sub YearEndOpensEachBalanceToThePaisaAsTheTrialBalanceShowsIt()
+    Public Sub YearEndOpensANewPeriodWithEachBalanceToThePaisaAndChangePeriodGoesBack()
         AccountsWindow.SignIn()
         Dim anu = NewAccount("ANU", 15)
         Dim ravi = NewAccount("RAVI", 15)
@@ -373,6 +347,18 @@ Public Class AccountsTests
         cnn.Close()
         Assert.Equal(expected, String.Join(";", opening.Rows.Cast(Of DataRow).
             Select(Function(r) r(0) & ":" & CDbl(r(1)) * If(r(2) = "Dr", 1, -1)).OrderBy(Function(x) x)))
+        Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")))
+        Assert.True(OpenConfigDB(cnn))
+        Dim periods = GetDatatableByConn("select YearCode,Active from Financial_Periods order by YearCode", cnn)
+        cnn.Close()
+        Assert.Equal("01:False;02:True", String.Join(";", periods.Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CBool(r(1)))))
+
+        WhenShown(Of FrmSelectYear)(Sub(d)
+                                        d.LVYear.Items.Cast(Of ListViewItem).Last().Selected = True
+                                        d.OK.PerformClick()
+                                    End Sub)
+        F.frmSettings.Button2.PerformClick()
+        Assert.Equal("P01Accounts.mdb", G_DbName)
     End Sub
 
     <Fact>
