@@ -7,7 +7,7 @@ dotnet build tests/BriteVo.Tests.vbproj -c Release -nologo -v q
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 export MONO_IOMAP=all LANG=en_US.UTF-8 PATH="$PWD/stubs/bin:$PATH"
 run_tests() {
-  export MONO_REGISTRY_PATH="$(mktemp -d)"
+  export HOME="$(mktemp -d)"
   rm -f tests/bin/results.xml tests/bin/run.log
   setsid timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" \
     mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \

@@ -30,7 +30,7 @@ Public Class FrmChequeClear
         ElseIf cmbOption.SelectedIndex = 2 Then
             cstatus = " and cheq_status=2 "
         End If
-        Dim dt As DataTable = GetDatatable("Select Voucher_No, entry_date, Acc_name ,Cheque_No,Cheque_date, Amount as Debit,0 as Credit,'REC' as TramsType ,Entry_no from Receipts " _
+        Dim dt As DataTable = GetDatatable("Select Voucher_No, entry_date, Acc_name ,Cheque_No,Cheque_date, Amount as Debit,0.0 as Credit,'REC' as TramsType ,Entry_no from Receipts " _
                         & " where pay_mode=1 and   cheque_date between " & DateStr(DtpFrom.Value) & " and " & DateStr(Dtpto.Value) & cstatus & " order by cheque_date", cnnAcc)
         ' Receipts form the base table and payment rows are appended to it. Both queries must keep
         ' the same column list and order for this.

@@ -162,10 +162,15 @@ Public Class AccountsTests
         End With
         Assert.Equal(sup & ">15:1500.5", Postings("trans_type='PAY'"))
 
+        ' A receipt cheque in the same dates comes first in the list, and the payment keeps its paise.
+        RunSQLcmd("insert into Receipts (Entry_no,Voucher_no,Entry_Date,Acc_no,Acc_Name,Amount,pay_type,pay_mode,cheque_no,cheque_Date) values (1,'R0001',?,?,'ACME',1750.5,0,1,'112233',?)", Today, sup, Today)
+
         F.frmHome.tsChequeClear.PerformClick()
         With F.FrmChequeClear
             .btnList.PerformClick()
-            Assert.Equal(1500.5, CDbl(.dgRep.Rows(0).Cells("Credit").Value))
+            Dim rows = .dgRep.Rows.Cast(Of DataGridViewRow)
+            Assert.Equal(1750.5, CDbl(rows.First(Function(r) r.Cells("Cheque_No").Value.ToString = "112233").Cells("Debit").Value))
+            Assert.Equal(1500.5, CDbl(rows.First(Function(r) r.Cells("Cheque_No").Value.ToString = "445566").Cells("Credit").Value))
             WhenShown(Of frmCheqStatus)(Sub(d)
                                             d.cmbStatus.SelectedIndex = 1
                                             d.cmbAccount.SelectedValue = bank
