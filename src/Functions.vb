@@ -406,11 +406,14 @@ L0:
 
         dt.Dispose()
     End Function
-    Function GetDatatable(ByVal mQry As String, ByVal cnnOLEDB As OleDb.OleDbConnection) As DataTable            'Returns a datatable with data based on input query
+    Function GetDatatable(ByVal mQry As String, ByVal cnnOLEDB As OleDb.OleDbConnection, ByVal ParamArray mValues() As Object) As DataTable            'Returns a datatable with data based on input query; mValues are bound in order to its ? marks
         Dim cmODBC As OleDb.OleDbCommand = cnnOLEDB.CreateCommand
         Dim daODBC As New OleDb.OleDbDataAdapter(cmODBC)
         Dim dtODODC As New DataTable
         cmODBC.CommandText = mQry
+        For Each mValue As Object In mValues
+            cmODBC.Parameters.AddWithValue("?", mValue)
+        Next
         daODBC.SelectCommand = cmODBC
         Try
             daODBC.Fill(dtODODC)
@@ -423,23 +426,6 @@ L0:
         RetDT = dtODODC.Copy
         dtODODC = Nothing
         Return RetDT
-    End Function
-    Function GetDatatable(ByVal mQry As String, ByVal cnnOLEDB As OleDb.OleDbConnection, ByVal ParamArray mValues() As Object) As DataTable    'As above, with mValues bound in order to the ? marks of the query
-        Dim cmODBC As OleDb.OleDbCommand = cnnOLEDB.CreateCommand
-        Dim daODBC As New OleDb.OleDbDataAdapter(cmODBC)
-        Dim dtODODC As New DataTable
-        cmODBC.CommandText = mQry
-        For Each mValue As Object In mValues
-            cmODBC.Parameters.AddWithValue("?", mValue)
-        Next
-        Try
-            daODBC.Fill(dtODODC)
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
-        cmODBC.Dispose()
-        daODBC.Dispose()
-        Return dtODODC
     End Function
     Public Sub releaseObject(ByVal obj As Object)
         Try
@@ -1006,9 +992,12 @@ Err_h:
         Callform.Focus()
 
     End Sub
-    Public Function RunSQLcmd(ByVal mcmd As String) As Boolean
+    Public Function RunSQLcmd(ByVal mcmd As String, ByVal ParamArray mValues() As Object) As Boolean    'mValues are bound in order to the ? marks of the command
         Dim cmX As OleDb.OleDbCommand = cnnAcc.CreateCommand
         cmX.CommandText = mcmd
+        For Each mValue As Object In mValues
+            cmX.Parameters.AddWithValue("?", mValue)
+        Next
         cmX.CommandType = CommandType.Text
         Try
             cmX.ExecuteNonQuery()
@@ -1018,21 +1007,6 @@ Err_h:
             RunSQLcmd = False
         End Try
 
-        cmX.Dispose()
-    End Function
-    Public Function RunSQLcmd(ByVal mcmd As String, ByVal ParamArray mValues() As Object) As Boolean    'As above, with mValues bound in order to the ? marks of the command
-        Dim cmX As OleDb.OleDbCommand = cnnAcc.CreateCommand
-        cmX.CommandText = mcmd
-        For Each mValue As Object In mValues
-            cmX.Parameters.AddWithValue("?", mValue)
-        Next
-        Try
-            cmX.ExecuteNonQuery()
-            RunSQLcmd = True
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error in SQL Command")
-            RunSQLcmd = False
-        End Try
         cmX.Dispose()
     End Function
     Function GetProdName(ByVal pcode As String, Optional ByVal mUnit As String = "") As String
