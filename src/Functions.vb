@@ -457,10 +457,10 @@ L0:
         Ad1.Dispose()
         Dt1.Dispose()
     End Function
-    Public Function GetNavigNo(ByVal mqry) As Long
+    Public Function GetNavigNo(ByVal mqry As Object, ByVal ParamArray mValues() As Object) As Long
         Dim dt1 As DataTable
 
-        dt1 = Functions.GetDatatable(mqry, cnnAcc)
+        dt1 = Functions.GetDatatable(mqry, cnnAcc, mValues)
         GetNavigNo = 0
         Try
             If dt1.Rows.Count > 0 Then

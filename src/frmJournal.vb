@@ -335,10 +335,10 @@ Public Class frmJournal
         NavigateTo("Select min(entry_no) as Entry_no from Journal where entry_no > ?", Val(txtEntryNo.Text))
     End Sub
 
-    ''' <summary>Loads the entry number SQuery returns with Values bound to its ? marks; none is loaded when there is none in that direction.</summary>
+    ''' <summary>Loads the entry number SQuery returns with Values bound to its ? marks; zero means none in that direction.</summary>
     Private Sub NavigateTo(ByVal SQuery As String, ByVal ParamArray Values() As Object)
-        Dim tbl As DataTable = GetDatatable(SQuery, cnnAcc, Values)
-        If tbl.Rows.Count > 0 AndAlso Not IsDBNull(tbl.Rows(0)(0)) Then CheckNload(tbl.Rows(0)(0), "")
+        Dim ENo As Long = GetNavigNo(SQuery, Values)
+        If ENo <> 0 Then CheckNload(ENo, "")
     End Sub
 
     Private Sub vchrnotxt_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles vchrnotxt.Validating

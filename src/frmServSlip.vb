@@ -283,8 +283,8 @@ Public Class frmServSlip
         NavigateTo("Select entry_no from Service_Slip where entry_no > ? order by entry_no", Val(txtEntryNo.Text))
     End Sub
     Private Sub NavigateTo(SQuery As String, ParamArray Values() As Object)
-        Dim dt As DataTable = GetDatatable(SQuery, cnnAcc, Values)
-        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)(0)) Then CheckNload(dt.Rows(0)(0).ToString)
+        Dim SqNav As Long = GetNavigNo(SQuery, Values)
+        If SqNav <> 0 Then CheckNload(SqNav)
     End Sub
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged

@@ -364,8 +364,8 @@ Public Class frmStockAdj
         NavigateTo("Select entry_no from Inventory_Master where entry_no > ? and trans_type like '" & TransType & "' order by entry_no", Val(txtEntryNo.Text))
     End Sub
     Private Sub NavigateTo(SQuery As String, ParamArray Values() As Object)
-        Dim dt As DataTable = GetDatatable(SQuery, cnnAcc, Values)
-        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)(0)) Then CheckNload(dt.Rows(0)(0).ToString)
+        Dim ENo As Long = GetNavigNo(SQuery, Values)
+        If ENo <> 0 Then CheckNload(ENo)
     End Sub
 
     Private Sub searchtxt_TextChanged(sender As Object, e As EventArgs) Handles searchtxt.TextChanged
