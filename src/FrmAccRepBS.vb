@@ -15,6 +15,16 @@ Public Class FrmAccRepBS
         Dim da As OleDbDataAdapter
         cmd = cnnAcc.CreateCommand
         da = New OleDbDataAdapter
+
+        ' The period is only checked when ChkOmitOB is ticked, because DtpFrom is disabled
+        ' otherwise.
+        If ChkOmitOB.Checked Then
+            If DtpFrom.Value > Dtpto.Value Then
+                MsgBox("Please Select a valid Period", MsgBoxStyle.Exclamation, "Invalid Entry")
+                Exit Sub
+            End If
+        End If
+
         ' dtDisp is rebuilt on every Show, so the preview always reflects the last Show.
         dtDisp = New DataTable
 
@@ -27,15 +37,6 @@ Public Class FrmAccRepBS
             .Columns.Add("Grp_Name", Type.GetType("System.String"))
             .Columns.Add("DispOrder", Type.GetType("System.Int16"))
         End With
-
-        ' The period is only checked when ChkOmitOB is ticked, because DtpFrom is disabled
-        ' otherwise.
-        If ChkOmitOB.Checked Then
-            If DtpFrom.Value > Dtpto.Value Then
-                MsgBox("Please Select a valid Period", MsgBoxStyle.Exclamation, "Invalid Entry")
-                Exit Sub
-            End If
-        End If
 
         btnShow.Text = "Refresh"
         Me.Cursor = Cursors.WaitCursor
@@ -547,6 +548,7 @@ Public Class FrmAccRepBS
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
@@ -559,7 +561,7 @@ Public Class FrmAccRepBS
         Dim TotCells As Double = 0
         ' A single selected cell leaves the status strip blank. Text cells give 0 through Val, but
         ' they still count towards Count and Average.
-        If DG1.SelectedCells.Count <> 1 Then
+        If DG1.SelectedCells.Count > 1 Then
             For j = 0 To DG1.SelectedCells.Count - 1
                 TotCells += Val(DG1.SelectedCells(j).Value)
             Next
