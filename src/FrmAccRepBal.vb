@@ -271,11 +271,14 @@ Public Class FrmAccRepBal
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
     Private Sub DtpFrom_KeyDown(sender As Object, e As KeyEventArgs) Handles DtpFrom.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
+            If DataGridView1.CurrentCell Is Nothing Then Exit Sub
             OpenLedger(Me.DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
         End If
     End Sub
@@ -315,9 +318,9 @@ Public Class FrmAccRepBal
                 Dim dtacc As DataTable = Functions.GetDatatable(" select * from accounts where Acc_No =" & AccNo, cnnAcc)
                 Dim phone As String = ""
                 If dtacc.Rows.Count > 0 And drs.Length > 0 Then
-                    phone = dtacc.Rows(0).Item("phone")
+                    phone = dtacc.Rows(0).Item("phone").ToString
                     ' phone2 is used only when phone is empty.
-                    If Functions.Isempty(phone) Then phone = dtacc.Rows(0).Item("phone2")
+                    If Functions.Isempty(phone) Then phone = dtacc.Rows(0).Item("phone2").ToString
                     If Functions.Isempty(phone) Then MsgBox("Phone number not updated...!", vbExclamation) : Exit Sub
                     ' The amount is taken from the Debit column of the report row.
                     Dim message = "പ്രിയപ്പെട്ട ഉപഭോക്താവേ, " & Environment.NewLine & "വിവിധ സേവനങ്ങൾക്കുള്ള ബാലൻസ് തുകയായ  ₹" & drs(0).Item("Debit")
@@ -416,7 +419,7 @@ Public Class FrmAccRepBal
         Dim sumTotal As Double = 0
         ' A single selected cell leaves the strip blank. Val turns text cells into 0, so selecting
         ' 500, 300 and a name gives Total 800, Average 266.67 and Count 3.
-        If Me.DataGridView1.SelectedCells.Count <> 1 Then
+        If Me.DataGridView1.SelectedCells.Count > 1 Then
             For i As Integer = 0 To DataGridView1.SelectedCells.Count - 1
                 Try
                     sumTotal += Val(Me.DataGridView1.SelectedCells(i).Value)
@@ -444,8 +447,20 @@ Public Class FrmAccRepBal
         ' Quotes are doubled to fit the RowFilter string syntax. Mobile matches as a prefix and
         ' the name matches anywhere. LIKE ignores case by default, so the upper-cased input still
         ' finds mixed-case names.
-        Dim searchText As String = searchtxt.Text.Replace("'", "''")
+        Dim searchText As String = EscapeLike(searchtxt.Text.Replace("'", "''"))
         dataSortView.RowFilter = "Mobile like '" & searchText & "%'" _
             & "  or acc_name like '%" & searchText & "%'"
     End Sub
+
+    Private Function EscapeLike(value As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In value
+            If c = "["c Or c = "]"c Or c = "*"c Or c = "%"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
 End Class
