@@ -455,6 +455,7 @@ Public Class FrmAccRepDaySum
             frm.ReportViewer1.RefreshReport()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -520,7 +521,7 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Status totals appear only when the selection is not exactly one cell. Val counts non-numeric
+    ''' Status totals appear only when more than one cell is selected. Val counts non-numeric
     ''' text as 0. For example, selecting 100.00 and 250.50 shows Total 350.50, Average 175.25 and
     ''' Count 2.
     ''' </summary>
@@ -529,9 +530,9 @@ L0:
         StatusStrip1.Items(1).Text = ""
         StatusStrip1.Items(2).Text = ""
         Dim tot As Double = 0
-        If DG1.SelectedCells.Count <> 1 Then
+        If DG1.SelectedCells.Count > 1 Then
             For j As Integer = 0 To DG1.SelectedCells.Count - 1
-                tot += Val(DG1.SelectedCells.Item(j).Value)
+                If Not IsDBNull(DG1.SelectedCells.Item(j).Value) Then tot += Val(DG1.SelectedCells.Item(j).Value)
             Next
             StatusStrip1.Items(0).Text = "Total : " & Format(Math.Round(tot, 2), Amountformat)
             StatusStrip1.Items(1).Text = " Average : " & Format(Math.Round(tot / (DG1.SelectedCells.Count), 2), Amountformat)
