@@ -303,7 +303,7 @@ Public Class FrmAccRepPL
         ' Only the year and month of each picker are used. Ranges always run from the 1st of the
         ' first month to the end of the last.
         D1 = CDate(Format(DtpFrom.Value, "yyyy-MMM") & "-" & "01")
-        D2 = CDate(Format(Dtpto.Value, "yyyy-MMM") & DateTime.DaysInMonth(Dtpto.Value.Year, Dtpto.Value.Month).ToString)
+        D2 = CDate(Format(Dtpto.Value, "yyyy-MMM") & "-" & DateTime.DaysInMonth(Dtpto.Value.Year, Dtpto.Value.Month).ToString)
 
 
         Dim MonthDiff As Integer
@@ -792,7 +792,7 @@ Public Class FrmAccRepPL
         DataGridView1.DataSource = Nothing
     End Sub
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-        If Not IsDBNull(DataGridView1.Rows(e.RowIndex).Cells("Acc_No")) Then
+        If e.RowIndex >= 0 AndAlso Not IsDBNull(DataGridView1.Rows(e.RowIndex).Cells("Acc_No").Value) Then
             OpenLedger(DataGridView1.Rows(e.RowIndex).Cells("Acc_No").Value)
         End If
     End Sub
@@ -802,6 +802,7 @@ Public Class FrmAccRepPL
         ' Section header and total rows in ShowPL have a null Acc_No and are stopped by the check
         ' above. Zero is also rejected.
         If AccNo = 0 Then Exit Sub
+        If dtDisp IsNot Nothing AndAlso dtDisp.Columns.Contains("DispOrd1") AndAlso AccNo >= 901 AndAlso AccNo <= 913 Then Exit Sub
         Try
             Dim frm As New frmRepLedger
             ' Show raises the ledger form's Load first, so the values set below are applied after
@@ -822,6 +823,7 @@ Public Class FrmAccRepPL
         If e.KeyCode = Keys.Enter Then
             ' Stops Enter from also moving the grid to the next row.
             e.SuppressKeyPress = True
+            If DataGridView1.CurrentCell Is Nothing Then Exit Sub
             Call OpenLedger(DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
         End If
     End Sub
@@ -838,6 +840,10 @@ Public Class FrmAccRepPL
         ' report.
         If chkMonthly.Checked And ChkNetOnly.Checked Then
             ExporttoExcelDG("Monthly Profit/Loss Analysis", DataGridView1, 0)
+            Exit Sub
+        End If
+        If dtDisp IsNot Nothing AndAlso Not dtDisp.Columns.Contains("Amount") Then
+            MsgBox("Please press Refresh to build the statement first", MsgBoxStyle.Exclamation, "Invalid Entry")
             Exit Sub
         End If
         Dim RptFile As String
@@ -880,8 +886,8 @@ Public Class FrmAccRepPL
         StatusStrip1.Items(1).Text = ""
         StatusStrip1.Items(2).Text = ""
         Dim selTotal As Double = 0
-        ' A single selected cell clears the status strip instead of showing a one-cell total.
-        If DataGridView1.SelectedCells.Count = 1 Then
+        ' A single selected cell, or none, clears the status strip instead of showing a one-cell total.
+        If DataGridView1.SelectedCells.Count <= 1 Then
             Exit Sub
         End If
 
