@@ -232,6 +232,7 @@ Public Class FrmAccRepTB
             frm.ReportViewer1.RefreshReport()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
@@ -241,7 +242,7 @@ Public Class FrmAccRepTB
     Private Sub DtpFrom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DtpFrom.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            OpenLedger(DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
+            If DataGridView1.CurrentCell IsNot Nothing Then OpenLedger(DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
         End If
     End Sub
 
@@ -262,7 +263,7 @@ Public Class FrmAccRepTB
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-        OpenLedger(DataGridView1.Rows(e.RowIndex).Cells("Acc_No").Value)
+        If e.RowIndex >= 0 Then OpenLedger(DataGridView1.Rows(e.RowIndex).Cells("Acc_No").Value)
     End Sub
     Private Sub OpenLedger(ByVal AccNo)
         ' Difference and summary rows carry no Acc_No, so they open no ledger.
@@ -301,7 +302,7 @@ Public Class FrmAccRepTB
         ' Selecting a single cell leaves the status bar blank. Non-numeric cells add 0 but still
         ' count toward the average, e.g. 100, 200 and a name give a total of 300 and an average of
         ' 100.
-        If DataGridView1.SelectedCells.Count <> 1 Then
+        If DataGridView1.SelectedCells.Count > 1 Then
             For i As Integer = 0 To DataGridView1.SelectedCells.Count - 1
                 Try
                     total += Val(DataGridView1.SelectedCells(i).Value)
