@@ -28,7 +28,7 @@ Public Class FrmAttachAnyfile
         If Not Functions.Isempty(TFile.FileName) Then
             txtFilename.Text = TFile.FileName
             txtFilename.Tag = Path.GetFileName(TFile.FileName)
-            Btnattach.Enabled = True
+            Btnattach.Enabled = DSet.Tables.Count > 0 AndAlso DSet.Tables(0).Rows.Count <= 9
         Else
             Btnattach.Enabled = False
         End If
@@ -78,8 +78,8 @@ Public Class FrmAttachAnyfile
                 Me.Cursor = Cursors.WaitCursor
                 cb.DataAdapter = DA
                 cb.GetInsertCommand()
-                Dim ext = Sfile.Split("."c), DstFile As String
-                DstFile = PhotoFolder & EntryNo.ToString.Trim & "-" & VoucherNo & "." & ext(ext.Length - 1)
+                Dim ext = Path.GetExtension(Sfile), DstFile As String
+                DstFile = PhotoFolder & EntryNo.ToString.Trim & "-" & VoucherNo & ext
                 ' CopyFile without overwrite throws if the target exists, so an older file with
                 ' the same name is removed first.
                 If My.Computer.FileSystem.FileExists(DstFile) Then
@@ -90,7 +90,7 @@ Public Class FrmAttachAnyfile
 
                 DR = DSet.Tables(0).NewRow
                 DR("SL_No") = EntryNo : DR("ID_STR") = VoucherNo
-                DR("DocFileName") = EntryNo.ToString.Trim & "-" & VoucherNo & "." & ext(ext.Length - 1)
+                DR("DocFileName") = EntryNo.ToString.Trim & "-" & VoucherNo & ext
 
 
                 DSet.Tables(0).Rows.Add(DR) : DA.Update(DSet)
@@ -189,9 +189,9 @@ Public Class FrmAttachAnyfile
         SlNo += 1
         slnotxt.Text = SlNo
 
-        ' This caps a voucher at ten attachments, because Attach stays enabled only while there
-        ' are nine or fewer.
-        Btnattach.Enabled = If(DSet.Tables(0).Rows.Count <= 9, True, False)
+        ' Attach stays off until a file is browsed, and SelectFile enables it only while there
+        ' are nine or fewer, which caps a voucher at ten attachments.
+        Btnattach.Enabled = False
 
     End Sub
 
