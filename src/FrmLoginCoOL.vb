@@ -48,10 +48,10 @@ Public Class FrmLoginCoOL
                 regk = Registry.CurrentUser
                 regk1 = regk.OpenSubKey("Econnect", True)
                 If regk1 Is Nothing Then
-                    regk.CreateSubKey(("Econnect"))
+                    regk.CreateSubKey(("Econnect")).Close()
                     regk1 = regk.OpenSubKey("Econnect", True)
-                    regk1.CreateSubKey("username")
-                    regk1.CreateSubKey("pwd")
+                    regk1.CreateSubKey("username").Close()
+                    regk1.CreateSubKey("pwd").Close()
                 End If
                 If chksaveuser.Checked Then
                     regk1.SetValue("username", UsernameTextBox.Text)
@@ -229,6 +229,7 @@ Public Class FrmLoginCoOL
         hklm = Registry.CurrentUser
         usr = hklm.OpenSubKey("Econnect", True)
         If Not usr Is Nothing Then
+            usr.Close()
             usr = hklm.OpenSubKey("Econnect", True)
             If usr.GetValue("username").ToString.Length > 0 Then
                 UsernameTextBox.Text = usr.GetValue("username").ToString
