@@ -56,9 +56,10 @@ Public Class FrmServerSet
             End Try
 
 
-            Dim myStreamW = New System.IO.StreamWriter(Me.myAppPath & "\ServerPath.ini")
+            Dim myStreamW As System.IO.StreamWriter = Nothing
 
             Try
+                myStreamW = New System.IO.StreamWriter(Me.myAppPath & "\ServerPath.ini")
                 ' The path is written with no newline, so Load can use ReadToEnd as the path
                 ' unchanged.
                 myStreamW.Write(txtFolder.Text)
