@@ -217,9 +217,9 @@ Public Class FrmUsersAcc
         Dim enteredUser As String
         enteredUser = codetxt.Text
         SaveCall()
-        ' enteredUser is read before SaveCall. The message shows whenever it equals the logged-in
-        ' ID, whether or not validation passed.
-        If ActiveUser.userID = enteredUser Then
+        ' enteredUser is read before SaveCall. The message shows when it equals the logged-in
+        ' ID and the save succeeded, which resets Actionflag to "".
+        If ActiveUser.userID = enteredUser AndAlso Actionflag = "" Then
             MsgBox("You have to re-Login to get the changes effected", MsgBoxStyle.Information)
         End If
     End Sub
@@ -233,7 +233,7 @@ Public Class FrmUsersAcc
         ElseIf txtPW1.Text <> txtPW2.Text Then
             MsgBox("Passwords does not match ", MsgBoxStyle.Exclamation)
             txtPW1.Focus()
-        ElseIf txtPW1.Text.Length < 3 Then
+        ElseIf Trim$(txtPW1.Text).Length < 3 Then
             MsgBox("Password must be atleast 3 charetors long ", MsgBoxStyle.Exclamation)
             txtPW1.Focus()
         Else
@@ -312,8 +312,8 @@ Public Class FrmUsersAcc
                     End If
                 End If
                 dr.Item("User_NAME") = UCase$(Trim$(nametxt.Text))
-                ' The password is trimmed only here. "  ab " passes the 3-character check as 5
-                ' characters but is stored as "ab".
+                ' The password is trimmed here as in the length check, so "  ab " is rejected
+                ' there as 2 characters.
                 dr.Item("user_Pass") = Crypt_pass(Trim$(txtPW1.Text))
                 ' Val reads the leading number: "" gives 0, "12a" gives 12. MaxLength 3 caps input
                 ' at 999.
