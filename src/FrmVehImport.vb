@@ -124,7 +124,7 @@ Public Class FrmVehImport
             ' Close and quit are wrapped again because the error may have occurred before the
             ' workbook or the application was set.
             Try
-                objBooks.close()
+                If objBooks IsNot Nothing Then objBooks.close()
                 objapp.quit()
             Catch
             End Try
@@ -332,7 +332,7 @@ L0:
     End Sub
 
     Private Sub btnReplace_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReplace.Click
-        If ComboBox1.SelectedText Is Nothing Then
+        If ComboBox1.SelectedIndex < 0 Then
             MsgBox("Please select a column")
             Exit Sub
         End If
@@ -409,11 +409,13 @@ l0:
                 Exit Sub
             End If
             If Isempty(drow("Insured_name")) Then
+                Cursor = Cursors.Default
                 MsgBox("Insured name is required ", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 
             If Isempty(drow("policy_no")) Then
+                Cursor = Cursors.Default
                 MsgBox("policy no is required ", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
