@@ -75,6 +75,7 @@ Public Class frmYearEnd
             Try
                 My.Computer.FileSystem.DeleteFile(MdbTemp)
             Catch ex As System.Exception
+                Cursor = Cursors.Default
                 MsgBox("Unable to Delete old Temporary file :" & MdbTemp & vbCrLf & ex.Message, MsgBoxStyle.Critical)
                 txtNotes.Text = "Unable to Delete old Temporary file :" & MdbTemp & vbCrLf & txtNotes.Text
                 Exit Sub
@@ -89,6 +90,7 @@ Public Class frmYearEnd
             My.Computer.FileSystem.CopyFile(G_AppFolder & "\Data\" & G_DbName, MdbTemp, True)
             My.Computer.FileSystem.CopyFile(G_AppFolder & "\Data\" & G_DbName, G_AppFolder & "\Data\\BKP-Close-" & Format(Now, "yyyy-MM-dd-HH-mm-ss") & ".bkpmdb", True)
         Catch ex As Exception
+            Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Could not create temp mdb")
             Exit Sub
         End Try
@@ -101,12 +103,21 @@ Public Class frmYearEnd
             txtNotes.Text = "Connecting to temporary MDB..." & vbCrLf & txtNotes.Text
             cnnTemp.Open()
         Catch ex As Exception
+            Cursor = Cursors.Default
             MsgBox("Unable to Open Temporary file :" & MdbTemp & vbCrLf & ex.Message, MsgBoxStyle.Critical)
             txtNotes.Text = "!!!!!!!! Unable to Open Temporary file :" & MdbTemp & vbCrLf & txtNotes.Text
             Exit Sub
         End Try
         txtNotes.Text = "Updating data..." & vbCrLf & txtNotes.Text
-        If UpdateData() = False Then
+        Dim dataUpdated As Boolean = False
+        Try
+            dataUpdated = UpdateData()
+        Catch ex As Exception
+            txtNotes.Text = ex.Message & vbCrLf & txtNotes.Text
+        End Try
+        If dataUpdated = False Then
+            If cnnTemp.State = 1 Then cnnTemp.Close()
+            Cursor = Cursors.Default
             MsgBox("Unable to copy data to tempfile ", MsgBoxStyle.Critical)
             txtNotes.Text = "Unable to copy data to tempfile " & txtNotes.Text
             Exit Sub
@@ -653,10 +664,15 @@ L0:
         If cnnTemp.State = 1 Then cnnTemp.Close()
         Try
             ' newCompanyFile is the target path for the compacted temp file.
-            If CompactMDBjet4(MdbTemp, newCompanyFile, "DB_PASSWORD", "DB_PASSWORD", True) = False Then Exit Sub
+            If CompactMDBjet4(MdbTemp, newCompanyFile, "DB_PASSWORD", "DB_PASSWORD", True) = False Then
+                Cursor = Cursors.Default
+                cnn.Close()
+                Exit Sub
+            End If
         Catch ex As System.Exception
             Cursor = Cursors.Default
             MsgBox("Cannot Copy temporary DB to DataFolder:" & newCompanyFile, MsgBoxStyle.Critical)
+            cnn.Close()
 
             Exit Sub
         End Try
@@ -674,12 +690,11 @@ L0:
             rsTemp1.AddNew()
             rsTemp1.Fields("WorkArea").Value = 1
             rsTemp1.Fields("YearCode").Value = newYrCode
-            ' Value still carries the time of day set at load, unlike the .Date used for the old
-            ' period's end.
-            rsTemp1.Fields("BeginDate").Value = DateAdd(DateInterval.Day, 1, DtpCloseDate.Value)
+            ' The begin date uses .Date, as for the old period's end, so no time of day is kept.
+            rsTemp1.Fields("BeginDate").Value = DateAdd(DateInterval.Day, 1, DtpCloseDate.Value.Date)
             rsTemp1.Fields("EndDate").Value = DateAdd(DateInterval.Year, 1, DtpCloseDate.Value)
             rsTemp1.Fields("Active").Value = True
-            rsTemp1.Fields("datafile").Value = newCompanyDB & ".mdb"
+            rsTemp1.Fields("datafile").Value = newCompanyDB & sExt
             rsTemp1.Fields("AttDbfile").Value = newAttDbfile
             rsTemp1.Update()
             rsTemp1.Close()
