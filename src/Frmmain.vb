@@ -149,7 +149,7 @@ Public Class Frmmain
             End If
             mkeydt = GetDatatableOL("select key_value from serial where key_code like 'InfoColour'", cnnConnect)
             If mkeydt.Rows.Count > 0 Then
-                infocolour = ColorTranslator.FromHtml(mkeydt.Rows(0)(0))
+                If Not Functions.Isempty(mkeydt.Rows(0)(0)) Then infocolour = ColorTranslator.FromHtml(mkeydt.Rows(0)(0))
             End If
             ' Applied after loading so the configured colour replaces the designer grey.
             FlowLayoutPanel1.BackColor = G_ConnBackColor
@@ -494,7 +494,7 @@ Public Class Frmmain
                 If Not IsDBNull(lrow("banner_pic")) Then
                     mbytearray = lrow("banner_pic")
                     mstream = New MemoryStream(mbytearray)
-                    Dim mimage As Image = Image.FromStream(mstream)
+                    Dim mimage As Image = New Bitmap(Image.FromStream(mstream))
                     mstream.Close()
                     mpict.Image = mimage
                 End If
