@@ -196,6 +196,7 @@ Module Module1
         cmd1.CommandText = "Select * from Users where User_ID=?"
         cmd1.Parameters.AddWithValue("?", Trim(sCode))
         DRS = cmd1.ExecuteReader()
+        Try
         If sMode = "A" Then
             If DRS.Read() = False Then
                 UserCheckOL = True
@@ -210,14 +211,16 @@ Module Module1
             UserCheckOL = True
             UserDetails.userID = sCode.ToUpper
             UserDetails.user_Name = StrDBNotEmpty(DRS("User_name"))
-            UserDetails.Password = StrDBNotEmpty(Decrypt_passOL(DRS("User_Pass")))
+            UserDetails.Password = StrDBNotEmpty(Decrypt_passOL(StrDBNotEmpty(DRS("User_Pass"))))
             UserDetails.IsAdmin = DRS("Isadmin")
             UserDetails.IsApprover = DRS("IsApprover")
             UserDetails.user_group = StrDBNotEmpty(DRS("User_group"))
             UserDetails.AgencyID = StrDBNotEmpty(DRS("notes2"))
             UserDetails.Scheme = StrDBNotEmpty(DRS("Scheme"))
         End If
-        DRS.Close()
+        Finally
+            DRS.Close()
+        End Try
         cmd1.Dispose()
     End Function
     Public Function Crypt_passOL(ByVal mstring As String)
@@ -483,6 +486,7 @@ Module Module1
                 End If
                 RS.Close()
                 RS = Nothing
+                cnn.Close()
                 SerialGetUpdOL = sPreFix & sFormatted & sSufix
                 Exit Function
             Catch ex As Exception
