@@ -68,7 +68,7 @@ Module checks
         ProductDetails.OpenItem = False
         ProductDetails.group_code = ""
         If Isempty(sCode) Then Return False
-        Dim DT As DataTable = GetDatatable("Select * from products where prod_code like '" & Replace(Trim(sCode), "'", "''") & "' or barcode like '" & Replace(Trim(sCode), "'", "''") & "' ", cnnAcc)
+        Dim DT As DataTable = GetDatatable("Select * from products where prod_code = '" & Replace(Trim(sCode), "'", "''") & "' or barcode = '" & Replace(Trim(sCode), "'", "''") & "' ", cnnAcc)
         If sMode = "A" Then 'new
             If DT.Rows.Count = 0 Then
                 ProductCheck = True
@@ -99,7 +99,7 @@ Module checks
                 ProductDetails.price = 0
                 ProductDetails.price_sales = 0
             End If
-            ProductDetails.price_sales = IIf(IsDBNull(DT.Rows(0)("price")), 0, DT.Rows(0)("price"))
+            ProductDetails.price_sales = ProductDetails.price
             If G_TaxSystem.ToUpper.Equals("OFF") = False AndAlso G_isTaxExtra = False Then
 
                 ProductDetails.price_sales = Math.Round((ProductDetails.price / (100 + ProductDetails.TaxRate)) * 100, 2)
@@ -211,7 +211,7 @@ L5:
             regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\" & cname, True)
             If regKey Is Nothing Then
                 regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-                regKey.CreateSubKey(cname, RegistryKeyPermissionCheck.Default)
+                regKey.CreateSubKey(cname, RegistryKeyPermissionCheck.Default).Close()
                 regKey.Close()
                 regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\" & cname, True)
             End If
