@@ -734,7 +734,7 @@ err_Renamed:
             If isPrinterFound Then PrintDialog1.PrinterSettings.PrinterName = Printer_Name
 
             If Not isPrinterFound Then
-                PrintDialog1.ShowDialog()
+                If PrintDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             End If
 
             If Not PrintDialog1.PrinterSettings.PrinterName = "" Then
@@ -911,13 +911,13 @@ err_Renamed:
             Dim tmpMargin As Single = rMargin
             SecType = Narrationtxt.Text
             Do
-                Do While e.Graphics.MeasureString(Mid(SecType, aNoteStart, aNoteLen), fontSmall, rMargin, StringFormat.GenericTypographic).Width < tmpMargin
+                Do While e.Graphics.MeasureString(Mid(SecType, aNoteStart, aNoteLen), fontSmall, Integer.MaxValue, StringFormat.GenericTypographic).Width < tmpMargin - lMargin
                     aNoteLen += 1
-                    If aNoteStart + aNoteLen >= SecType.Length Then Exit Do
+                    If aNoteStart + aNoteLen > SecType.Length Then Exit Do
                 Loop
                 e.Graphics.DrawString(Mid(SecType, aNoteStart, aNoteLen), fontSmall, Brushes.Black, lMargin, iTop, StringFormat.GenericTypographic)
                 iTop += 15
-                If aNoteStart + aNoteLen < SecType.Length Then
+                If aNoteStart + aNoteLen <= SecType.Length Then
                     aNoteStart += aNoteLen
                     aNoteLen = 1
                 Else
@@ -930,8 +930,17 @@ err_Renamed:
         e.Graphics.DrawLine(Pens.Black, lMargin, iTop, rMargin, iTop)
         iTop += 5
         e.Graphics.DrawString("Received by (Name and Sign) :", fontNormalbold, Brushes.Black, lMargin, iTop, StringFormat.GenericTypographic)
-        e.Graphics.DrawString("User :" & ActiveUser.user_Name & " " & Format(Now, DateFormat & " - h:mm:tt"), New Font("Courier", 7, FontStyle.Italic), forecolor, lMargin + (rMargin / 2) - 150, iTop, StringFormat.GenericTypographic)
+        Using fontUser As Font = New Font("Courier", 7, FontStyle.Italic)
+            e.Graphics.DrawString("User :" & ActiveUser.user_Name & " " & Format(Now, DateFormat & " - h:mm:tt"), fontUser, forecolor, lMargin + (rMargin / 2) - 150, iTop, StringFormat.GenericTypographic)
+        End Using
         e.Graphics.DrawString("Manager", fontNormalbold, Brushes.Black, lMargin + rMargin - 150, iTop, StringFormat.GenericTypographic)
+
+        fontBig.Dispose()
+        fontMid2.Dispose()
+        fontMid.Dispose()
+        fontNormal.Dispose()
+        fontSmall.Dispose()
+        fontNormalbold.Dispose()
 
         ' The voucher always fits on one page.
         e.HasMorePages = False
