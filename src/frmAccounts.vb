@@ -309,7 +309,12 @@ Public Class frmAccounts
 						dr(0).Delete()
 						cb.DataAdapter = DA
 						DA.UpdateCommand = cb.GetUpdateCommand
-						DA.Update(DsMaster)
+						Try
+							DA.Update(DsMaster)
+						Catch
+							dr(0).RejectChanges()
+							Throw
+						End Try
 						LoadRecords()
 						cmbacctype.SelectedIndex = -1
 						nametxt.Text = ""
@@ -447,7 +452,7 @@ Public Class frmAccounts
 
 	Private Sub phone2txt_Validating(sender As Object, e As CancelEventArgs) Handles phone2txt.Validating
 		If ActionFlag = "NEW" And Not Isempty(phone2txt.Text) Then
-			If GetRecordCount("select * from accounts where phone like '" & Replace(phone2txt.Text.Trim, "'", "''") & "'") > 0 Then
+			If GetRecordCount("select * from accounts where phone like '" & Replace(phone2txt.Text.Trim, "'", "''") & "' or phone2 like '" & Replace(phone2txt.Text.Trim, "'", "''") & "'") > 0 Then
 				MsgBox("Phone# Already exists", MsgBoxStyle.Exclamation)
 			End If
 		End If
