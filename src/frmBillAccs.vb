@@ -228,6 +228,7 @@ Public Class frmBillAccs
                 btnSave.Enabled = False
             Catch ex As Exception
                 Cursor = Cursors.Default
+                If drow.RowState = DataRowState.Added Then DsMaster.Tables(0).Rows.Remove(drow)
                 MsgBox("Update failed :" & ex.Message, MsgBoxStyle.Information)
             End Try
 
@@ -284,6 +285,7 @@ Public Class frmBillAccs
                     phonetxt.Text = StrDBNotEmpty(drow("phone"))
                     phone2txt.Text = StrDBNotEmpty(drow("phone2"))
                     RegNotxt.Text = StrDBNotEmpty(drow("reg_No"))
+                    chkInactive.Checked = Not IsDBNull(drow("Inactive")) AndAlso CBool(drow("Inactive"))
 
                     ActionFlag = "EDIT"
 
@@ -430,6 +432,10 @@ Public Class frmBillAccs
     End Sub
 
     Private Sub btnnew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnnew.Click
+        ' Fields filled in by the bill are kept for the new account; those of an edited one are not.
+        If ActionFlag = "EDIT" Then InitialiseControls()
+        ActionFlag = "NEW"
+        btnSave.Text = "Save"
         Panelentry.Enabled = True
         btnSave.Enabled = True
         EnableAddiFields()
