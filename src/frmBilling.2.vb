@@ -230,9 +230,9 @@ Partial Public Class frmBilling
             Call SetControls()
             Me.Cursor = Cursors.Default
             btnSave.Enabled = False
-            btnEdit.Enabled = True
-            btnDel.Enabled = True
-            btnPrint.Enabled = True
+            btnEdit.Enabled = Not isDeleted
+            btnDel.Enabled = Not isDeleted
+            btnPrint.Enabled = Not isDeleted
             searchtxt.Text = ""
             LoadList()
         Else
