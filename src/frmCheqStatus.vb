@@ -96,7 +96,7 @@ Public Class frmCheqStatus
                 Dset.Tables(0).Rows(0)("cheq_status") = cmbStatus.SelectedIndex
                 Dset.Tables(0).Rows(0)("Clear_date") = dtpconfdate.Value.Date
                 If cmbStatus.SelectedIndex = 0 Then
-                    Dset.Tables(0).Rows(0)("Clear_date") = CDate(Nothing)
+                    Dset.Tables(0).Rows(0)("Clear_date") = DBNull.Value
                     ' Marking the row deleted makes Daacc.Update issue a DELETE, which removes the
                     ' clearing entry. Only the first matching row is removed.
                     If Dset.Tables("TableAcc").Rows.Count > 0 Then Dset.Tables("TableAcc").Rows(0).Delete()
