@@ -117,6 +117,7 @@ Public Class frmLastDates
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             rtxtmess.AppendText(ex.Message)
+            Cursor = Cursors.Default
             Exit Sub
         End Try
 
@@ -331,13 +332,16 @@ Public Class frmLastDates
                 titletxt.Text = dg1.Rows(e.RowIndex).Cells("title").Value
                 desctxt.Text = dg1.Rows(e.RowIndex).Cells("description").Value
                 dtplastdate.Value = dg1.Rows(e.RowIndex).Cells("lastdate").Value
-                ' A plain cell click only shows the row. ActionFlag and mrowID are left as they
-                ' were.
+                ' A plain cell click only shows the row, so any pending action is dropped.
+                ActionFlag = ""
+                mrowID = 0
+                btnSave.Enabled = False
                 chkPublic.Checked = IIf(dg1.Rows(e.RowIndex).Cells("is_public").Value, True, False)
             End If
 
         Catch ex As Exception
-
+            clearScreen()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -355,7 +359,19 @@ Public Class frmLastDates
         If Isempty(searchtxt.Text) Then dstemp.Tables(0).DefaultView.RowFilter = "" : Exit Sub
         ' Doubling single quotes keeps the search text inside the quoted RowFilter literal, so a
         ' quote typed by the user cannot end the expression.
-        Dim searchValue As String = searchtxt.Text.Replace("'", "''")
+        Dim searchValue As String = EscapeLikeValue(searchtxt.Text.Replace("'", "''"))
         dstemp.Tables(0).DefaultView.RowFilter = "title like '%" & searchValue & "%' or description like '%" & searchValue & "%' "
     End Sub
+
+    Private Function EscapeLikeValue(value As String) As String
+        Dim sb As New StringBuilder()
+        For Each c As Char In value
+            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
 End Class
