@@ -735,7 +735,7 @@ Err_:
             If Ispresent Then
                 dialogPrinter.PrinterSettings.PrinterName = Printer_Name
             Else
-                dialogPrinter.ShowDialog()
+                If dialogPrinter.ShowDialog() <> DialogResult.OK Then Exit Sub
             End If
 
             If dialogPrinter.PrinterSettings.PrinterName <> "" Then
@@ -871,7 +871,7 @@ Err_:
         If cmbpaytype.SelectedIndex = 1 Then
             txtline = "Paid to  : M/S " + cmbAccount.Text
             For Each d As DataRow In dtinv.Rows
-                If d("select") Then
+                If Not IsDBNull(d("select")) AndAlso CBool(d("select")) Then
                     invtxt += d("inv_no") & " dated " & Format(d("entry_date"), DateFormat) & " : " & Format(d("Amount"), Amountformat).Trim & " "
                 End If
             Next
@@ -905,13 +905,13 @@ Err_:
             Dim maxlen As Single = textwidth
             txtline = Narrationtxt.Text
 CheckLengthN:
-            Do While e.Graphics.MeasureString(Mid(txtline, stat, length), fntRegSmall, textwidth, StringFormat.GenericTypographic).Width < maxlen
+            Do While e.Graphics.MeasureString(Mid(txtline, stat, length), fntRegSmall, Integer.MaxValue, StringFormat.GenericTypographic).Width < maxlen
                 length += 1
-                If stat + length >= txtline.Length Then Exit Do
+                If stat + length > txtline.Length Then Exit Do
             Loop
             e.Graphics.DrawString(Mid(txtline, stat, length), fntRegSmall, Brushes.Black, fromleft, ToPosition, StringFormat.GenericTypographic)
             ToPosition += 15
-            If stat + length < txtline.Length Then
+            If stat + length <= txtline.Length Then
                 stat += length
                 length = 1
                 GoTo CheckLengthN
@@ -925,13 +925,13 @@ CheckLengthN:
             Dim maxlen As Single = textwidth
             txtline = invtxt
 CheckLengthI:
-            Do While e.Graphics.MeasureString(Mid(txtline, stat, length), fntRegSmall, textwidth, StringFormat.GenericTypographic).Width < maxlen
+            Do While e.Graphics.MeasureString(Mid(txtline, stat, length), fntRegSmall, Integer.MaxValue, StringFormat.GenericTypographic).Width < maxlen
                 length += 1
-                If stat + length >= txtline.Length Then Exit Do
+                If stat + length > txtline.Length Then Exit Do
             Loop
             e.Graphics.DrawString(Mid(txtline, stat, length), fntRegSmall, Brushes.Black, fromleft, ToPosition, StringFormat.GenericTypographic)
             ToPosition += 15
-            If stat + length < txtline.Length Then
+            If stat + length <= txtline.Length Then
                 stat += length
                 length = 1
                 GoTo CheckLengthI
@@ -942,8 +942,16 @@ CheckLengthI:
         e.Graphics.DrawLine(Pens.Black, fromleft, ToPosition, textwidth, ToPosition)
         ToPosition += 5
         e.Graphics.DrawString("Received by (Name and Sign) :", fntRegBold, Brushes.Black, fromleft, ToPosition, StringFormat.GenericTypographic)
-        e.Graphics.DrawString("User :" + ActiveUser.user_Name + " " + Format(Now, DateFormat + " - h:mm:tt"), New Font("Courier", 7, FontStyle.Italic), Brushes.Black, fromleft + textwidth / 2 - 150, ToPosition, StringFormat.GenericTypographic)
+        Using fntUser As New Font("Courier", 7, FontStyle.Italic)
+            e.Graphics.DrawString("User :" + ActiveUser.user_Name + " " + Format(Now, DateFormat + " - h:mm:tt"), fntUser, Brushes.Black, fromleft + textwidth / 2 - 150, ToPosition, StringFormat.GenericTypographic)
+        End Using
         e.Graphics.DrawString("Manager", fntRegBold, Brushes.Black, fromleft + textwidth - 150, ToPosition, StringFormat.GenericTypographic)
+        fntbig.Dispose()
+        fntmedbig.Dispose()
+        fntmed.Dispose()
+        fntReg.Dispose()
+        fntRegSmall.Dispose()
+        fntRegBold.Dispose()
         ''end printdoc
         e.HasMorePages = False
     End Sub
