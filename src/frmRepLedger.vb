@@ -106,6 +106,7 @@ Public Class frmRepLedger
         End If
 
         dataSortView = New DataView(rsTemp)
+        DtRep = rsTemp
         ' The opening row has no Trans_date, and DBNull sorts first in an ascending DataView, so
         ' it stays at the top. Vchr_No is a string column, so within one day "10" sorts before
         ' "9".
@@ -202,6 +203,9 @@ Public Class frmRepLedger
                         End If
                         rs(0).Item("Name") = rs(0).Item("Trans_Type") + "[Multiple Entries]"
                         rs(0).Item("Narration") = rs(0).Item("Trans_Type") & " Vchr#: " & rs(0).Item("Vchr_No")
+                    Else
+                        rs(0).Item("Credit") = DBNull.Value
+                        rs(0).Item("Debit") = DBNull.Value
                     End If
                 End If
             End If
@@ -315,7 +319,7 @@ Public Class frmRepLedger
             Cursor = Cursors.Default
 
         Catch ex As Exception
-
+            Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
         End Try
 
@@ -364,7 +368,7 @@ Public Class frmRepLedger
         Me.StatusStrip1.Items.Item(2).Text = ""
         Dim MLngTotal As Double = 0
         ' A single selected cell leaves the status labels blank.
-        If DataGridView1.SelectedCells.Count = 1 Then
+        If DataGridView1.SelectedCells.Count <= 1 Then
             Exit Sub
         Else
             For uggNdx As Integer = 0 To DataGridView1.SelectedCells.Count - 1
