@@ -135,6 +135,7 @@ Public Class frmRepPay
             fpreview.ReportViewer1.RefreshReport()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             Dim innerText As String = ""
             If ex.InnerException IsNot Nothing Then innerText = ex.InnerException.ToString
             MsgBox(ex.Message + vbNewLine + innerText, MsgBoxStyle.Critical, "Error")
@@ -167,7 +168,7 @@ Public Class frmRepPay
         StatusStrip1.Items(2).Text = ""
         Dim total As Double = 0
         ' A single selected cell leaves the status bar empty.
-        If DataGridView1.SelectedCells.Count = 1 Then
+        If DataGridView1.SelectedCells.Count <= 1 Then
             Exit Sub
         End If
         For i As Integer = 0 To DataGridView1.SelectedCells.Count - 1
