@@ -177,6 +177,7 @@ Public Class frmRepPurch
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
@@ -223,8 +224,8 @@ Public Class frmRepPurch
         StatusStrip1.Items(1).Text = ""
         StatusStrip1.Items(2).Text = ""
         Dim cTotal As Double = 0
-        ' A single selected cell leaves the strip blank.
-        If DataGridView1.SelectedCells.Count = 1 Then Exit Sub
+        ' An empty selection or a single selected cell leaves the strip blank.
+        If DataGridView1.SelectedCells.Count <= 1 Then Exit Sub
         For i As Integer = 0 To DataGridView1.SelectedCells.Count - 1
             Try
                 ' Val gives 0 for text, so text cells count toward Count and Average but add
