@@ -127,7 +127,8 @@ Public Class frmRepRecs
             RprtViewer.ReportViewer1.RefreshReport()
             Cursor = Cursors.Default
         Catch ex As Exception
-            MsgBox(ex.Message & vbNewLine & ex.InnerException.ToString, MsgBoxStyle.Critical, "Error")
+            Cursor = Cursors.Default
+            MsgBox(ex.Message & vbNewLine & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
@@ -162,7 +163,7 @@ Public Class frmRepRecs
         ' Summaries appear only for two or more selected cells. Cells that do not parse as numbers
         ' add 0 but still count toward the average. For example, cells 100, 250 and "Cash" give
         ' Total 350, Average 116.67, Count 3.
-        If DataGridView1.SelectedCells.Count = 1 Then Exit Sub
+        If DataGridView1.SelectedCells.Count < 2 Then Exit Sub
         For I As Integer = 0 To DataGridView1.SelectedCells.Count - 1
             Try
                 Val += Conversion.Val(DataGridView1.SelectedCells(I).Value)
