@@ -63,7 +63,7 @@ Public Class frmRepSaleItem
 
         If cmbItem.SelectedIndex > 0 Then
             ' Quotes are doubled so the product code stays inside the SQL literal.
-            extracriteria = extracriteria & " and prod_code like '" & cmbItem.SelectedValue.ToString.Replace("'", "''") & "'"
+            extracriteria = extracriteria & " and prod_code = '" & cmbItem.SelectedValue.ToString.Replace("'", "''") & "'"
         End If
         ReportHeading &= "  (Item : " & cmbItem.Text & ")"
 
@@ -118,7 +118,7 @@ Public Class frmRepSaleItem
         ' Summary rows get their name only here, from the product list. A code not found there
         ' keeps the transaction's name in detail mode, and no name in summary mode.
         For Each dr In DtRep.Rows
-            Dim drs = dtItem.Select("prod_code='" & dr("prod_code") & "'")
+            Dim drs = dtItem.Select("prod_code='" & dr("prod_code").ToString.Replace("'", "''") & "'")
             If drs.Length > 0 Then
                 dr("prod_Name") = drs(0)("prod_Name")
             End If
@@ -237,6 +237,7 @@ Public Class frmRepSaleItem
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), MsgBoxStyle.Critical, "Error")
         End Try
 
@@ -289,7 +290,7 @@ Public Class frmRepSaleItem
         StatusStrip1.Items(2).Text = ""
         Dim Tot As Double = 0
 
-        If Me.DataGridView1.SelectedCells.Count <> 1 Then
+        If Me.DataGridView1.SelectedCells.Count > 1 Then
             For i As Integer = 0 To Me.DataGridView1.SelectedCells.Count - 1
                 Try
                     Tot = Tot + Val(Me.DataGridView1.SelectedCells(i).Value)
