@@ -167,7 +167,8 @@ Public Class frmRepStock
 			reportForm.ReportViewer1.RefreshReport()
 			Me.Cursor = Cursors.Default
 		Catch ex As Exception
-			MsgBox(ex.Message & vbCrLf & ex.InnerException.ToString, MsgBoxStyle.Critical, "Error")
+			Me.Cursor = Cursors.Default
+			MsgBox(ex.Message & If(ex.InnerException IsNot Nothing, vbCrLf & ex.InnerException.ToString, ""), MsgBoxStyle.Critical, "Error")
 		End Try
 
 
