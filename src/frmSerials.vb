@@ -30,10 +30,11 @@ Public Class frmSerials
     Private Sub DGEntry_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGEntry.CellEndEdit
         If DGEntry.Columns(e.ColumnIndex).Name = "SL_No" Then
             ' An empty or non-positive serial is reset to 1, e.g. 0 or -5 becomes 1.
-            If IsDBNull(DsSerial.Tables(0).Rows(e.RowIndex).Item("SL_No")) Then
-                DsSerial.Tables(0).Rows(e.RowIndex).Item("SL_No") = 1
-            ElseIf DsSerial.Tables(0).Rows(e.RowIndex).Item("SL_No") <= 0 Then
-                DsSerial.Tables(0).Rows(e.RowIndex).Item("SL_No") = 1
+            Dim row As DataRow = CType(DGEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+            If IsDBNull(row.Item("SL_No")) Then
+                row.Item("SL_No") = 1
+            ElseIf row.Item("SL_No") <= 0 Then
+                row.Item("SL_No") = 1
             End If
         End If
     End Sub
@@ -55,6 +56,7 @@ Public Class frmSerials
             If DsSerial.HasChanges Then
                 Try
                     cb = New OleDbCommandBuilder
+                    cb.ConflictOption = ConflictOption.OverwriteChanges
                     cb.DataAdapter = DA
                     ' Rows cannot be added or deleted in the grid, so only an update command is
                     ' needed.
