@@ -121,14 +121,23 @@ Public Class frmServItems
         If ActionFlag = "NEW" Then
             ' The duplicate check sees only the rows loaded now, which the search text may have
             ' filtered.
-            If DsMaster.Tables(0).Select("item_name like '" & desctxt.Text & "'").Length > 0 Then
+            If DsMaster.Tables(0).Select("item_name like '" & desctxt.Text.Replace("'", "''") & "'").Length > 0 Then
                 MsgBox("Item already Added", vbExclamation) : Exit Sub
             Else
                 drow = DsMaster.Tables(0).NewRow
             End If
         Else
+            If drow.Table IsNot DsMaster.Tables(0) Then
+                Dim curRows() As DataRow = DsMaster.Tables(0).Select("item_id =" & drow("item_id"))
+                If curRows.Length > 0 Then
+                    drow = curRows(0)
+                Else
+                    DsMaster.Tables(0).ImportRow(drow)
+                    drow = DsMaster.Tables(0).Rows(DsMaster.Tables(0).Rows.Count - 1)
+                End If
+            End If
             ' The row's own Item_id is excluded so saving an unchanged name is not a duplicate.
-            If DsMaster.Tables(0).Select("item_name like '" & desctxt.Text & "' and item_id<>" & drow("item_id")).Length > 0 Then
+            If DsMaster.Tables(0).Select("item_name like '" & desctxt.Text.Replace("'", "''") & "' and item_id<>" & drow("item_id")).Length > 0 Then
                 MsgBox("item already Added", vbExclamation) : Exit Sub
             End If
         End If
@@ -183,8 +192,8 @@ Public Class frmServItems
     End Sub
 
     Private Sub dgEntry_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgEntry.CellClick
-        ' Column -1 is the row header; those clicks are ignored.
-        If e.ColumnIndex <> -1 Then
+        ' Column -1 is the row header and row -1 the column header; those clicks are ignored.
+        If e.ColumnIndex <> -1 AndAlso e.RowIndex <> -1 Then
             Try
                 ' The id is read first because LoadRecords below rebinds the grid and moves the
                 ' current row.
