@@ -52,17 +52,18 @@ Public Class frmSettings
         If DGEntry.Columns(e.ColumnIndex).Name.ToUpper = "SET_VALUE" Then
             ' An empty value takes the first option as soon as the cell is left, and yes/no is
             ' recased to match the save check.
-            If Isempty(DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_VALUE")) Then
-                If Not IsDBNull(DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_OPTIONS")) Then
-                    If Not Isempty(DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_OPTIONS")) Then
-                        DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_VALUE") = GetFirstValuefrom(DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_OPTIONS"))
+            Dim row As DataRow = CType(DGEntry.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+            If Isempty(row.Item("SET_VALUE")) Then
+                If Not IsDBNull(row.Item("SET_OPTIONS")) Then
+                    If Not Isempty(row.Item("SET_OPTIONS")) Then
+                        row.Item("SET_VALUE") = GetFirstValuefrom(row.Item("SET_OPTIONS"))
                     End If
                 End If
             Else
-                If DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_VALUE").ToString.ToLower = "yes" Then
-                    DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_VALUE") = "Yes"
-                ElseIf DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_VALUE").ToString.ToLower = "no" Then
-                    DsSerial.Tables(0).Rows(e.RowIndex).Item("SET_VALUE") = "No"
+                If row.Item("SET_VALUE").ToString.ToLower = "yes" Then
+                    row.Item("SET_VALUE") = "Yes"
+                ElseIf row.Item("SET_VALUE").ToString.ToLower = "no" Then
+                    row.Item("SET_VALUE") = "No"
                 End If
             End If
         End If
@@ -88,7 +89,7 @@ Public Class frmSettings
     Private Sub btnSaveSerial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveSerial.Click
 
         ' Commits the open cell so its value reaches the DataTable before HasChanges is read.
-        If DGEntry.CurrentCell.IsInEditMode Then
+        If DGEntry.CurrentCell IsNot Nothing AndAlso DGEntry.CurrentCell.IsInEditMode Then
             DGEntry.EndEdit()
         End If
 
