@@ -47,7 +47,9 @@ Public Class frmStockSet
         ' The expression column is added after the loop so it reads the adjusted Stock, not
         ' op_qty.
         rsTmpProd.Columns.Add("Value", Type.GetType("System.Decimal"), "Cost*Stock")
-        Dim cVal As Decimal = rsTmpProd.Compute("sum(Value)", "")
+        Dim cVal As Decimal = 0
+        Dim oSum As Object = rsTmpProd.Compute("sum(Value)", "")
+        If Not IsDBNull(oSum) Then cVal = oSum
         cltxt.Text = Math.Round(cVal, 2)
         Me.Cursor = Cursors.Default
     End Sub
@@ -57,7 +59,11 @@ Public Class frmStockSet
     End Sub
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
-        ' Val reads only a leading number, so text that is not numeric counts as 0 and passes.
+        ' Val reads only a leading number, so opening stock text that is not numeric counts as 0.
+        If Not Isempty(cltxt.Text) AndAlso Not IsNumeric(cltxt.Text) Then
+            MsgBox("Closing stock must be a number", vbExclamation)
+            Exit Sub
+        End If
         If Val(optxt.Text) < 0 Or Val(cltxt.Text) < 0 Then
             MsgBox("Cannot accept negative values", vbExclamation)
             Exit Sub
