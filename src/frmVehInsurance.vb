@@ -247,6 +247,7 @@ Public Class frmVehInsurance
                 btnSave.Enabled = False
             Catch ex As Exception
                 Cursor = Cursors.Default
+                If drow.RowState = DataRowState.Added Then DsMaster.Tables(0).Rows.Remove(drow)
                 MsgBox("Update failed :" & ex.Message, MsgBoxStyle.Information)
             End Try
         End If
