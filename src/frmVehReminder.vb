@@ -46,10 +46,10 @@ Public Class frmVehReminder
         cmbdate.SelectedIndex = 0
 
         ' This repairs the latest flag. If a vehicle has a record with a later start_date than the
-        ' one flagged latest, the flag moves to the first such row returned.
+        ' one flagged latest, the flag moves to the one that starts last.
         Dim DtvV As DataTable = GetDatatable("select vehid,start_date,pkey from Vehicle_Insurance where latest=true", cnnAcc)
         For Each DR As DataRow In DtvV.Rows
-            Dim dtv As DataTable = GetDatatable("select policy_no,pkey from Vehicle_Insurance where vehid=" & DR("Vehid") & " and start_date > " & DateStr(DR("start_date")), cnnAcc)
+            Dim dtv As DataTable = GetDatatable("select policy_no,pkey from Vehicle_Insurance where vehid=" & DR("Vehid") & " and start_date > " & DateStr(DR("start_date")) & " order by start_date desc", cnnAcc)
             If dtv.Rows.Count > 0 Then
                 RunSQLcmd("update Vehicle_Insurance set latest=false where pkey=" & DR("pkey"))
                 RunSQLcmd("update Vehicle_Insurance set latest=true where pkey=" & dtv.Rows(0)("pkey"))
@@ -204,7 +204,7 @@ Public Class frmVehReminder
                     ' This selects the status by name, relying on the text written into Status
                     ' during loading.
                     frmVehStatus.cmbstatus.SelectedItem = dr(0)("Status")
-                    frmVehStatus.notestxt.Text = dr(0)("Notes")
+                    frmVehStatus.notestxt.Text = dr(0)("Notes").ToString
                     frmVehStatus.ShowDialog()
                     ' The list is reloaded so the changed status and its colour show.
                     LoadRecords()
@@ -253,12 +253,13 @@ Public Class frmVehReminder
                     ' The number is reduced to digits with a country code. For example,
                     ' "00971501234567" becomes "971501234567", "+919847012345" becomes
                     ' "919847012345", and "9847012345" becomes "919847012345".
+                    CustPhone = CustPhone.Replace(" ", "").Replace("-", "")
                     If CustPhone.StartsWith("00") Then
                         CustPhone = Mid(CustPhone, 3)
                     ElseIf CustPhone.StartsWith("+") Then
                         CustPhone = Mid(CustPhone, 2)
                     Else
-                        CustPhone = "91" & CustPhone
+                        CustPhone = "91" & CustPhone.TrimStart("0"c)
                     End If
                     ' The message is also put on the clipboard, so it can be pasted by hand.
                     Clipboard.SetData(DataFormats.Text, msg)
@@ -276,7 +277,7 @@ Public Class frmVehReminder
                         frmVehStatus.cmbstatus.Items.Add(StatusArr(ii))
                     Next
                     frmVehStatus.cmbstatus.SelectedItem = dr(0)("Status")
-                    frmVehStatus.notestxt.Text = dr(0)("Notes")
+                    frmVehStatus.notestxt.Text = dr(0)("Notes").ToString
                     frmVehStatus.ShowDialog()
                     LoadRecords()
                 End If
