@@ -273,7 +273,8 @@ Public Class frmWebmaster
     End Sub
 
     ''' <summary>
-    ''' Returns False only when an edited record no longer exists.
+    ''' Returns False when a new URL already exists, an edited record no longer exists or the
+    ''' update fails.
     ''' </summary>
     Private Function UpdateRec(actionflag As String) As Boolean
         Me.Cursor = Cursors.WaitCursor
@@ -336,10 +337,11 @@ Public Class frmWebmaster
                         Else
                             Dim vimage As Byte()
                             Dim ms As New System.IO.MemoryStream
-                            Dim bmpImage As New Bitmap(PictureBox1.Image)
+                            Using bmpImage As New Bitmap(PictureBox1.Image)
                             ' Every picture is stored as JPEG, whatever format the chosen file
                             ' had.
                             bmpImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                            End Using
                             vimage = ms.ToArray
                             dr.Item("banner_pic") = vimage
                         End If
@@ -352,6 +354,7 @@ Public Class frmWebmaster
                     adp.Update(ds, MasterTable)
                 Catch ex As Exception
                     MsgBox(ex.Message, vbCritical + vbOKOnly)
+                    Return False
                 End Try
             Case "DELETE"
                 Me.BackColor = Color.Tomato
@@ -404,7 +407,7 @@ Public Class frmWebmaster
         DataGridView1.DataSource = dtWebs
         DataGridView1.AutoResizeColumns()
         ' When the filter leaves exactly one row, that row is loaded into the fields at once.
-        If dtWebs.Rows.Count = 1 Then
+        If dtWebs.Rows.Count = 1 AndAlso Actionflag = "" Then
 
             DataGridView1.Rows(0).Selected = True
             Dim workingID As Long = DataGridView1.Item(DataGridView1.Columns.Item("Website_ID").Index, 0).Value
@@ -440,7 +443,9 @@ Sherror:
                 If Not IsDBNull(dr.Item("banner_pic")) Then
                     Dim data() As Byte = dr.Item("banner_pic")
                     Dim ms As New System.IO.MemoryStream(data)
-                    Dim picimg As Image = Image.FromStream(ms)
+                    Dim srcImg As Image = Image.FromStream(ms)
+                    Dim picimg As Image = New Bitmap(srcImg)
+                    srcImg.Dispose()
                     ms.Close()
                     PictureBox1.Image = picimg
                 End If
