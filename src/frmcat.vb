@@ -388,6 +388,8 @@ Public Class frmcat
                             Dim objPicBmp As System.Drawing.Bitmap = New System.Drawing.Bitmap(PictureBox1.Image)
                             objPicBmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                             bytImage = ms.ToArray()
+                            objPicBmp.Dispose()
+                            ms.Dispose()
                             dr.Item("banner_pic") = bytImage
                         Catch ex As Exception
                             MessageBox.Show(ex.Message)
@@ -405,11 +407,13 @@ Public Class frmcat
                 End If
 
                 Try
-                    ' An update error is shown here, but the function still returns True at the
-                    ' end.
+                    ' An update error is shown here and the function returns False.
                     da.Update(dsOrdtl, MasterTable)
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Me.Cursor = Cursors.Default
+                    da.Dispose()
+                    Return False
                 End Try
             Case "DELETE"
 
@@ -420,6 +424,8 @@ Public Class frmcat
                         ' A category with websites filed under it is never deleted.
                         If GetRecordCountOL("select * from websites where cat_id=" & mCategoryID) > 0 Then
                             MsgBox("Records exists under this category", MsgBoxStyle.Information, "Records Exist")
+                            Me.BackColor = Me.Tag
+                            Me.Cursor = Cursors.Default
                             Return False
                         End If
                         sSql = "DELETE FROM  Category  WHERE Cat_ID=" & mCategoryID & ";"
@@ -445,8 +451,8 @@ Public Class frmcat
         da.Dispose()
         cmd.Dispose()
 
-        ' Every path that reaches this line returns True. Only the duplicate, missing-row and
-        ' websites-exist branches return False.
+        ' Every path that reaches this line returns True. Only the duplicate, missing-row,
+        ' update-error and websites-exist branches return False.
         UpdateRec = True
     End Function
     Private Sub LoadExisting(Optional ByVal showAll = False)
@@ -483,7 +489,9 @@ err0:
 
                         Dim ms As New System.IO.MemoryStream(bytImage)
                         Dim bmp As Image
-                        bmp = Image.FromStream(ms)
+                        Using src As Image = Image.FromStream(ms)
+                            bmp = New Bitmap(src)
+                        End Using
                         ms.Close()
                         PictureBox1.Image = bmp
                     End If
