@@ -56,7 +56,7 @@ Public Class frmCleintGroup
                 For Each c In Me.Controls
                     If c.HasChildren Then
                         For Each d In c.Controls
-                            If TypeOf d Is TextBox Or TypeOf c Is RichTextBox Then
+                            If TypeOf d Is TextBox Or TypeOf d Is RichTextBox Then
                                 d.Text = ""
                                 d.Enabled = True
                             End If
@@ -81,7 +81,7 @@ Public Class frmCleintGroup
                 For Each c In Me.Controls
                     If c.HasChildren Then
                         For Each d In c.Controls
-                            If TypeOf d Is TextBox Or TypeOf c Is RichTextBox Then
+                            If TypeOf d Is TextBox Or TypeOf d Is RichTextBox Then
 
                                 d.Enabled = True
                             End If
@@ -109,7 +109,7 @@ Public Class frmCleintGroup
                 For Each c In Me.Controls
                     If c.HasChildren Then
                         For Each d In c.Controls
-                            If TypeOf d Is TextBox Or TypeOf c Is RichTextBox Then
+                            If TypeOf d Is TextBox Or TypeOf d Is RichTextBox Then
 
                                 d.Enabled = False
                             End If
@@ -262,6 +262,9 @@ Public Class frmCleintGroup
         Me.Text = "Manage Group"
         Actionflag = ""
         setcontrols("")
+        If DataGridView1.CurrentRow IsNot Nothing Then
+            CheckNload(DataGridView1.CurrentRow.Cells("Group_ID").Value)
+        End If
 
         BtnNew.Focus()
 
@@ -373,6 +376,9 @@ Public Class frmCleintGroup
 
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Me.Cursor = Cursors.Default
+                    da.Dispose()
+                    Return False
                 End Try
 
             Case "DELETE"
