@@ -77,6 +77,11 @@ Public Class frmcompInfo
             Exit Sub
         End If
 
+        If drow Is Nothing Then
+            MsgBox("Company information could not be loaded", vbExclamation)
+            Exit Sub
+        End If
+
         drow("comp_name") = compnametxt.Text
         drow("comp_code") = compcodetxt.Text
         drow("add1") = add1txt.Text
