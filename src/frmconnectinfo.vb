@@ -60,7 +60,7 @@ Public Class frmconnectinfo
             dtxml.AcceptChanges()
 
 
-            dtxml.WriteXml(RootDir & "\" & G_conftablexml)
+            dtxml.WriteXml(RootDir & "\" & G_conftablexml, XmlWriteMode.WriteSchema)
         Else
             ' DataTable.ReadXml needs the columns defined before it reads rows, so the schema must
             ' be read first.
@@ -83,7 +83,7 @@ Public Class frmconnectinfo
             End If
 
             dtxml.AcceptChanges()
-            dtxml.WriteXml(RootDir & "\" & G_conftablexml)
+            dtxml.WriteXml(RootDir & "\" & G_conftablexml, XmlWriteMode.WriteSchema)
             MsgBox("Saved")
         Else
             MsgBox("Should select one record (only)", MsgBoxStyle.Exclamation)
