@@ -31,7 +31,7 @@ Public Class frmmyinfo
         SetRegistryKeyOL("ORG_MC", mctxt.Text)
         'logo
         If PhotoChanged Then
-            ' Image is Nothing only after Clear Logo. A failed delete is ignored and the old logo
+            ' Image is Nothing only after Clear Logo. A failed delete is reported and the old logo
             ' stays.
             If PicLogo.Image Is Nothing Then
                 'delete logo file
@@ -39,7 +39,7 @@ Public Class frmmyinfo
                     Try
                         My.Computer.FileSystem.DeleteFile(G_AppFolder & "\Logo.jpg")
                     Catch ex As Exception
-
+                        MsgBox("Error deleting Logo, " & ex.Message, vbExclamation)
                     End Try
                 End If
             Else
