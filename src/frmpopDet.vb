@@ -268,7 +268,7 @@ Public Class frmpopDet
             CType(sender, WebBrowser).Dispose()
 
         Catch ex As Exception
-            MsgBox(ex.Message + ex.InnerException.ToString)
+            MsgBox(ex.Message & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""))
         End Try
     End Sub
     ''' <summary>
@@ -301,7 +301,7 @@ Public Class frmpopDet
             If blnValid Then
                 printDlg.PrinterSettings.PrinterName = reportname
             Else
-                printDlg.ShowDialog()
+                If printDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             End If
 
             ' An empty printer name stops the print before any document is sent.
@@ -365,6 +365,12 @@ Public Class frmpopDet
         yMargin = yMargin + lineCurr
 
         e.HasMorePages = False
+        fontMain.Dispose()
+        fontSub.Dispose()
+        fontsubhead.Dispose()
+        fontcol.Dispose()
+        fontRow.Dispose()
+        fontNoCol.Dispose()
     End Sub
 
     Private Sub doctoprint_QueryPageSettings(sender As Object, e As QueryPageSettingsEventArgs) Handles doctoprint.QueryPageSettings
@@ -438,13 +444,17 @@ Public Class frmpopDet
             Exit Sub
         End If
 
-        If rtb.SelectionFont.Italic Then 'selection font individual property is read only
-            rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size,
-                 FontStyle.Regular)
-        Else
-            rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size,
-                 FontStyle.Italic)
-        End If
+        Try
+            If rtb.SelectionFont.Italic Then 'selection font individual property is read only
+                rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size,
+                     FontStyle.Regular)
+            Else
+                rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size,
+                     FontStyle.Italic)
+            End If
+        Catch ex As Exception
+            MsgBox("Selection can be text only/small portion / same language", MsgBoxStyle.Exclamation)
+        End Try
 
     End Sub
 
@@ -462,7 +472,11 @@ Public Class frmpopDet
         End If
         ' A Font built from only a family and a size is Regular, so resizing also drops bold and
         ' italic from the selection.
-        rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size + 1)
+        Try
+            rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size + 1)
+        Catch ex As Exception
+            MsgBox("Selection can be text only/small portion / same language", MsgBoxStyle.Exclamation)
+        End Try
 
     End Sub
 
@@ -479,7 +493,11 @@ Public Class frmpopDet
             Exit Sub
         End If
 
-        rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size - 1)
+        Try
+            rtb.SelectionFont = New Font(rtb.SelectionFont.FontFamily, rtb.SelectionFont.Size - 1)
+        Catch ex As Exception
+            MsgBox("Selection can be text only/small portion / same language", MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub Label5_Click(sender As Object, e As EventArgs) Handles Label5.Click
