@@ -384,7 +384,11 @@ Public Class frmpurchret
                     sRow("Price") = dttemp.Rows(N)("Price")
                     sRow("SL_no") = dttemp.Rows(N)("SL_no")
                     'Cost / price
-                    unitprice = dttemp.Rows(N)("Amount") / dttemp.Rows(N)("Quantity")
+                    If dttemp.Rows(N)("Quantity") <> 0 Then
+                        unitprice = dttemp.Rows(N)("Amount") / dttemp.Rows(N)("Quantity")
+                    Else
+                        unitprice = dttemp.Rows(N)("Rate")
+                    End If
                     ' Unit cost is the line's Amount / Quantity scaled by pratio. For example, 500
                     ' / 4 = 125, and 125 * 1.1 = 137.5.
                     unitprice *= pratio
@@ -864,9 +868,9 @@ ErrHandl:
         If Val(pricetxt.Text) <= 0 Then
             MsgBox("Selling Price is required", MsgBoxStyle.Exclamation)
         End If
-        ' A non-Nothing activerow is a line picked with the grid's Edit image, and its fields are
+        ' An activerow still in the table is a line picked with the grid's Edit image, and its fields are
         ' overwritten in place. Otherwise a new row is added.
-        If activerow Is Nothing Then
+        If activerow Is Nothing OrElse activerow.RowState = DataRowState.Detached Then
             activerow = dttemp.NewRow
             bnew = True
         End If
