@@ -116,8 +116,8 @@ Public Class frmrepbusiness
 
         oXL.visible = True
 
-        ' Excel versions above 8 get ".xlsx" and older ones ".xls".
-        strFileName = GetTempfileName() + ".xls" + IIf(oXL.version > 8, "x", "")
+        ' Excel versions above 11 get ".xlsx" and older ones ".xls".
+        strFileName = GetTempfileName() + ".xls" + IIf(Val(oXL.version) > 11, "x", "")
         oWB.saveas(strFileName)
         GC.WaitForPendingFinalizers()
         GC.Collect()
@@ -130,6 +130,11 @@ Err_Handler:
         Me.Cursor = Cursors.Default
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         MsgBox(Err.Description & vbCrLf & " Excel may not be available", MsgBoxStyle.Critical, "Unable to Export")
+        If oXL IsNot Nothing Then
+            oXL.DisplayAlerts = False
+            oXL.Quit()
+            oXL = Nothing
+        End If
 
     End Sub
 
@@ -461,9 +466,8 @@ Err_Handler:
 
         If Not dtaeps Is Nothing Then
             ExporttoExcelDT("AEPS Report ", dtaeps, 0)
+            dtaeps.Dispose()
         End If
-
-        dtaeps.Dispose()
 
         Me.Cursor = Cursors.Default
 
