@@ -254,11 +254,11 @@ Partial Public Class frmsales
             ActionFlag = ""
             SetControls()
             Me.Cursor = Cursors.Default
-            ' After a save the bill is in view state: Save is off and Edit and Delete are on until
-            ' another action starts.
+            ' After a save the bill is in view state: Save is off and Edit and Delete are on while
+            ' a bill is shown, until another action starts.
             btnSave.Enabled = False
-            btnEdit.Enabled = True
-            btnDel.Enabled = True
+            btnEdit.Enabled = dttemp.Rows.Count > 0
+            btnDel.Enabled = dttemp.Rows.Count > 0
             LoadList()
 
         Else
