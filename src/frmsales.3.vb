@@ -344,9 +344,13 @@ Partial Public Class frmsales
                         MsgBox("Deleted Successfully", MsgBoxStyle.Information)
 
                     Catch ex As Exception
-                        OTrans.Rollback()
-                        MsgBox("Delete NOT successfull", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, ex.Message)
-                        bretunVal = False
+                        If bretunVal Then
+                            MsgBox("Stock Update failed..!" + vbNewLine + ex.Message, MsgBoxStyle.Critical)
+                        Else
+                            OTrans.Rollback()
+                            MsgBox("Delete NOT successfull", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, ex.Message)
+                            bretunVal = False
+                        End If
                     End Try
                 Else
                     ' If the user answers No, the method returns False and nothing is changed.
