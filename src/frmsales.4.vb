@@ -408,7 +408,9 @@ Partial Public Class frmsales
             If isPrinterFound Then
                 prnDialog.PrinterSettings.PrinterName = Printer_Name
             Else
-                prnDialog.ShowDialog()
+                If prnDialog.ShowDialog() <> DialogResult.OK Then
+                    Exit Sub
+                End If
             End If
 
             ' An empty printer name after the dialog stops here, before any document is touched.
