@@ -208,7 +208,9 @@ Partial Public Class frmsales
 
         e.Graphics.DrawLine(Pens.Black, leftmargin, TextY, slimit, TextY)
         TextY += 5
-        e.Graphics.DrawString(Format(Now, DateFormat + " - h:mm:tt"), New Font("Courier", 7, FontStyle.Italic), Brushes.Black, leftmargin, TextY, StringFormat.GenericTypographic)
+        Using fontStamp As New Font("Courier", 7, FontStyle.Italic)
+            e.Graphics.DrawString(Format(Now, DateFormat + " - h:mm:tt"), fontStamp, Brushes.Black, leftmargin, TextY, StringFormat.GenericTypographic)
+        End Using
 
         ' The page height was already sized to the content, so the whole bill is printed as a
         ' single page.
@@ -219,6 +221,13 @@ Partial Public Class frmsales
         TotalAmt = 0
         PageNo = 1
         '=========================================
+        font14B.Dispose()
+        font12B.Dispose()
+        font11B.Dispose()
+        font10.Dispose()
+        font8.Dispose()
+        font10B.Dispose()
+        font8B.Dispose()
     End Sub
     Private Sub PrnDocSmall_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles DocSmallPrint.QueryPageSettings
         'Small Bill is a dynamically varying height depending upon Items Bought By Customer
@@ -246,6 +255,7 @@ Partial Public Class frmsales
         ' disposed once the loop ends.
         Dim bmp As New Bitmap(1, 1, Imaging.PixelFormat.Format32bppArgb)
         Dim g As Graphics = Graphics.FromImage(bmp)
+        Try
         Dim sFontBounds As SizeF = g.MeasureString("TEST", font12)
         ' PLineH is set here and used as RowHeight in PrintPage. QueryPageSettings is raised
         ' before each PrintPage, so the value is ready when drawing starts.
@@ -269,12 +279,13 @@ Partial Public Class frmsales
             End If
 
             sFontBounds = g.MeasureString(stailstr2, font12)
-            ' 11 matches the TextY += 11 step used for wrapped lines in PrintPage. Changing one
-            ' without the other makes the paper too short or too long.
-            sG1stum += 11
+            ' The first line takes PLineH, the RowHeight used in PrintPage, and wrapped lines take
+            ' 11 to match the TextY += 11 step there. Changing one without the other makes the
+            ' paper too short or too long.
+            sG1stum += PLineH
             LineWidth = sFontBounds.Width
             ' Each full sLimit of measured width adds one more 11-unit line. A 500-wide line with
-            ' sLimit 232 adds two extra lines, 33 in all for the item.
+            ' sLimit 232 adds two extra lines, 22 on top of the first line for the item.
             Do While LineWidth > sLimit
                 LineWidth -= sLimit
                 sG1stum += 11
@@ -282,9 +293,11 @@ Partial Public Class frmsales
         Next
         GetSmallBillHeight = sG1stum
 
-        g.Dispose()
-        bmp.Dispose()
-
+        Finally
+            g.Dispose()
+            bmp.Dispose()
+            font12.Dispose()
+        End Try
     End Function
 
     Private Sub pricetxt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pricetxt.TextChanged
