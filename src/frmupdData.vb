@@ -33,6 +33,7 @@ Public Class frmupdData
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
                 MsgBox("Error deleting old file ", MsgBoxStyle.Exclamation)
+                client.Dispose()
                 Exit Sub
             End Try
         End If
@@ -51,6 +52,8 @@ Public Class frmupdData
             Me.Cursor = Cursors.Default
             Label1.Text = "Error in download"
             MsgBox("Error:" & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            client.Dispose()
         End Try
         Me.Cursor = Cursors.Default
     End Sub
@@ -64,12 +67,26 @@ Public Class frmupdData
         Dim rfile = Folder & "\functions.dll"
         If My.Computer.FileSystem.FileExists(rfile) = True Then My.Computer.FileSystem.DeleteFile(rfile)
         src.CopyHere(dst.Items, 4)
+        Dim waited = 0
+        Do While waited < 600
+            Try
+                If File.Exists(rfile) Then
+                    Using fs = File.Open(rfile, FileMode.Open, FileAccess.Read, FileShare.None)
+                    End Using
+                    Exit Do
+                End If
+            Catch ex As IOException
+            End Try
+            Threading.Thread.Sleep(100)
+            waited += 1
+        Loop
         Dim dfile = G_AppFolder & "\functions.dll"
         Try
             My.Computer.FileSystem.CopyFile(rfile, dfile, True)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBox("Error copying downloaded to file to applicaiton folder : " & ex.Message)
+            Throw
         End Try
     End Sub
 
