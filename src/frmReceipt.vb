@@ -924,7 +924,7 @@ errorout:
             llines = Narrationtxt.Text
 ProcPrex:
             Do
-                If e.Graphics.MeasureString(Mid(llines, selStart, selLen), fontsmall, line_len, StringFormat.GenericTypographic).Width < ln_limit Then
+                If e.Graphics.MeasureString(Mid(llines, selStart, selLen), fontsmall, Integer.MaxValue, StringFormat.GenericTypographic).Width < ln_limit Then
                     selLen = selLen + 1
                 Else
                     Exit Do
@@ -947,7 +947,7 @@ ProcPrex:
             llines = willpayinvs
 ProcPre:
             Do
-                If e.Graphics.MeasureString(Mid(llines, selStart, selLen), fontsmall, line_len, StringFormat.GenericTypographic).Width < ln_limit Then
+                If e.Graphics.MeasureString(Mid(llines, selStart, selLen), fontsmall, Integer.MaxValue, StringFormat.GenericTypographic).Width < ln_limit Then
                     selLen = selLen + 1
                 Else
                     Exit Do
