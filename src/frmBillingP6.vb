@@ -245,7 +245,7 @@ L0:
             If IFCONmatch Then
                 prnU.PrinterSettings.PrinterName = Printer_Name
             Else
-                prnU.ShowDialog()
+                If prnU.ShowDialog() <> DialogResult.OK Then Exit Sub
             End If
             ' An empty printer name stops here without printing or previewing.
             If prnU.PrinterSettings.PrinterName <> "" Then

@@ -749,7 +749,7 @@ errorout:
             If devicefound Then
                 pd.PrinterSettings.PrinterName = Printer_Name
             Else
-                pd.ShowDialog()
+                If pd.ShowDialog() <> DialogResult.OK Then Exit Sub
             End If
 
             If pd.PrinterSettings.PrinterName <> "" Then

@@ -1146,7 +1146,7 @@ errorhandler:
             If pr_found Then
                 prdiag1.PrinterSettings.PrinterName = Printer_Name
             Else
-                prdiag1.ShowDialog()
+                If prdiag1.ShowDialog() <> DialogResult.OK Then Exit Sub
             End If
 
             If prdiag1.PrinterSettings.PrinterName <> "" Then
