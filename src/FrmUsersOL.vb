@@ -263,7 +263,7 @@ Public Class FrmUsersOL
             codetxt.Focus()
             Exit Sub
         End If
-        If txtPW1.Text.Length < 3 Then
+        If Trim$(txtPW1.Text).Length < 3 Then
             MsgBox("Password must be atleast 3 charetors long ", MsgBoxStyle.Exclamation)
             txtPW1.Focus()
             Exit Sub
