@@ -563,7 +563,7 @@ Public Class FrmAccRepBS
         ' they still count towards Count and Average.
         If DG1.SelectedCells.Count > 1 Then
             For j = 0 To DG1.SelectedCells.Count - 1
-                TotCells += Val(DG1.SelectedCells(j).Value)
+                If Not IsDBNull(DG1.SelectedCells(j).Value) Then TotCells += Val(DG1.SelectedCells(j).Value)
             Next
             StatusStrip1.Items(0).Text = "Total : " & Format(Math.Round(TotCells, 2), Amountformat)
             StatusStrip1.Items(1).Text = " Average : " & Format(Math.Round(TotCells / DG1.SelectedCells.Count, 2), Amountformat)

@@ -459,15 +459,14 @@ L0:     MsgBox(Err.Description)
         StatusStrip1.Items.Item(1).Text = ""
         StatusStrip1.Items.Item(2).Text = ""
         Dim Val1 As Double = 0
-        ' Selecting a single cell leaves the strip blank. With nothing selected the average is
-        ' 0/0, which for Double gives NaN rather than an error.
-        If DG1.SelectedCells.Count <> 1 Then
+        ' Selecting a single cell, or none, leaves the strip blank.
+        If DG1.SelectedCells.Count > 1 Then
             For i = 0 To DG1.SelectedCells.Count - 1
 
                 ' Val turns text into its leading number, or 0 if there is none, yet every
                 ' selected cell still adds to the count. For example, 100, 50 and a name give
                 ' total 150, average 50 and count 3.
-                Val1 += Val(DG1.SelectedCells(i).Value)
+                If Not IsDBNull(DG1.SelectedCells(i).Value) Then Val1 += Val(DG1.SelectedCells(i).Value)
             Next
             StatusStrip1.Items.Item(0).Text = "Total : " & Format(Math.Round(Val1, 2), Amountformat)
             StatusStrip1.Items.Item(1).Text = " Average : " & Format(Math.Round(Val1 / DG1.SelectedCells.Count, 2), Amountformat)

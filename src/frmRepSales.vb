@@ -193,7 +193,7 @@ Public Class frmRepSales
         ' With exactly one cell selected, the status labels stay blank. Val turns text cells into
         ' 0, but they still count toward the average. For example, 100, 200 and a name give a
         ' total of 300, an average of 100 and a count of 3.
-        If DataGridView1.SelectedCells.Count <> 1 Then
+        If DataGridView1.SelectedCells.Count > 1 Then
             For i = 0 To DataGridView1.SelectedCells.Count - 1
                 Try
                     sngTotal = sngTotal + Val(DataGridView1.SelectedCells(i).Value)

@@ -206,7 +206,7 @@ Public Class frmRepStock
 
 		Dim sum As Double = 0
 		' A single selected cell leaves the strip blank. Val turns non-numeric cells into 0.
-		If DataGridView1.SelectedCells.Count <> 1 Then
+		If DataGridView1.SelectedCells.Count > 1 Then
 			For i As Integer = 0 To DataGridView1.SelectedCells.Count - 1
 				Try
 					sum = sum + Val(DataGridView1.SelectedCells.Item(i).Value)

@@ -140,7 +140,7 @@ Public Class frmRepStockLedger
         StatusStrip1.Items(1).Text = ""
         StatusStrip1.Items(2).Text = ""
         Dim sum As Double = 0
-        If DataGridView1.SelectedCells.Count <> 1 Then
+        If DataGridView1.SelectedCells.Count > 1 Then
             For i As Integer = 0 To DataGridView1.SelectedCells.Count - 1
                 sum = sum + Val(If(DataGridView1.SelectedCells.Item(i).Value, "").ToString)
             Next
