@@ -404,6 +404,7 @@ Public Class FrmAccRepBal
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
+            If DataGridView1.CurrentCell Is Nothing Then Exit Sub
             OpenLedger(Me.DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
         End If
     End Sub

@@ -286,7 +286,7 @@ Public Class FrmAccRepTB
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            OpenLedger(DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
+            If DataGridView1.CurrentCell IsNot Nothing Then OpenLedger(DataGridView1.Rows(DataGridView1.CurrentCell.RowIndex).Cells("Acc_No").Value)
         End If
     End Sub
 
