@@ -399,6 +399,7 @@ Public Class FrmRepDaybook
             Rviewer.ReportViewer1.RefreshReport()
             Cursor = Cursors.Default
         Catch ex As Exception
+            Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub

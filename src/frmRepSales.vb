@@ -143,6 +143,7 @@ Public Class frmRepSales
             frmShow.BringToFront()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             Dim ErrMsg As String = ex.Message
             If ex.InnerException IsNot Nothing Then ErrMsg = ErrMsg & ControlChars.NewLine & ex.InnerException.ToString
             MsgBox(ErrMsg, MsgBoxStyle.Critical, "Error")
