@@ -192,6 +192,7 @@ Public Class AccountsTests
         End With
         Assert.Equal(sup & ">15:1500.5", Postings("trans_type='PAY'"))
         Assert.Equal(0, CInt(Q("select cheq_status from Payments").Rows(0)(0)))
+        Assert.True(IsDBNull(Q("select Clear_date from Payments").Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -341,7 +342,6 @@ Public Class AccountsTests
         F.frmSettings.Button1.PerformClick()
         With F.frmYearEnd
             .txttemp.Text = Path.Combine(G_AppFolder, "temp")
-            .DtpCloseDate.Value = Now.Date
             .btnPrepare.PerformClick()
             .btnExecute.PerformClick()
         End With
@@ -354,9 +354,11 @@ Public Class AccountsTests
             Select(Function(r) r(0) & ":" & CDbl(r(1)) * If(r(2) = "Dr", 1, -1)).OrderBy(Function(x) x)))
         Assert.True(File.Exists(Path.Combine(G_AppFolder, "Data", "P02Accounts.mdb")))
         Assert.True(OpenConfigDB(cnn))
-        Dim periods = GetDatatableByConn("select YearCode,Active from Financial_Periods order by YearCode", cnn)
+        Dim periods = GetDatatableByConn("select YearCode,Active,BeginDate from Financial_Periods order by YearCode", cnn)
         cnn.Close()
         Assert.Equal("01:False;02:True", String.Join(";", periods.Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & CBool(r(1)))))
+        ' the new period begins at the start of the day after the date the form opens on
+        Assert.Equal(Today.AddDays(1), CDate(periods.Rows(1)(2)))
 
         WhenShown(Of FrmSelectYear)(Sub(d)
                                         d.LVYear.Items.Cast(Of ListViewItem).Last().Selected = True

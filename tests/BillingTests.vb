@@ -219,6 +219,8 @@ Public Class BillingTests
     Public Sub SalesInvoiceByBarcodeAndCodeLowersStockAndDeleteRestoresIt()
         OpenBilling()
         Product("P1", "SOAP", 25, "8901")
+        ' an underscore in a typed code is no wildcard
+        Assert.False(ProductCheck("P_", "E", True))
         Dim cust = Account("ANU", 15, "9811111111")
         Click(F.frmBillMDI.tsSales)
         Dim s = F.frmsales

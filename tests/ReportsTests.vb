@@ -184,6 +184,10 @@ Public Class ReportsTests
         bs.btnShow.PerformClick()
         Assert.Equal(Line(bs.DG1, "Total Assets"), Line(bs.DG1, "Total Liabilities"))
         Assert.Equal(290.0, Line(bs.DG1, "Total Assets"))
+        ' the selection's total takes the empty cells of the heading rows as nothing
+        bs.DG1.SelectAll()
+        Raise(bs.DG1, "OnSelectionChanged", EventArgs.Empty)
+        Assert.StartsWith("Total : ", bs.StatusStrip1.Items(0).Text)
         PreviewShows(bs.Button1, bs.DG1.RowCount)
     End Sub
 
@@ -195,6 +199,9 @@ Public Class ReportsTests
         db.btnShow.PerformClick()
         Assert.Equal("R0001|P0001", Col(db.DG1, "Vchr_No"))
         Assert.Equal("30|-10", Col(db.DG1, "Balance"))
+        db.DG1.SelectAll()
+        Raise(db.DG1, "OnSelectionChanged", EventArgs.Empty)
+        Assert.StartsWith("Total : ", db.StatusStrip1.Items(0).Text)
         PreviewShows(db.Button1, 2)
     End Sub
 
