@@ -448,20 +448,8 @@ Public Class FrmAccRepBal
         ' Quotes are doubled to fit the RowFilter string syntax. Mobile matches as a prefix and
         ' the name matches anywhere. LIKE ignores case by default, so the upper-cased input still
         ' finds mixed-case names.
-        Dim searchText As String = EscapeLike(searchtxt.Text.Replace("'", "''"))
+        Dim searchText As String = EscapeFilterText(searchtxt.Text)
         dataSortView.RowFilter = "Mobile like '" & searchText & "%'" _
             & "  or acc_name like '%" & searchText & "%'"
     End Sub
-
-    Private Function EscapeLike(value As String) As String
-        Dim sb As New System.Text.StringBuilder
-        For Each c As Char In value
-            If c = "["c Or c = "]"c Or c = "*"c Or c = "%"c Then
-                sb.Append("[").Append(c).Append("]")
-            Else
-                sb.Append(c)
-            End If
-        Next
-        Return sb.ToString
-    End Function
 End Class

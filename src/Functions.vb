@@ -2258,4 +2258,22 @@ Err_h:
         SetMySetting("GENERAL", "DBVERSION", DBversion.ToString)
     End Sub
 
+    ''' <summary>
+    ''' Makes user text literal inside a RowFilter LIKE pattern. Wildcards and brackets are wrapped
+    ''' in brackets and a quote is doubled, so "50%" becomes "50[%]" and "O'Neil" becomes "O''Neil".
+    ''' </summary>
+    Public Function EscapeFilterText(ByVal mtext As String) As String
+        Dim sb As New StringBuilder
+        For Each c As Char In mtext
+            If c = "*"c Or c = "%"c Or c = "["c Or c = "]"c Then
+                sb.Append("[").Append(c).Append("]")
+            ElseIf c = "'"c Then
+                sb.Append("''")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
+
 End Module

@@ -359,19 +359,7 @@ Public Class frmLastDates
         If Isempty(searchtxt.Text) Then dstemp.Tables(0).DefaultView.RowFilter = "" : Exit Sub
         ' Doubling single quotes keeps the search text inside the quoted RowFilter literal, so a
         ' quote typed by the user cannot end the expression.
-        Dim searchValue As String = EscapeLikeValue(searchtxt.Text.Replace("'", "''"))
+        Dim searchValue As String = EscapeFilterText(searchtxt.Text)
         dstemp.Tables(0).DefaultView.RowFilter = "title like '%" & searchValue & "%' or description like '%" & searchValue & "%' "
     End Sub
-
-    Private Function EscapeLikeValue(value As String) As String
-        Dim sb As New StringBuilder()
-        For Each c As Char In value
-            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then
-                sb.Append("[").Append(c).Append("]")
-            Else
-                sb.Append(c)
-            End If
-        Next
-        Return sb.ToString()
-    End Function
 End Class
