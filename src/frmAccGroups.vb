@@ -20,7 +20,7 @@ Public Class frmAccGroups
     Sub LoadRecords(Optional mstr As String = "")
         dgEntry.Columns.Clear()
         dtGroups = GetDatatable("select grp_code,grp_name,bal_type,schedule,active from acc_group order by grp_code", cnnAcc)
-        If Not Isempty(mstr) Then dtGroups.DefaultView.RowFilter = "grp_name like '%" & mstr.Replace("'", "''") & "%'"
+        If Not Isempty(mstr) Then dtGroups.DefaultView.RowFilter = "grp_name like '%" & EscapeFilterText(mstr) & "%'"
         dgEntry.DataSource = dtGroups
         dgEntry.ReadOnly = True
         dgEntry.Columns("grp_code").HeaderText = "Code"
