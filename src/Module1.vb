@@ -197,27 +197,27 @@ Module Module1
         cmd1.Parameters.AddWithValue("?", Trim(sCode))
         DRS = cmd1.ExecuteReader()
         Try
-        If sMode = "A" Then
-            If DRS.Read() = False Then
-                UserCheckOL = True
-            Else
-                MsgBox(DRS("User_ID") & vbCr & DRS("User_name"), MsgBoxStyle.Exclamation, "Code Already Exist")
+            If sMode = "A" Then
+                If DRS.Read() = False Then
+                    UserCheckOL = True
+                Else
+                    MsgBox(DRS("User_ID") & vbCr & DRS("User_name"), MsgBoxStyle.Exclamation, "Code Already Exist")
+                    UserCheckOL = False
+                End If
+            ElseIf DRS.Read() = False Then
+                If isSilent = False Then MsgBox("Invalid ID", MsgBoxStyle.Exclamation)
                 UserCheckOL = False
+            Else
+                UserCheckOL = True
+                UserDetails.userID = sCode.ToUpper
+                UserDetails.user_Name = StrDBNotEmpty(DRS("User_name"))
+                UserDetails.Password = StrDBNotEmpty(Decrypt_passOL(StrDBNotEmpty(DRS("User_Pass"))))
+                UserDetails.IsAdmin = DRS("Isadmin")
+                UserDetails.IsApprover = DRS("IsApprover")
+                UserDetails.user_group = StrDBNotEmpty(DRS("User_group"))
+                UserDetails.AgencyID = StrDBNotEmpty(DRS("notes2"))
+                UserDetails.Scheme = StrDBNotEmpty(DRS("Scheme"))
             End If
-        ElseIf DRS.Read() = False Then
-            If isSilent = False Then MsgBox("Invalid ID", MsgBoxStyle.Exclamation)
-            UserCheckOL = False
-        Else
-            UserCheckOL = True
-            UserDetails.userID = sCode.ToUpper
-            UserDetails.user_Name = StrDBNotEmpty(DRS("User_name"))
-            UserDetails.Password = StrDBNotEmpty(Decrypt_passOL(StrDBNotEmpty(DRS("User_Pass"))))
-            UserDetails.IsAdmin = DRS("Isadmin")
-            UserDetails.IsApprover = DRS("IsApprover")
-            UserDetails.user_group = StrDBNotEmpty(DRS("User_group"))
-            UserDetails.AgencyID = StrDBNotEmpty(DRS("notes2"))
-            UserDetails.Scheme = StrDBNotEmpty(DRS("Scheme"))
-        End If
         Finally
             DRS.Close()
         End Try

@@ -338,9 +338,9 @@ Public Class frmWebmaster
                             Dim vimage As Byte()
                             Dim ms As New System.IO.MemoryStream
                             Using bmpImage As New Bitmap(PictureBox1.Image)
-                            ' Every picture is stored as JPEG, whatever format the chosen file
-                            ' had.
-                            bmpImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                ' Every picture is stored as JPEG, whatever format the chosen file
+                                ' had.
+                                bmpImage.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                             End Using
                             vimage = ms.ToArray
                             dr.Item("banner_pic") = vimage

@@ -256,42 +256,42 @@ Partial Public Class frmsales
         Dim bmp As New Bitmap(1, 1, Imaging.PixelFormat.Format32bppArgb)
         Dim g As Graphics = Graphics.FromImage(bmp)
         Try
-        Dim sFontBounds As SizeF = g.MeasureString("TEST", font12)
-        ' PLineH is set here and used as RowHeight in PrintPage. QueryPageSettings is raised
-        ' before each PrintPage, so the value is ready when drawing starts.
-        PLineH = sFontBounds.Height + 3
+            Dim sFontBounds As SizeF = g.MeasureString("TEST", font12)
+            ' PLineH is set here and used as RowHeight in PrintPage. QueryPageSettings is raised
+            ' before each PrintPage, so the value is ready when drawing starts.
+            PLineH = sFontBounds.Height + 3
 
-        Dim stailstr As String
-        Dim sHeadstr As String
-        Dim stailstr2 As String
-        '==============================================================================
-        '   S# Description
-        '=====================================================================================
-        For Each dr As DataRow In ptable.Rows
-            stailstr = Format(dr.Item("Quantity"), "#0.000").Trim
-            If stailstr.EndsWith(".000") Then stailstr = stailstr.Remove(stailstr.Length - 4, 4)
-            sHeadstr = Format(dr.Item("Amount") / dr.Item("Quantity"), Amountformat).Trim
-            stailstr2 = dr.Item("Sl_No").ToString + " " + dr.Item("prod_name").ToString.Trim + "   " + stailstr + " " & dr.Item("Unit") & " @" & sHeadstr
-            If G_TaxSystem = "VAT" Then
-                stailstr2 += " VAT@" + dr.Item("tax_rate").ToString.Trim + "%"
-            ElseIf G_TaxSystem = "GST" Then
-                stailstr2 += " GST@" + dr.Item("tax_rate").ToString.Trim + "%"
-            End If
+            Dim stailstr As String
+            Dim sHeadstr As String
+            Dim stailstr2 As String
+            '==============================================================================
+            '   S# Description
+            '=====================================================================================
+            For Each dr As DataRow In ptable.Rows
+                stailstr = Format(dr.Item("Quantity"), "#0.000").Trim
+                If stailstr.EndsWith(".000") Then stailstr = stailstr.Remove(stailstr.Length - 4, 4)
+                sHeadstr = Format(dr.Item("Amount") / dr.Item("Quantity"), Amountformat).Trim
+                stailstr2 = dr.Item("Sl_No").ToString + " " + dr.Item("prod_name").ToString.Trim + "   " + stailstr + " " & dr.Item("Unit") & " @" & sHeadstr
+                If G_TaxSystem = "VAT" Then
+                    stailstr2 += " VAT@" + dr.Item("tax_rate").ToString.Trim + "%"
+                ElseIf G_TaxSystem = "GST" Then
+                    stailstr2 += " GST@" + dr.Item("tax_rate").ToString.Trim + "%"
+                End If
 
-            sFontBounds = g.MeasureString(stailstr2, font12)
-            ' The first line takes PLineH, the RowHeight used in PrintPage, and wrapped lines take
-            ' 11 to match the TextY += 11 step there. Changing one without the other makes the
-            ' paper too short or too long.
-            sG1stum += PLineH
-            LineWidth = sFontBounds.Width
-            ' Each full sLimit of measured width adds one more 11-unit line. A 500-wide line with
-            ' sLimit 232 adds two extra lines, 22 on top of the first line for the item.
-            Do While LineWidth > sLimit
-                LineWidth -= sLimit
-                sG1stum += 11
-            Loop
-        Next
-        GetSmallBillHeight = sG1stum
+                sFontBounds = g.MeasureString(stailstr2, font12)
+                ' The first line takes PLineH, the RowHeight used in PrintPage, and wrapped lines take
+                ' 11 to match the TextY += 11 step there. Changing one without the other makes the
+                ' paper too short or too long.
+                sG1stum += PLineH
+                LineWidth = sFontBounds.Width
+                ' Each full sLimit of measured width adds one more 11-unit line. A 500-wide line with
+                ' sLimit 232 adds two extra lines, 22 on top of the first line for the item.
+                Do While LineWidth > sLimit
+                    LineWidth -= sLimit
+                    sG1stum += 11
+                Loop
+            Next
+            GetSmallBillHeight = sG1stum
 
         Finally
             g.Dispose()
