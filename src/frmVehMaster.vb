@@ -156,7 +156,7 @@ Public Class frmVehMaster
             End If
             drow("Veh_ID") = mcode
         Else
-            If RegNotxt.Text.Trim.Equals("NEW") = False Then
+            If RegNotxt.Text.Trim.Equals("NEW") = False And typecmb.SelectedIndex <= 2 Then
                 ' The row's own Veh_ID is excluded, so an unchanged registration does not count as
                 ' a duplicate of itself.
                 If GetRecordCount("Select * from Vehicle_Master where VehReg_no = '" + RegNotxt.Text.Replace("'", "''") + "' and Veh_ID<>" & drow("Veh_ID")) > 0 Then
@@ -184,6 +184,8 @@ Public Class frmVehMaster
         If ActionFlag = "NEW" Then
             DsMaster.Tables(0).Rows.Add(drow)
         End If
+        ' A search typed during the edit reloads the table, so the edited row's own table is saved.
+        If drow.Table IsNot DsMaster.Tables(0) Then DsMaster.Tables.Clear() : DsMaster.Tables.Add(drow.Table)
 
         If DsMaster.HasChanges Then
             Try

@@ -167,18 +167,30 @@ Public Class VehTests
         m.Nametxt.Text = "RAVI M" : m.foldertxt.Text = G_AppFolder
         m.btnopenfolder.PerformClick()
         AssertOpened(G_AppFolder)
+        ' a search typed during the edit does not lose it
+        m.searchtxt.Text = "AB1"
         m.btnSave.PerformClick()
         Assert.Equal(G_AppFolder, Cell("select Folder_Path from Vehicle_Master where Cust_name='RAVI M'"))
         m.btnnew.PerformClick()
         Assert.Equal("", m.foldertxt.Text)
         m.btnAbort.PerformClick()
+        ' properties have no registration, so two blank ones are no duplicates
+        For Each id In {8, 9}
+            RunSQLcmd("insert into Vehicle_Master (Veh_ID, Mobile, Cust_name, Address, VehReg_No, Veh_model, Inactive, Veh_type_str, Folder_path) values (" & id & ", '98470000" & id & "', 'HOUSE " & id & "', '', '', '', false, 'PROPERTY', '')")
+        Next
+        m.searchtxt.Text = "HOUSE 8"
+        ClickCell(m.dgEntry, "btnEdit", 0)
+        m.addresstxt.Text = "KOCHI"
+        m.btnSave.PerformClick()
+        Assert.Equal("KOCHI", Cell("select Address from Vehicle_Master where Veh_ID=8"))
+        m.searchtxt.Text = "AB12"
 
         m.Button1.PerformClick()
         Assert.Contains(ShownSheet(), Function(l) l.Contains("KL07AB1234") And l.Contains("RAVI M,SWIFT"))
         MsgBoxes.Start()
         ClickCell(m.dgEntry, "btnDelRec", 0)
         Assert.Equal("Related Records exists, Request denied", MsgBoxes.LastSaid)
-        Assert.Equal(1L, GetRecordCount("select * from Vehicle_Master"))
+        Assert.Equal(3L, GetRecordCount("select * from Vehicle_Master"))
     End Sub
 
     <Fact>
