@@ -432,6 +432,7 @@ Public Class frmAccounts
 	End Sub
 
 	Private Sub btnnew_Click(sender As Object, e As EventArgs) Handles btnnew.Click
+		If ActionFlag = "EDIT" Then InitialiseControls() : ActionFlag = "NEW"
 		Panelentry.Enabled = True
 		btnSave.Enabled = True
 	End Sub

@@ -33,6 +33,7 @@ Public Class frmitemGroups
         strsql = "select group_code,group_name,pkey from prod_group " & IIf(Isempty(mstr), "", " where group_name like ? or group_code like ? order by group_name")
         ' Button columns are inserted by hand on every load, so clearing first keeps Edit and
         ' Delete from piling up.
+        dgEntry.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         dgEntry.Columns.Clear()
 
         comm.CommandText = strsql
@@ -135,6 +136,8 @@ Public Class frmitemGroups
         If ActionFlag = "NEW" Then
             DsMaster.Tables(0).Rows.Add(drow)
         End If
+        ' A search typed during the edit reloads the table, so the edited row's own table is saved.
+        If drow.Table IsNot DsMaster.Tables(0) Then DsMaster.Tables.Clear() : DsMaster.Tables.Add(drow.Table)
 
         ' When nothing changed, nothing is written and the entry panel stays open.
         If (DsMaster.HasChanges()) Then
@@ -279,6 +282,7 @@ Public Class frmitemGroups
     End Sub
 
     Private Sub btnnew_Click(sender As Object, e As EventArgs) Handles btnnew.Click
+        If ActionFlag = "EDIT" Then InitialiseControls()
         panelentry.Enabled = True
         codetxt.Text = "<AUTO>"
         btnSave.Enabled = True

@@ -50,6 +50,7 @@ Public Class frmstockItems
 
         ' Removing all columns, including the two button columns added below, keeps each reload
         ' from stacking further Edit and Delete columns.
+        dgEntry.CurrentCell = Nothing ' Mono paints a current cell of removed columns and fails
         dgEntry.Columns.Clear()
         comm.CommandText = sqlstr
         DA.SelectCommand = comm
@@ -232,6 +233,8 @@ Public Class frmstockItems
             drow("prate") = Val(costtxt.Text)
             DsMaster.Tables(0).Rows.Add(drow)
         End If
+        ' A search typed during the edit reloads the table, so the edited row's own table is saved.
+        If drow.Table IsNot DsMaster.Tables(0) Then DsMaster.Tables.Clear() : DsMaster.Tables.Add(drow.Table)
 
         ' With no pending change nothing is sent, and the entry panel stays open.
         If DsMaster.HasChanges Then
@@ -486,6 +489,7 @@ Public Class frmstockItems
     End Sub
 
     Private Sub btnnew_Click(sender As Object, e As EventArgs) Handles btnnew.Click
+        If ActionFlag = "EDIT" Then InitialiseControls()
         panelentry.Enabled = True
         codetxt.Text = "<AUTO>"
         If cmbgroup.Items.Count > 0 Then

@@ -90,6 +90,15 @@ Public Class AccountsTests
         acc = Q("select * from accounts where acc_no=1002")
         Assert.Equal(250D, CDec(acc.Rows(0)("op_balance")))
         Assert.True(CBool(acc.Rows(0)("Inactive")))
+        ' New after an Edit adds an account
+        With F.frmAccounts
+            ClickGrid(F.frmAccounts, .dgEntry, "Acc_no", 1002, "btnEdit")
+            .btnnew.PerformClick()
+            .cmbacctype.SelectedValue = CShort(37)
+            .nametxt.Text = "WATER BILL"
+            .btnSave.PerformClick()
+        End With
+        Assert.Equal("SHOP RENT WATER BILL", String.Join(" ", Q("select acc_name from accounts where grp_code=37 order by acc_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
 
         RunSQLcmd("insert into acc_trans (trans_no,trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (1,#01/01/2027#,5,1001,1002,'JRN')")
         With F.frmAccounts

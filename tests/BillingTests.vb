@@ -14,6 +14,10 @@ Public Class BillingTests
         item.PerformClick()
     End Sub
 
+    Private Shared Sub EditRow(g As DataGridView)
+        Raise(g, "OnCellClick", New DataGridViewCellEventArgs(g.Columns("btnEdit").Index, 0))
+    End Sub
+
     Private Shared Sub Product(code As String, name As String, price As Decimal, Optional barcode As String = "")
         RunSQLcmd("insert into products (prod_code, prod_name, barcode, unit, price, cost, quantity) values ('" & code & "','" & name & "','" & barcode & "','PCS'," & price & ",10,20)")
     End Sub
@@ -364,6 +368,18 @@ Public Class BillingTests
         g.ItemNametxt.Text = "SNACKS"
         g.btnSave.PerformClick()
         Assert.Equal("BEV 001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        ' New after an Edit adds a group, and a search typed during an edit does not lose it
+        g.searchtxt.Text = "SNACKS"
+        EditRow(g.dgEntry)
+        g.btnnew.PerformClick()
+        g.ItemNametxt.Text = "SWEETS"
+        g.btnSave.PerformClick()
+        g.searchtxt.Text = "SNACKS"
+        EditRow(g.dgEntry)
+        g.ItemNametxt.Text = "CHIPS"
+        g.searchtxt.Text = ""
+        g.btnSave.PerformClick()
+        Assert.Equal("BEVERAGES CHIPS SWEETS", String.Join(" ", Q("select group_name from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
         g.Close()
 
         Click(F.frmBillMDI.tsitemmaster)
@@ -377,6 +393,18 @@ Public Class BillingTests
         it.btnSave.PerformClick()
         Assert.Equal("BEV", Cell("select group_code from products where prod_code='TEA1'"))
         Assert.Equal(0.0, Stock("TEA1"))
+        it.searchtxt.Text = "TEA"
+        EditRow(it.dgEntry)
+        it.btnnew.PerformClick()
+        it.ItemNametxt.Text = "COFFEE"
+        it.pricetxt.Text = "60"
+        it.btnSave.PerformClick()
+        it.searchtxt.Text = "TEA"
+        EditRow(it.dgEntry)
+        it.pricetxt.Text = "45"
+        it.searchtxt.Text = "COF"
+        it.btnSave.PerformClick()
+        Assert.Equal("COFFEE:60 TEA:45", String.Join(" ", Q("select prod_name, price from products order by prod_name").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))))
     End Sub
 
     <Fact>
