@@ -1202,7 +1202,7 @@ errorhandler:
         Dim strcurr As String
         Dim lineRow As DataRow
         Dim mLeft As Single = 827 - 40 - 15 'remove margin left and right
-        Dim mPageno As Long = 1
+        Static mPageno As Long = 1
         Dim mLineFeed As Single
         mLineFeed = 28
         intRowLines = 28
@@ -1412,6 +1412,7 @@ errorhandler:
 
 
         e.HasMorePages = False 'for now force back to 1 page
+        mPageno = 1
 
 
     End Sub

@@ -4,8 +4,8 @@ Partial Public Class frmsales
 
 #Region "doc printing"
     ''' <summary>
-    ''' This runs once per printed page. CurrRow carries the position in dttemp between calls, and
-    ''' every call redraws the header and column titles.
+    ''' This runs once per printed page. CurrRow and PageNo carry the position in dttemp and the page
+    ''' number between calls, and every call redraws the header and column titles.
     ''' </summary>
     Private Sub document_PrintPage(ByVal sender As Object, _
                                    ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doctoprint.PrintPage
@@ -23,7 +23,7 @@ Partial Public Class frmsales
         Dim addonfields As New Dictionary(Of String, Integer)
         Dim addonfieldvalues As New Dictionary(Of String, String)
         Dim row As DataRow
-        Dim addonpageno As Long = 1
+        Dim addonpageno As Long = PageNo
         ' The paper width from QueryPageSettings less the left (40) and right (15) margins set
         ' there, giving 772. If those margins change, change this too.
         Dim printablewidth As Single = 827 - 40 - 15
@@ -168,7 +168,7 @@ Partial Public Class frmsales
                 ' Returning here skips the totals and footer, so they appear only on the page
                 ' where the rows run out.
                 e.HasMorePages = True
-                addonpageno += 1
+                PageNo += 1
                 Return
             End If
 
@@ -273,6 +273,7 @@ Partial Public Class frmsales
         yPoint += RowMaxheight
         e.Graphics.DrawString("This is computer generated invoice and bears no signature.", XFontBoldText, System.Drawing.Brushes.Black, startx, yPoint, System.Drawing.StringFormat.GenericTypographic)
         e.HasMorePages = False
+        PageNo = 1
 
     End Sub
     ''' <summary>
