@@ -179,8 +179,8 @@ Public Class frmVehMaster
 
         drow("inactive") = chkInactive.Checked
 
-        ' Only new rows are added here. An edited drow already belongs to DsMaster.Tables(0), so
-        ' assigning its fields is enough for HasChanges.
+        ' Only new rows are added here. An edited drow already belongs to the table it was read from,
+        ' so assigning its fields is enough for HasChanges.
         If ActionFlag = "NEW" Then
             DsMaster.Tables(0).Rows.Add(drow)
         End If

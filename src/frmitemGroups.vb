@@ -129,8 +129,7 @@ Public Class frmitemGroups
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' drow is a row of DsMaster.Tables(0): a new row added below, or the edited row, which
-        ' becomes Modified.
+        ' drow is a new row added below, or the edited row, which becomes Modified.
         drow("group_name") = ItemNametxt.Text
 
         If ActionFlag = "NEW" Then
