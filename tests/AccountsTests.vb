@@ -98,7 +98,7 @@ Public Class AccountsTests
             .nametxt.Text = "WATER BILL"
             .btnSave.PerformClick()
         End With
-        Assert.Equal("SHOP RENT WATER BILL", String.Join(" ", Q("select acc_name from accounts where grp_code=37 order by acc_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal("SHOP RENT|WATER BILL", Table("select acc_name from accounts where grp_code=37 order by acc_no"))
 
         RunSQLcmd("insert into acc_trans (trans_no,trans_date,amount,DrAcc_No,CrAcc_No,trans_type) values (1,#01/01/2027#,5,1001,1002,'JRN')")
         With F.frmAccounts

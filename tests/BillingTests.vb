@@ -367,7 +367,7 @@ Public Class BillingTests
         g.btnnew.PerformClick()
         g.ItemNametxt.Text = "SNACKS"
         g.btnSave.PerformClick()
-        Assert.Equal("BEV 001", String.Join(" ", Q("select group_code from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal("BEV|001", Table("select group_code from prod_group order by pkey"))
         ' New after an Edit adds a group, and a search typed during an edit does not lose it
         g.searchtxt.Text = "SNACKS"
         EditRow(g.dgEntry)
@@ -379,7 +379,7 @@ Public Class BillingTests
         g.ItemNametxt.Text = "CHIPS"
         g.searchtxt.Text = ""
         g.btnSave.PerformClick()
-        Assert.Equal("BEVERAGES CHIPS SWEETS", String.Join(" ", Q("select group_name from prod_group order by pkey").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal("BEVERAGES|CHIPS|SWEETS", Table("select group_name from prod_group order by pkey"))
         g.Close()
 
         Click(F.frmBillMDI.tsitemmaster)
@@ -404,7 +404,7 @@ Public Class BillingTests
         it.pricetxt.Text = "45"
         it.searchtxt.Text = "COF"
         it.btnSave.PerformClick()
-        Assert.Equal("COFFEE:60 TEA:45", String.Join(" ", Q("select prod_name, price from products order by prod_name").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))))
+        Assert.Equal("COFFEE,60|TEA,45", Table("select prod_name, price from products order by prod_name"))
     End Sub
 
     <Fact>

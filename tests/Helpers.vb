@@ -16,6 +16,11 @@ Friend Module Helpers
         Return Q(sql).Rows(0)(0)
     End Function
 
+    ''' <summary>The rows of a query, "|" between rows and "," between values.</summary>
+    Public Function Table(sql As String) As String
+        Return String.Join("|", Q(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
+    End Function
+
     ''' <summary>Ledger lines of the vouchers that where selects, as "Dr>Cr:amount", in posting order.</summary>
     Public Function Postings(where As String) As String
         Return String.Join(" ", Q("select DrAcc_No, CrAcc_No, Amount from acc_trans where " & where & " order by pkey").Rows.Cast(Of DataRow).

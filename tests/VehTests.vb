@@ -74,11 +74,6 @@ Public Class VehTests
         Return g.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
     End Function
 
-    ''' <summary>The rows of a query, "|" between rows and "," between values.</summary>
-    Private Shared Function Table(sql As String) As String
-        Return String.Join("|", GetDatatable(sql, cnnAcc).Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
-    End Function
-
     ''' <summary>The cells of the sheet the Excel stand-in shows last, one line per row.</summary>
     Private Shared Function ShownSheet() As String()
         Dim g = Application.OpenForms.OfType(Of Form).Last(Function(w) w.Controls.Count = 2 AndAlso TypeOf w.Controls(0) Is DataGridView AndAlso TypeOf w.Controls(1) Is Button).Controls(0)
